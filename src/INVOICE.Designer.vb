@@ -1,0 +1,1652 @@
+Partial Class INVOICE
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim ConditionValidationRule1 As DevExpress.XtraEditors.DXErrorProvider.ConditionValidationRule = New DevExpress.XtraEditors.DXErrorProvider.ConditionValidationRule
+        Dim ConditionValidationRule2 As DevExpress.XtraEditors.DXErrorProvider.ConditionValidationRule = New DevExpress.XtraEditors.DXErrorProvider.ConditionValidationRule
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(INVOICE))
+        Dim ConditionValidationRule3 As DevExpress.XtraEditors.DXErrorProvider.ConditionValidationRule = New DevExpress.XtraEditors.DXErrorProvider.ConditionValidationRule
+        Me.GridControl1 = New DevExpress.XtraGrid.GridControl
+        Me.GridView1 = New DevExpress.XtraGrid.Views.Grid.GridView
+        Me.GridColumn1 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.GridColumn2 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.GridColumn3 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.GridColumn10 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.GridColumn4 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.GridColumn5 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.GridColumn6 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.GridColumn7 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.GridColumn_TotalAmount = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.GridColumn18 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.GridColumn_TotalIncGST = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.GridColumn9 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.RepositoryItemMemoExEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemMemoExEdit
+        Me.GridColumn11 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.GridColumn8 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.GridColumn12 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.RepositoryItemMemoEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemMemoEdit
+        Me.cboCustomer = New DevExpress.XtraEditors.LookUpEdit
+        Me.LabelControl1 = New DevExpress.XtraEditors.LabelControl
+        Me.LabelControl2 = New DevExpress.XtraEditors.LabelControl
+        Me.cboDate = New DevExpress.XtraEditors.DateEdit
+        Me.btnClose = New DevExpress.XtraEditors.SimpleButton
+        Me.GroupControl1 = New DevExpress.XtraEditors.GroupControl
+        Me.txtGSTType = New DevExpress.XtraEditors.TextEdit
+        Me.LabelControl31 = New DevExpress.XtraEditors.LabelControl
+        Me.btnShowMore = New DevExpress.XtraEditors.SimpleButton
+        Me.LabelControl26 = New DevExpress.XtraEditors.LabelControl
+        Me.txtReceiveCost = New DevExpress.XtraEditors.TextEdit
+        Me.chkNoNeedStockControl = New DevExpress.XtraEditors.CheckEdit
+        Me.PictureEdit1 = New DevExpress.XtraEditors.PictureEdit
+        Me.txtCode = New DevExpress.XtraEditors.TextEdit
+        Me.LabelControl15 = New DevExpress.XtraEditors.LabelControl
+        Me.txtLastSellingPrice = New DevExpress.XtraEditors.TextEdit
+        Me.LabelControl11 = New DevExpress.XtraEditors.LabelControl
+        Me.txtBalance = New DevExpress.XtraEditors.TextEdit
+        Me.LabelControl4 = New DevExpress.XtraEditors.LabelControl
+        Me.LabelControl3 = New DevExpress.XtraEditors.LabelControl
+        Me.txtUnitCost = New DevExpress.XtraEditors.TextEdit
+        Me.txtSubTotal = New DevExpress.XtraEditors.TextEdit
+        Me.LabelControl10 = New DevExpress.XtraEditors.LabelControl
+        Me.txtDiscount = New DevExpress.XtraEditors.TextEdit
+        Me.LabelControl9 = New DevExpress.XtraEditors.LabelControl
+        Me.cboUOM = New DevExpress.XtraEditors.ComboBoxEdit
+        Me.LabelControl8 = New DevExpress.XtraEditors.LabelControl
+        Me.txtUnitPrice = New DevExpress.XtraEditors.TextEdit
+        Me.LabelControl7 = New DevExpress.XtraEditors.LabelControl
+        Me.cboItem = New DevExpress.XtraEditors.LookUpEdit
+        Me.LabelControl6 = New DevExpress.XtraEditors.LabelControl
+        Me.cboCategory = New DevExpress.XtraEditors.LookUpEdit
+        Me.LabelControl5 = New DevExpress.XtraEditors.LabelControl
+        Me.btnAddToList = New DevExpress.XtraEditors.SimpleButton
+        Me.GroupControl2 = New DevExpress.XtraEditors.GroupControl
+        Me.btnGotoBarcode = New DevExpress.XtraEditors.SimpleButton
+        Me.txtBarcode = New DevExpress.XtraEditors.TextEdit
+        Me.GroupControl3 = New DevExpress.XtraEditors.GroupControl
+        Me.btnGoToSerialNo = New DevExpress.XtraEditors.SimpleButton
+        Me.txtSerialNo = New DevExpress.XtraEditors.TextEdit
+        Me.LabelControl12 = New DevExpress.XtraEditors.LabelControl
+        Me.txtDeposit = New DevExpress.XtraEditors.TextEdit
+        Me.cboCourierCompany = New DevExpress.XtraEditors.ComboBoxEdit
+        Me.LabelControl25 = New DevExpress.XtraEditors.LabelControl
+        Me.txtCourierNo = New DevExpress.XtraEditors.TextEdit
+        Me.LabelControl23 = New DevExpress.XtraEditors.LabelControl
+        Me.chkOfficeUse = New DevExpress.XtraEditors.CheckEdit
+        Me.txtOrderNo = New DevExpress.XtraEditors.TextEdit
+        Me.lblOrderNo = New DevExpress.XtraEditors.LabelControl
+        Me.chkUseCredit = New DevExpress.XtraEditors.CheckEdit
+        Me.lblCredit = New DevExpress.XtraEditors.LabelControl
+        Me.LabelControl21 = New DevExpress.XtraEditors.LabelControl
+        Me.LabelControl18 = New DevExpress.XtraEditors.LabelControl
+        Me.txtReceivedAmount = New DevExpress.XtraEditors.TextEdit
+        Me.LabelControl17 = New DevExpress.XtraEditors.LabelControl
+        Me.txtChequeNo = New DevExpress.XtraEditors.TextEdit
+        Me.LabelControl16 = New DevExpress.XtraEditors.LabelControl
+        Me.cboPaymentMethod = New DevExpress.XtraEditors.ComboBoxEdit
+        Me.LabelControl13 = New DevExpress.XtraEditors.LabelControl
+        Me.btnPrint = New DevExpress.XtraEditors.SimpleButton
+        Me.LabelControl14 = New DevExpress.XtraEditors.LabelControl
+        Me.btnDelete = New DevExpress.XtraEditors.SimpleButton
+        Me.LabelControl19 = New DevExpress.XtraEditors.LabelControl
+        Me.cboSalesPerson = New DevExpress.XtraEditors.LookUpEdit
+        Me.txtQty = New DevExpress.XtraEditors.TextEdit
+        Me.lblCategory = New DevExpress.XtraEditors.LabelControl
+        Me.btnUp = New DevExpress.XtraEditors.SimpleButton
+        Me.btnDown = New DevExpress.XtraEditors.SimpleButton
+        Me.btnNewItem = New DevExpress.XtraEditors.SimpleButton
+        Me.btnSave = New DevExpress.XtraEditors.SimpleButton
+        Me.DxValidationProvider1 = New DevExpress.XtraEditors.DXErrorProvider.DXValidationProvider(Me.components)
+        Me.LabelControl20 = New DevExpress.XtraEditors.LabelControl
+        Me.txtMasterCode = New DevExpress.XtraEditors.TextEdit
+        Me.btnSwapMember = New DevExpress.XtraEditors.SimpleButton
+        Me.LabelControl22 = New DevExpress.XtraEditors.LabelControl
+        Me.txtMemberUseCredit = New DevExpress.XtraEditors.TextEdit
+        Me.lblNetTotal2 = New DevExpress.XtraEditors.TextEdit
+        Me.ContextMenu1 = New System.Windows.Forms.ContextMenu
+        Me.mnuSaveLayout = New System.Windows.Forms.MenuItem
+        Me.mnuLoadDefault = New System.Windows.Forms.MenuItem
+        Me.LabelControl24 = New DevExpress.XtraEditors.LabelControl
+        Me.cboTerm = New DevExpress.XtraEditors.ComboBoxEdit
+        Me.btnF4 = New DevExpress.XtraEditors.SimpleButton
+        Me.btnF3 = New DevExpress.XtraEditors.SimpleButton
+        Me.btnSearchItem = New DevExpress.XtraEditors.SimpleButton
+        Me.btnBarcodeWithSerialNo = New DevExpress.XtraEditors.SimpleButton
+        Me.lblItemBrand = New System.Windows.Forms.Label
+        Me.btnRefreshCustomerAndItems = New DevExpress.XtraEditors.SimpleButton
+        Me.btnPrintDeliverAddress = New DevExpress.XtraEditors.SimpleButton
+        Me.txtRemarks = New DevExpress.XtraEditors.MemoEdit
+        Me.txtDiscountRate = New DevExpress.XtraEditors.TextEdit
+        Me.txtRemark2 = New DevExpress.XtraEditors.MemoExEdit
+        Me.LabelControl28 = New DevExpress.XtraEditors.LabelControl
+        Me.txtRemark1 = New DevExpress.XtraEditors.TextEdit
+        Me.LabelControl29 = New DevExpress.XtraEditors.LabelControl
+        Me.ContextMenu2 = New System.Windows.Forms.ContextMenu
+        Me.lnkTransferFromQuotation = New System.Windows.Forms.MenuItem
+        Me.lnkTransferFromSalesOrder = New System.Windows.Forms.MenuItem
+        Me.XtraTabControl2 = New DevExpress.XtraTab.XtraTabControl
+        Me.XtraTabPage3 = New DevExpress.XtraTab.XtraTabPage
+        Me.Panel1 = New System.Windows.Forms.Panel
+        Me.txtRoundingAdj = New DevExpress.XtraEditors.TextEdit
+        Me.LabelControl32 = New DevExpress.XtraEditors.LabelControl
+        Me.XtraTabPage4 = New DevExpress.XtraTab.XtraTabPage
+        Me.lnkFullAmount = New DevExpress.XtraEditors.HyperLinkEdit
+        Me.cboPaymentReceivedDate = New DevExpress.XtraEditors.DateEdit
+        Me.LabelControl27 = New DevExpress.XtraEditors.LabelControl
+        Me.txtPaymentInfo = New DevExpress.XtraEditors.ComboBoxEdit
+        Me.btnDeletePayment = New DevExpress.XtraEditors.SimpleButton
+        Me.GridControl2 = New DevExpress.XtraGrid.GridControl
+        Me.GridView2 = New DevExpress.XtraGrid.Views.Grid.GridView
+        Me.GridColumn13 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.GridColumn_TotalReceiveAmount = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.GridColumn15 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.GridColumn16 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.GridColumn17 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.GridColumn14 = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.btnAddToListPayment = New DevExpress.XtraEditors.SimpleButton
+        Me.GroupControl5 = New DevExpress.XtraEditors.GroupControl
+        Me.LabelControl30 = New DevExpress.XtraEditors.LabelControl
+        Me.txtRemark3 = New DevExpress.XtraEditors.MemoExEdit
+        Me.lblPaymentStatus = New DevExpress.XtraEditors.TextEdit
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemMemoExEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemMemoEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cboCustomer.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cboDate.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cboDate.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl1.SuspendLayout()
+        CType(Me.txtGSTType.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtReceiveCost.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkNoNeedStockControl.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureEdit1.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtCode.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtLastSellingPrice.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtBalance.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtUnitCost.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtSubTotal.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDiscount.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cboUOM.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtUnitPrice.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cboItem.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cboCategory.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl2, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl2.SuspendLayout()
+        CType(Me.txtBarcode.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl3, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl3.SuspendLayout()
+        CType(Me.txtSerialNo.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDeposit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cboCourierCompany.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtCourierNo.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkOfficeUse.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtOrderNo.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkUseCredit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtReceivedAmount.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtChequeNo.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cboPaymentMethod.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cboSalesPerson.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtQty.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DxValidationProvider1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtMasterCode.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtMemberUseCredit.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblNetTotal2.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cboTerm.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtRemarks.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtDiscountRate.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtRemark2.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtRemark1.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.XtraTabControl2, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.XtraTabControl2.SuspendLayout()
+        Me.XtraTabPage3.SuspendLayout()
+        Me.Panel1.SuspendLayout()
+        CType(Me.txtRoundingAdj.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.XtraTabPage4.SuspendLayout()
+        CType(Me.lnkFullAmount.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cboPaymentReceivedDate.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cboPaymentReceivedDate.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtPaymentInfo.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridControl2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupControl5, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl5.SuspendLayout()
+        CType(Me.txtRemark3.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lblPaymentStatus.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'GridControl1
+        '
+        Me.GridControl1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
+        Me.GridControl1.Location = New System.Drawing.Point(3, 3)
+        Me.GridControl1.MainView = Me.GridView1
+        Me.GridControl1.Name = "GridControl1"
+        Me.GridControl1.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemMemoEdit1, Me.RepositoryItemMemoExEdit1})
+        Me.GridControl1.Size = New System.Drawing.Size(1093, 312)
+        Me.GridControl1.TabIndex = 0
+        Me.GridControl1.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView1})
+        '
+        'GridView1
+        '
+        Me.GridView1.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GridColumn1, Me.GridColumn2, Me.GridColumn3, Me.GridColumn10, Me.GridColumn4, Me.GridColumn5, Me.GridColumn6, Me.GridColumn7, Me.GridColumn_TotalAmount, Me.GridColumn18, Me.GridColumn_TotalIncGST, Me.GridColumn9, Me.GridColumn11, Me.GridColumn8, Me.GridColumn12})
+        Me.GridView1.GridControl = Me.GridControl1
+        Me.GridView1.Name = "GridView1"
+        Me.GridView1.OptionsView.ShowFooter = True
+        Me.GridView1.OptionsView.ShowGroupPanel = False
+        '
+        'GridColumn1
+        '
+        Me.GridColumn1.Caption = "No"
+        Me.GridColumn1.FieldName = "SeqNo"
+        Me.GridColumn1.Name = "GridColumn1"
+        Me.GridColumn1.OptionsColumn.AllowEdit = False
+        '
+        'GridColumn2
+        '
+        Me.GridColumn2.Caption = "Item Code"
+        Me.GridColumn2.FieldName = "ItemCode"
+        Me.GridColumn2.Name = "GridColumn2"
+        Me.GridColumn2.OptionsColumn.AllowEdit = False
+        Me.GridColumn2.Visible = True
+        Me.GridColumn2.VisibleIndex = 0
+        '
+        'GridColumn3
+        '
+        Me.GridColumn3.Caption = "Item Name"
+        Me.GridColumn3.FieldName = "ItemName"
+        Me.GridColumn3.Name = "GridColumn3"
+        Me.GridColumn3.Visible = True
+        Me.GridColumn3.VisibleIndex = 1
+        '
+        'GridColumn10
+        '
+        Me.GridColumn10.Caption = "Serial No"
+        Me.GridColumn10.FieldName = "ItemSerialNo"
+        Me.GridColumn10.Name = "GridColumn10"
+        Me.GridColumn10.Width = 120
+        '
+        'GridColumn4
+        '
+        Me.GridColumn4.Caption = "Quantity"
+        Me.GridColumn4.FieldName = "Quantity"
+        Me.GridColumn4.Name = "GridColumn4"
+        Me.GridColumn4.OptionsColumn.AllowEdit = False
+        Me.GridColumn4.Visible = True
+        Me.GridColumn4.VisibleIndex = 2
+        '
+        'GridColumn5
+        '
+        Me.GridColumn5.Caption = "UOM"
+        Me.GridColumn5.FieldName = "UOM"
+        Me.GridColumn5.Name = "GridColumn5"
+        Me.GridColumn5.OptionsColumn.AllowEdit = False
+        Me.GridColumn5.Visible = True
+        Me.GridColumn5.VisibleIndex = 3
+        '
+        'GridColumn6
+        '
+        Me.GridColumn6.Caption = "Unit Price"
+        Me.GridColumn6.FieldName = "UnitPrice"
+        Me.GridColumn6.Name = "GridColumn6"
+        Me.GridColumn6.OptionsColumn.AllowEdit = False
+        Me.GridColumn6.Visible = True
+        Me.GridColumn6.VisibleIndex = 4
+        '
+        'GridColumn7
+        '
+        Me.GridColumn7.Caption = "Discount"
+        Me.GridColumn7.FieldName = "Discount"
+        Me.GridColumn7.Name = "GridColumn7"
+        Me.GridColumn7.OptionsColumn.AllowEdit = False
+        Me.GridColumn7.Visible = True
+        Me.GridColumn7.VisibleIndex = 5
+        '
+        'GridColumn_TotalAmount
+        '
+        Me.GridColumn_TotalAmount.Caption = "Sub Total"
+        Me.GridColumn_TotalAmount.FieldName = "SubTotal"
+        Me.GridColumn_TotalAmount.Name = "GridColumn_TotalAmount"
+        Me.GridColumn_TotalAmount.OptionsColumn.AllowEdit = False
+        Me.GridColumn_TotalAmount.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum)})
+        Me.GridColumn_TotalAmount.Visible = True
+        Me.GridColumn_TotalAmount.VisibleIndex = 6
+        '
+        'GridColumn18
+        '
+        Me.GridColumn18.Caption = "GST @ 6%"
+        Me.GridColumn18.DisplayFormat.FormatString = "n2"
+        Me.GridColumn18.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.GridColumn18.FieldName = "GSTAmount"
+        Me.GridColumn18.Name = "GridColumn18"
+        Me.GridColumn18.OptionsColumn.AllowEdit = False
+        Me.GridColumn18.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum)})
+        Me.GridColumn18.Visible = True
+        Me.GridColumn18.VisibleIndex = 7
+        '
+        'GridColumn_TotalIncGST
+        '
+        Me.GridColumn_TotalIncGST.Caption = "Total Inc GST"
+        Me.GridColumn_TotalIncGST.DisplayFormat.FormatString = "n2"
+        Me.GridColumn_TotalIncGST.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.GridColumn_TotalIncGST.FieldName = "SubTotalIncGST"
+        Me.GridColumn_TotalIncGST.Name = "GridColumn_TotalIncGST"
+        Me.GridColumn_TotalIncGST.OptionsColumn.AllowEdit = False
+        Me.GridColumn_TotalIncGST.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum)})
+        Me.GridColumn_TotalIncGST.Visible = True
+        Me.GridColumn_TotalIncGST.VisibleIndex = 8
+        '
+        'GridColumn9
+        '
+        Me.GridColumn9.Caption = "Item Desc"
+        Me.GridColumn9.ColumnEdit = Me.RepositoryItemMemoExEdit1
+        Me.GridColumn9.FieldName = "ItemDesc"
+        Me.GridColumn9.Name = "GridColumn9"
+        Me.GridColumn9.Visible = True
+        Me.GridColumn9.VisibleIndex = 9
+        Me.GridColumn9.Width = 121
+        '
+        'RepositoryItemMemoExEdit1
+        '
+        Me.RepositoryItemMemoExEdit1.AutoHeight = False
+        Me.RepositoryItemMemoExEdit1.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemMemoExEdit1.Name = "RepositoryItemMemoExEdit1"
+        Me.RepositoryItemMemoExEdit1.PopupFormSize = New System.Drawing.Size(400, 400)
+        '
+        'GridColumn11
+        '
+        Me.GridColumn11.Caption = "ID"
+        Me.GridColumn11.FieldName = "ID"
+        Me.GridColumn11.Name = "GridColumn11"
+        '
+        'GridColumn8
+        '
+        Me.GridColumn8.Caption = "Category"
+        Me.GridColumn8.FieldName = "ItemCategory"
+        Me.GridColumn8.Name = "GridColumn8"
+        '
+        'GridColumn12
+        '
+        Me.GridColumn12.Caption = "ItemCategoryID"
+        Me.GridColumn12.FieldName = "ItemCategoryID"
+        Me.GridColumn12.Name = "GridColumn12"
+        '
+        'RepositoryItemMemoEdit1
+        '
+        Me.RepositoryItemMemoEdit1.Name = "RepositoryItemMemoEdit1"
+        '
+        'cboCustomer
+        '
+        Me.cboCustomer.Location = New System.Drawing.Point(64, 67)
+        Me.cboCustomer.Name = "cboCustomer"
+        Me.cboCustomer.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cboCustomer.Properties.NullText = ""
+        Me.cboCustomer.Size = New System.Drawing.Size(268, 20)
+        Me.cboCustomer.TabIndex = 2
+        ConditionValidationRule1.ConditionOperator = DevExpress.XtraEditors.DXErrorProvider.ConditionOperator.IsNotBlank
+        ConditionValidationRule1.ErrorText = "This value is not valid"
+        Me.DxValidationProvider1.SetValidationRule(Me.cboCustomer, ConditionValidationRule1)
+        '
+        'LabelControl1
+        '
+        Me.LabelControl1.Location = New System.Drawing.Point(12, 70)
+        Me.LabelControl1.Name = "LabelControl1"
+        Me.LabelControl1.Size = New System.Drawing.Size(46, 13)
+        Me.LabelControl1.TabIndex = 1
+        Me.LabelControl1.Text = "Customer"
+        '
+        'LabelControl2
+        '
+        Me.LabelControl2.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.LabelControl2.Location = New System.Drawing.Point(1144, 13)
+        Me.LabelControl2.Name = "LabelControl2"
+        Me.LabelControl2.Size = New System.Drawing.Size(23, 13)
+        Me.LabelControl2.TabIndex = 3
+        Me.LabelControl2.Text = "Date"
+        '
+        'cboDate
+        '
+        Me.cboDate.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.cboDate.EditValue = Nothing
+        Me.cboDate.Location = New System.Drawing.Point(1173, 10)
+        Me.cboDate.Name = "cboDate"
+        Me.cboDate.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cboDate.Properties.DisplayFormat.FormatString = "dd/MM/yyyy"
+        Me.cboDate.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.DateTime
+        Me.cboDate.Properties.EditFormat.FormatString = "dd/MM/yyyy"
+        Me.cboDate.Properties.EditFormat.FormatType = DevExpress.Utils.FormatType.DateTime
+        Me.cboDate.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton})
+        Me.cboDate.Size = New System.Drawing.Size(108, 20)
+        Me.cboDate.TabIndex = 4
+        ConditionValidationRule2.ConditionOperator = DevExpress.XtraEditors.DXErrorProvider.ConditionOperator.IsNotBlank
+        ConditionValidationRule2.ErrorText = "This value is not valid"
+        Me.DxValidationProvider1.SetValidationRule(Me.cboDate, ConditionValidationRule2)
+        '
+        'btnClose
+        '
+        Me.btnClose.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.btnClose.Image = CType(resources.GetObject("btnClose.Image"), System.Drawing.Image)
+        Me.btnClose.Location = New System.Drawing.Point(579, 515)
+        Me.btnClose.Name = "btnClose"
+        Me.btnClose.Size = New System.Drawing.Size(75, 23)
+        Me.btnClose.TabIndex = 5
+        Me.btnClose.Text = "Close"
+        '
+        'GroupControl1
+        '
+        Me.GroupControl1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GroupControl1.Controls.Add(Me.txtGSTType)
+        Me.GroupControl1.Controls.Add(Me.LabelControl31)
+        Me.GroupControl1.Controls.Add(Me.btnShowMore)
+        Me.GroupControl1.Controls.Add(Me.LabelControl26)
+        Me.GroupControl1.Controls.Add(Me.txtReceiveCost)
+        Me.GroupControl1.Controls.Add(Me.chkNoNeedStockControl)
+        Me.GroupControl1.Controls.Add(Me.PictureEdit1)
+        Me.GroupControl1.Controls.Add(Me.txtCode)
+        Me.GroupControl1.Controls.Add(Me.LabelControl15)
+        Me.GroupControl1.Controls.Add(Me.txtLastSellingPrice)
+        Me.GroupControl1.Controls.Add(Me.LabelControl11)
+        Me.GroupControl1.Controls.Add(Me.txtBalance)
+        Me.GroupControl1.Controls.Add(Me.LabelControl4)
+        Me.GroupControl1.Controls.Add(Me.LabelControl3)
+        Me.GroupControl1.Controls.Add(Me.txtUnitCost)
+        Me.GroupControl1.Location = New System.Drawing.Point(1121, 154)
+        Me.GroupControl1.Name = "GroupControl1"
+        Me.GroupControl1.Size = New System.Drawing.Size(160, 347)
+        Me.GroupControl1.TabIndex = 6
+        Me.GroupControl1.Text = "Item Info"
+        '
+        'txtGSTType
+        '
+        Me.txtGSTType.Location = New System.Drawing.Point(78, 277)
+        Me.txtGSTType.Name = "txtGSTType"
+        Me.txtGSTType.Properties.ReadOnly = True
+        Me.txtGSTType.Size = New System.Drawing.Size(75, 20)
+        Me.txtGSTType.TabIndex = 49
+        '
+        'LabelControl31
+        '
+        Me.LabelControl31.Location = New System.Drawing.Point(9, 280)
+        Me.LabelControl31.Name = "LabelControl31"
+        Me.LabelControl31.Size = New System.Drawing.Size(46, 13)
+        Me.LabelControl31.TabIndex = 48
+        Me.LabelControl31.Text = "GST Type"
+        '
+        'btnShowMore
+        '
+        Me.btnShowMore.Location = New System.Drawing.Point(7, 144)
+        Me.btnShowMore.Name = "btnShowMore"
+        Me.btnShowMore.Size = New System.Drawing.Size(146, 23)
+        Me.btnShowMore.TabIndex = 47
+        Me.btnShowMore.Text = "Show More"
+        '
+        'LabelControl26
+        '
+        Me.LabelControl26.Location = New System.Drawing.Point(9, 254)
+        Me.LabelControl26.Name = "LabelControl26"
+        Me.LabelControl26.Size = New System.Drawing.Size(63, 13)
+        Me.LabelControl26.TabIndex = 46
+        Me.LabelControl26.Text = "Receive Cost"
+        '
+        'txtReceiveCost
+        '
+        Me.txtReceiveCost.Location = New System.Drawing.Point(78, 251)
+        Me.txtReceiveCost.Name = "txtReceiveCost"
+        Me.txtReceiveCost.Properties.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
+        Me.txtReceiveCost.Properties.ReadOnly = True
+        Me.txtReceiveCost.Size = New System.Drawing.Size(75, 20)
+        Me.txtReceiveCost.TabIndex = 45
+        '
+        'chkNoNeedStockControl
+        '
+        Me.chkNoNeedStockControl.Location = New System.Drawing.Point(7, 308)
+        Me.chkNoNeedStockControl.Name = "chkNoNeedStockControl"
+        Me.chkNoNeedStockControl.Properties.Caption = "No Stock Control"
+        Me.chkNoNeedStockControl.Properties.ReadOnly = True
+        Me.chkNoNeedStockControl.Size = New System.Drawing.Size(122, 19)
+        Me.chkNoNeedStockControl.TabIndex = 43
+        '
+        'PictureEdit1
+        '
+        Me.PictureEdit1.Location = New System.Drawing.Point(5, 25)
+        Me.PictureEdit1.Name = "PictureEdit1"
+        Me.PictureEdit1.Properties.SizeMode = DevExpress.XtraEditors.Controls.PictureSizeMode.Squeeze
+        Me.PictureEdit1.Size = New System.Drawing.Size(148, 114)
+        Me.PictureEdit1.TabIndex = 8
+        '
+        'txtCode
+        '
+        Me.txtCode.Location = New System.Drawing.Point(68, 109)
+        Me.txtCode.Name = "txtCode"
+        Me.txtCode.Properties.ReadOnly = True
+        Me.txtCode.Size = New System.Drawing.Size(85, 20)
+        Me.txtCode.TabIndex = 18
+        '
+        'LabelControl15
+        '
+        Me.LabelControl15.Location = New System.Drawing.Point(5, 112)
+        Me.LabelControl15.Name = "LabelControl15"
+        Me.LabelControl15.Size = New System.Drawing.Size(25, 13)
+        Me.LabelControl15.TabIndex = 17
+        Me.LabelControl15.Text = "Code"
+        '
+        'txtLastSellingPrice
+        '
+        Me.txtLastSellingPrice.Location = New System.Drawing.Point(78, 225)
+        Me.txtLastSellingPrice.Name = "txtLastSellingPrice"
+        Me.txtLastSellingPrice.Properties.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
+        Me.txtLastSellingPrice.Properties.ReadOnly = True
+        Me.txtLastSellingPrice.Size = New System.Drawing.Size(75, 20)
+        Me.txtLastSellingPrice.TabIndex = 16
+        '
+        'LabelControl11
+        '
+        Me.LabelControl11.Location = New System.Drawing.Point(9, 228)
+        Me.LabelControl11.Name = "LabelControl11"
+        Me.LabelControl11.Size = New System.Drawing.Size(53, 13)
+        Me.LabelControl11.TabIndex = 15
+        Me.LabelControl11.Text = "Last Selling"
+        '
+        'txtBalance
+        '
+        Me.txtBalance.Location = New System.Drawing.Point(78, 199)
+        Me.txtBalance.Name = "txtBalance"
+        Me.txtBalance.Properties.ReadOnly = True
+        Me.txtBalance.Size = New System.Drawing.Size(75, 20)
+        Me.txtBalance.TabIndex = 14
+        '
+        'LabelControl4
+        '
+        Me.LabelControl4.Location = New System.Drawing.Point(9, 202)
+        Me.LabelControl4.Name = "LabelControl4"
+        Me.LabelControl4.Size = New System.Drawing.Size(37, 13)
+        Me.LabelControl4.TabIndex = 13
+        Me.LabelControl4.Text = "Balance"
+        '
+        'LabelControl3
+        '
+        Me.LabelControl3.Location = New System.Drawing.Point(9, 176)
+        Me.LabelControl3.Name = "LabelControl3"
+        Me.LabelControl3.Size = New System.Drawing.Size(44, 13)
+        Me.LabelControl3.TabIndex = 12
+        Me.LabelControl3.Text = "Unit Cost"
+        '
+        'txtUnitCost
+        '
+        Me.txtUnitCost.Location = New System.Drawing.Point(78, 173)
+        Me.txtUnitCost.Name = "txtUnitCost"
+        Me.txtUnitCost.Properties.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
+        Me.txtUnitCost.Properties.ReadOnly = True
+        Me.txtUnitCost.Size = New System.Drawing.Size(75, 20)
+        Me.txtUnitCost.TabIndex = 11
+        '
+        'txtSubTotal
+        '
+        Me.txtSubTotal.EnterMoveNextControl = True
+        Me.txtSubTotal.Location = New System.Drawing.Point(806, 93)
+        Me.txtSubTotal.Name = "txtSubTotal"
+        Me.txtSubTotal.Properties.ReadOnly = True
+        Me.txtSubTotal.Size = New System.Drawing.Size(72, 20)
+        Me.txtSubTotal.TabIndex = 12
+        '
+        'LabelControl10
+        '
+        Me.LabelControl10.Location = New System.Drawing.Point(821, 78)
+        Me.LabelControl10.Name = "LabelControl10"
+        Me.LabelControl10.Size = New System.Drawing.Size(45, 13)
+        Me.LabelControl10.TabIndex = 17
+        Me.LabelControl10.Text = "Sub Total"
+        '
+        'txtDiscount
+        '
+        Me.txtDiscount.EditValue = "0"
+        Me.txtDiscount.EnterMoveNextControl = True
+        Me.txtDiscount.Location = New System.Drawing.Point(728, 93)
+        Me.txtDiscount.Name = "txtDiscount"
+        Me.txtDiscount.Size = New System.Drawing.Size(72, 20)
+        Me.txtDiscount.TabIndex = 11
+        '
+        'LabelControl9
+        '
+        Me.LabelControl9.Location = New System.Drawing.Point(741, 78)
+        Me.LabelControl9.Name = "LabelControl9"
+        Me.LabelControl9.Size = New System.Drawing.Size(41, 13)
+        Me.LabelControl9.TabIndex = 15
+        Me.LabelControl9.Text = "Discount"
+        '
+        'cboUOM
+        '
+        Me.cboUOM.EditValue = "Units"
+        Me.cboUOM.EnterMoveNextControl = True
+        Me.cboUOM.Location = New System.Drawing.Point(652, 93)
+        Me.cboUOM.Name = "cboUOM"
+        Me.cboUOM.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cboUOM.Size = New System.Drawing.Size(70, 20)
+        Me.cboUOM.TabIndex = 10
+        '
+        'LabelControl8
+        '
+        Me.LabelControl8.Location = New System.Drawing.Point(611, 77)
+        Me.LabelControl8.Name = "LabelControl8"
+        Me.LabelControl8.Size = New System.Drawing.Size(18, 13)
+        Me.LabelControl8.TabIndex = 12
+        Me.LabelControl8.Text = "Qty"
+        '
+        'txtUnitPrice
+        '
+        Me.txtUnitPrice.EnterMoveNextControl = True
+        Me.txtUnitPrice.Location = New System.Drawing.Point(517, 93)
+        Me.txtUnitPrice.Name = "txtUnitPrice"
+        Me.txtUnitPrice.Size = New System.Drawing.Size(72, 20)
+        Me.txtUnitPrice.TabIndex = 8
+        '
+        'LabelControl7
+        '
+        Me.LabelControl7.Location = New System.Drawing.Point(530, 78)
+        Me.LabelControl7.Name = "LabelControl7"
+        Me.LabelControl7.Size = New System.Drawing.Size(45, 13)
+        Me.LabelControl7.TabIndex = 9
+        Me.LabelControl7.Text = "Unit Price"
+        '
+        'cboItem
+        '
+        Me.cboItem.EnterMoveNextControl = True
+        Me.cboItem.Location = New System.Drawing.Point(211, 93)
+        Me.cboItem.Name = "cboItem"
+        Me.cboItem.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cboItem.Properties.NullText = ""
+        Me.cboItem.Properties.PopupFormMinSize = New System.Drawing.Size(300, 500)
+        Me.cboItem.Size = New System.Drawing.Size(300, 20)
+        Me.cboItem.TabIndex = 7
+        '
+        'LabelControl6
+        '
+        Me.LabelControl6.Location = New System.Drawing.Point(183, 96)
+        Me.LabelControl6.Name = "LabelControl6"
+        Me.LabelControl6.Size = New System.Drawing.Size(22, 13)
+        Me.LabelControl6.TabIndex = 6
+        Me.LabelControl6.Text = "Item"
+        '
+        'cboCategory
+        '
+        Me.cboCategory.Location = New System.Drawing.Point(64, 93)
+        Me.cboCategory.Name = "cboCategory"
+        Me.cboCategory.Properties.AutoHeight = False
+        Me.cboCategory.Properties.BestFitMode = DevExpress.XtraEditors.Controls.BestFitMode.BestFitResizePopup
+        Me.cboCategory.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cboCategory.Properties.DropDownRows = 20
+        Me.cboCategory.Properties.ImmediatePopup = True
+        Me.cboCategory.Properties.NullText = ""
+        Me.cboCategory.Properties.PopupFormMinSize = New System.Drawing.Size(300, 500)
+        Me.cboCategory.Size = New System.Drawing.Size(113, 20)
+        Me.cboCategory.TabIndex = 5
+        '
+        'LabelControl5
+        '
+        Me.LabelControl5.Location = New System.Drawing.Point(12, 96)
+        Me.LabelControl5.Name = "LabelControl5"
+        Me.LabelControl5.Size = New System.Drawing.Size(45, 13)
+        Me.LabelControl5.TabIndex = 4
+        Me.LabelControl5.Text = "Category"
+        '
+        'btnAddToList
+        '
+        Me.btnAddToList.Image = CType(resources.GetObject("btnAddToList.Image"), System.Drawing.Image)
+        Me.btnAddToList.Location = New System.Drawing.Point(884, 91)
+        Me.btnAddToList.Name = "btnAddToList"
+        Me.btnAddToList.Size = New System.Drawing.Size(85, 23)
+        Me.btnAddToList.TabIndex = 13
+        Me.btnAddToList.Text = "Add to List"
+        '
+        'GroupControl2
+        '
+        Me.GroupControl2.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GroupControl2.Controls.Add(Me.btnGotoBarcode)
+        Me.GroupControl2.Controls.Add(Me.txtBarcode)
+        Me.GroupControl2.Location = New System.Drawing.Point(826, 201)
+        Me.GroupControl2.Name = "GroupControl2"
+        Me.GroupControl2.Size = New System.Drawing.Size(160, 57)
+        Me.GroupControl2.TabIndex = 20
+        Me.GroupControl2.Text = "Barcode"
+        '
+        'btnGotoBarcode
+        '
+        Me.btnGotoBarcode.Image = CType(resources.GetObject("btnGotoBarcode.Image"), System.Drawing.Image)
+        Me.btnGotoBarcode.ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleCenter
+        Me.btnGotoBarcode.Location = New System.Drawing.Point(5, 27)
+        Me.btnGotoBarcode.Name = "btnGotoBarcode"
+        Me.btnGotoBarcode.Size = New System.Drawing.Size(35, 23)
+        Me.btnGotoBarcode.TabIndex = 20
+        '
+        'txtBarcode
+        '
+        Me.txtBarcode.Location = New System.Drawing.Point(46, 28)
+        Me.txtBarcode.Name = "txtBarcode"
+        Me.txtBarcode.Size = New System.Drawing.Size(108, 20)
+        Me.txtBarcode.TabIndex = 0
+        '
+        'GroupControl3
+        '
+        Me.GroupControl3.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GroupControl3.Controls.Add(Me.btnGoToSerialNo)
+        Me.GroupControl3.Controls.Add(Me.txtSerialNo)
+        Me.GroupControl3.Location = New System.Drawing.Point(826, 264)
+        Me.GroupControl3.Name = "GroupControl3"
+        Me.GroupControl3.Size = New System.Drawing.Size(160, 57)
+        Me.GroupControl3.TabIndex = 21
+        Me.GroupControl3.Text = "Serial No"
+        '
+        'btnGoToSerialNo
+        '
+        Me.btnGoToSerialNo.Image = CType(resources.GetObject("btnGoToSerialNo.Image"), System.Drawing.Image)
+        Me.btnGoToSerialNo.ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleCenter
+        Me.btnGoToSerialNo.Location = New System.Drawing.Point(5, 27)
+        Me.btnGoToSerialNo.Name = "btnGoToSerialNo"
+        Me.btnGoToSerialNo.Size = New System.Drawing.Size(35, 23)
+        Me.btnGoToSerialNo.TabIndex = 21
+        '
+        'txtSerialNo
+        '
+        Me.txtSerialNo.Location = New System.Drawing.Point(46, 28)
+        Me.txtSerialNo.Name = "txtSerialNo"
+        Me.txtSerialNo.Size = New System.Drawing.Size(108, 20)
+        Me.txtSerialNo.TabIndex = 0
+        '
+        'LabelControl12
+        '
+        Me.LabelControl12.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.LabelControl12.Location = New System.Drawing.Point(168, 325)
+        Me.LabelControl12.Name = "LabelControl12"
+        Me.LabelControl12.Size = New System.Drawing.Size(36, 13)
+        Me.LabelControl12.TabIndex = 22
+        Me.LabelControl12.Text = "Deposit"
+        '
+        'txtDeposit
+        '
+        Me.txtDeposit.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.txtDeposit.EditValue = "0"
+        Me.txtDeposit.Location = New System.Drawing.Point(210, 322)
+        Me.txtDeposit.Name = "txtDeposit"
+        Me.txtDeposit.Size = New System.Drawing.Size(73, 20)
+        Me.txtDeposit.TabIndex = 23
+        '
+        'cboCourierCompany
+        '
+        Me.cboCourierCompany.EditValue = ""
+        Me.cboCourierCompany.EnterMoveNextControl = True
+        Me.cboCourierCompany.Location = New System.Drawing.Point(578, 29)
+        Me.cboCourierCompany.Name = "cboCourierCompany"
+        Me.cboCourierCompany.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cboCourierCompany.Properties.Items.AddRange(New Object() {"Fedex", "UPS", "DHL", "TNT", "GDex", "Kangaroo", "Pos Laju", "Skynet", "NationWide Express", "DPEX"})
+        Me.cboCourierCompany.Size = New System.Drawing.Size(125, 20)
+        Me.cboCourierCompany.TabIndex = 49
+        '
+        'LabelControl25
+        '
+        Me.LabelControl25.Location = New System.Drawing.Point(489, 33)
+        Me.LabelControl25.Name = "LabelControl25"
+        Me.LabelControl25.Size = New System.Drawing.Size(83, 13)
+        Me.LabelControl25.TabIndex = 48
+        Me.LabelControl25.Text = "Courier Company"
+        '
+        'txtCourierNo
+        '
+        Me.txtCourierNo.EnterMoveNextControl = True
+        Me.txtCourierNo.Location = New System.Drawing.Point(783, 29)
+        Me.txtCourierNo.Name = "txtCourierNo"
+        Me.txtCourierNo.Size = New System.Drawing.Size(106, 20)
+        Me.txtCourierNo.TabIndex = 45
+        '
+        'LabelControl23
+        '
+        Me.LabelControl23.Location = New System.Drawing.Point(726, 33)
+        Me.LabelControl23.Name = "LabelControl23"
+        Me.LabelControl23.Size = New System.Drawing.Size(51, 13)
+        Me.LabelControl23.TabIndex = 44
+        Me.LabelControl23.Text = "Courier No"
+        '
+        'chkOfficeUse
+        '
+        Me.chkOfficeUse.EditValue = 0
+        Me.chkOfficeUse.Location = New System.Drawing.Point(239, 30)
+        Me.chkOfficeUse.Name = "chkOfficeUse"
+        Me.chkOfficeUse.Properties.Caption = "Office Use"
+        Me.chkOfficeUse.Properties.ValueChecked = 1
+        Me.chkOfficeUse.Properties.ValueUnchecked = 0
+        Me.chkOfficeUse.Size = New System.Drawing.Size(75, 19)
+        Me.chkOfficeUse.TabIndex = 42
+        '
+        'txtOrderNo
+        '
+        Me.txtOrderNo.EnterMoveNextControl = True
+        Me.txtOrderNo.Location = New System.Drawing.Point(370, 29)
+        Me.txtOrderNo.Name = "txtOrderNo"
+        Me.txtOrderNo.Size = New System.Drawing.Size(89, 20)
+        Me.txtOrderNo.TabIndex = 43
+        '
+        'lblOrderNo
+        '
+        Me.lblOrderNo.Location = New System.Drawing.Point(320, 33)
+        Me.lblOrderNo.Name = "lblOrderNo"
+        Me.lblOrderNo.Size = New System.Drawing.Size(44, 13)
+        Me.lblOrderNo.TabIndex = 42
+        Me.lblOrderNo.Text = "Order No"
+        '
+        'chkUseCredit
+        '
+        Me.chkUseCredit.EditValue = 0
+        Me.chkUseCredit.Location = New System.Drawing.Point(8, 30)
+        Me.chkUseCredit.Name = "chkUseCredit"
+        Me.chkUseCredit.Properties.Caption = "Use Credit"
+        Me.chkUseCredit.Properties.ValueChecked = 1
+        Me.chkUseCredit.Properties.ValueUnchecked = 0
+        Me.chkUseCredit.Size = New System.Drawing.Size(75, 19)
+        Me.chkUseCredit.TabIndex = 39
+        '
+        'lblCredit
+        '
+        Me.lblCredit.Location = New System.Drawing.Point(185, 33)
+        Me.lblCredit.Name = "lblCredit"
+        Me.lblCredit.Size = New System.Drawing.Size(39, 13)
+        Me.lblCredit.TabIndex = 38
+        Me.lblCredit.Text = "lblCredit"
+        '
+        'LabelControl21
+        '
+        Me.LabelControl21.Location = New System.Drawing.Point(97, 33)
+        Me.LabelControl21.Name = "LabelControl21"
+        Me.LabelControl21.Size = New System.Drawing.Size(82, 13)
+        Me.LabelControl21.TabIndex = 37
+        Me.LabelControl21.Text = "Available Credit :"
+        '
+        'LabelControl18
+        '
+        Me.LabelControl18.Location = New System.Drawing.Point(401, 14)
+        Me.LabelControl18.Name = "LabelControl18"
+        Me.LabelControl18.Size = New System.Drawing.Size(23, 13)
+        Me.LabelControl18.TabIndex = 29
+        Me.LabelControl18.Text = "Bank"
+        '
+        'txtReceivedAmount
+        '
+        Me.txtReceivedAmount.EditValue = "0"
+        Me.txtReceivedAmount.Location = New System.Drawing.Point(714, 10)
+        Me.txtReceivedAmount.Name = "txtReceivedAmount"
+        Me.txtReceivedAmount.Properties.Mask.EditMask = "n"
+        Me.txtReceivedAmount.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
+        Me.txtReceivedAmount.Size = New System.Drawing.Size(71, 20)
+        Me.txtReceivedAmount.TabIndex = 28
+        '
+        'LabelControl17
+        '
+        Me.LabelControl17.Location = New System.Drawing.Point(671, 14)
+        Me.LabelControl17.Name = "LabelControl17"
+        Me.LabelControl17.Size = New System.Drawing.Size(37, 13)
+        Me.LabelControl17.TabIndex = 27
+        Me.LabelControl17.Text = "Amount"
+        '
+        'txtChequeNo
+        '
+        Me.txtChequeNo.Location = New System.Drawing.Point(287, 10)
+        Me.txtChequeNo.Name = "txtChequeNo"
+        Me.txtChequeNo.Size = New System.Drawing.Size(108, 20)
+        Me.txtChequeNo.TabIndex = 26
+        '
+        'LabelControl16
+        '
+        Me.LabelControl16.Location = New System.Drawing.Point(228, 14)
+        Me.LabelControl16.Name = "LabelControl16"
+        Me.LabelControl16.Size = New System.Drawing.Size(53, 13)
+        Me.LabelControl16.TabIndex = 25
+        Me.LabelControl16.Text = "Cheque No"
+        '
+        'cboPaymentMethod
+        '
+        Me.cboPaymentMethod.EditValue = "CASH"
+        Me.cboPaymentMethod.Location = New System.Drawing.Point(102, 10)
+        Me.cboPaymentMethod.Name = "cboPaymentMethod"
+        Me.cboPaymentMethod.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cboPaymentMethod.Properties.Items.AddRange(New Object() {"CASH", "CHEQUE", "CREDIT CARD", "ONLINE BANKING", "CREDIT", "BANK TRANSFER", "TT", "ALIPAY", "PAYPAL"})
+        Me.cboPaymentMethod.Size = New System.Drawing.Size(111, 20)
+        Me.cboPaymentMethod.TabIndex = 24
+        '
+        'LabelControl13
+        '
+        Me.LabelControl13.Location = New System.Drawing.Point(15, 14)
+        Me.LabelControl13.Name = "LabelControl13"
+        Me.LabelControl13.Size = New System.Drawing.Size(81, 13)
+        Me.LabelControl13.TabIndex = 23
+        Me.LabelControl13.Text = "Payment Method"
+        '
+        'btnPrint
+        '
+        Me.btnPrint.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnPrint.Appearance.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnPrint.Appearance.Options.UseFont = True
+        Me.btnPrint.Enabled = False
+        Me.btnPrint.Image = CType(resources.GetObject("btnPrint.Image"), System.Drawing.Image)
+        Me.btnPrint.Location = New System.Drawing.Point(1207, 507)
+        Me.btnPrint.Name = "btnPrint"
+        Me.btnPrint.Size = New System.Drawing.Size(75, 36)
+        Me.btnPrint.TabIndex = 36
+        Me.btnPrint.Text = "Print"
+        '
+        'LabelControl14
+        '
+        Me.LabelControl14.Location = New System.Drawing.Point(193, 8)
+        Me.LabelControl14.Name = "LabelControl14"
+        Me.LabelControl14.Size = New System.Drawing.Size(54, 13)
+        Me.LabelControl14.TabIndex = 25
+        Me.LabelControl14.Text = "NET TOTAL"
+        '
+        'btnDelete
+        '
+        Me.btnDelete.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.btnDelete.Image = CType(resources.GetObject("btnDelete.Image"), System.Drawing.Image)
+        Me.btnDelete.ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleCenter
+        Me.btnDelete.Location = New System.Drawing.Point(4, 321)
+        Me.btnDelete.Name = "btnDelete"
+        Me.btnDelete.Size = New System.Drawing.Size(35, 23)
+        Me.btnDelete.TabIndex = 27
+        '
+        'LabelControl19
+        '
+        Me.LabelControl19.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.LabelControl19.Location = New System.Drawing.Point(1106, 39)
+        Me.LabelControl19.Name = "LabelControl19"
+        Me.LabelControl19.Size = New System.Drawing.Size(61, 13)
+        Me.LabelControl19.TabIndex = 28
+        Me.LabelControl19.Text = "Sales Person"
+        '
+        'cboSalesPerson
+        '
+        Me.cboSalesPerson.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.cboSalesPerson.Location = New System.Drawing.Point(1173, 36)
+        Me.cboSalesPerson.Name = "cboSalesPerson"
+        Me.cboSalesPerson.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cboSalesPerson.Properties.NullText = ""
+        Me.cboSalesPerson.Size = New System.Drawing.Size(108, 20)
+        Me.cboSalesPerson.TabIndex = 29
+        ConditionValidationRule3.ConditionOperator = DevExpress.XtraEditors.DXErrorProvider.ConditionOperator.IsNotBlank
+        ConditionValidationRule3.ErrorText = "This value is not valid"
+        Me.DxValidationProvider1.SetValidationRule(Me.cboSalesPerson, ConditionValidationRule3)
+        '
+        'txtQty
+        '
+        Me.txtQty.EditValue = "1"
+        Me.txtQty.EnterMoveNextControl = True
+        Me.txtQty.Location = New System.Drawing.Point(595, 93)
+        Me.txtQty.Name = "txtQty"
+        Me.txtQty.Properties.Appearance.Options.UseTextOptions = True
+        Me.txtQty.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
+        Me.txtQty.Size = New System.Drawing.Size(51, 20)
+        Me.txtQty.TabIndex = 9
+        '
+        'lblCategory
+        '
+        Me.lblCategory.Appearance.Font = New System.Drawing.Font("Tahoma", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblCategory.Appearance.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.lblCategory.Location = New System.Drawing.Point(12, 10)
+        Me.lblCategory.Name = "lblCategory"
+        Me.lblCategory.Size = New System.Drawing.Size(86, 23)
+        Me.lblCategory.TabIndex = 31
+        Me.lblCategory.Text = "INVOICE"
+        '
+        'btnUp
+        '
+        Me.btnUp.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.btnUp.Image = CType(resources.GetObject("btnUp.Image"), System.Drawing.Image)
+        Me.btnUp.ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleCenter
+        Me.btnUp.Location = New System.Drawing.Point(45, 321)
+        Me.btnUp.Name = "btnUp"
+        Me.btnUp.Size = New System.Drawing.Size(35, 23)
+        Me.btnUp.TabIndex = 32
+        '
+        'btnDown
+        '
+        Me.btnDown.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.btnDown.Image = CType(resources.GetObject("btnDown.Image"), System.Drawing.Image)
+        Me.btnDown.ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleCenter
+        Me.btnDown.Location = New System.Drawing.Point(86, 321)
+        Me.btnDown.Name = "btnDown"
+        Me.btnDown.Size = New System.Drawing.Size(35, 23)
+        Me.btnDown.TabIndex = 33
+        '
+        'btnNewItem
+        '
+        Me.btnNewItem.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.btnNewItem.Image = CType(resources.GetObject("btnNewItem.Image"), System.Drawing.Image)
+        Me.btnNewItem.ImageLocation = DevExpress.XtraEditors.ImageLocation.MiddleCenter
+        Me.btnNewItem.Location = New System.Drawing.Point(127, 321)
+        Me.btnNewItem.Name = "btnNewItem"
+        Me.btnNewItem.Size = New System.Drawing.Size(35, 23)
+        Me.btnNewItem.TabIndex = 34
+        Me.btnNewItem.Visible = False
+        '
+        'btnSave
+        '
+        Me.btnSave.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnSave.Appearance.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnSave.Appearance.Options.UseFont = True
+        Me.btnSave.Image = CType(resources.GetObject("btnSave.Image"), System.Drawing.Image)
+        Me.btnSave.Location = New System.Drawing.Point(1121, 507)
+        Me.btnSave.Name = "btnSave"
+        Me.btnSave.Size = New System.Drawing.Size(80, 36)
+        Me.btnSave.TabIndex = 35
+        Me.btnSave.Text = "Save"
+        '
+        'LabelControl20
+        '
+        Me.LabelControl20.Location = New System.Drawing.Point(12, 44)
+        Me.LabelControl20.Name = "LabelControl20"
+        Me.LabelControl20.Size = New System.Drawing.Size(25, 13)
+        Me.LabelControl20.TabIndex = 37
+        Me.LabelControl20.Text = "Code"
+        '
+        'txtMasterCode
+        '
+        Me.txtMasterCode.EnterMoveNextControl = True
+        Me.txtMasterCode.Location = New System.Drawing.Point(64, 41)
+        Me.txtMasterCode.Name = "txtMasterCode"
+        Me.txtMasterCode.Properties.ReadOnly = True
+        Me.txtMasterCode.Size = New System.Drawing.Size(113, 20)
+        Me.txtMasterCode.TabIndex = 38
+        '
+        'btnSwapMember
+        '
+        Me.btnSwapMember.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.btnSwapMember.Location = New System.Drawing.Point(11, 515)
+        Me.btnSwapMember.Name = "btnSwapMember"
+        Me.btnSwapMember.Size = New System.Drawing.Size(75, 23)
+        Me.btnSwapMember.TabIndex = 39
+        Me.btnSwapMember.Text = "Card"
+        '
+        'LabelControl22
+        '
+        Me.LabelControl22.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.LabelControl22.Location = New System.Drawing.Point(289, 325)
+        Me.LabelControl22.Name = "LabelControl22"
+        Me.LabelControl22.Size = New System.Drawing.Size(70, 13)
+        Me.LabelControl22.TabIndex = 40
+        Me.LabelControl22.Text = "Member Credit"
+        '
+        'txtMemberUseCredit
+        '
+        Me.txtMemberUseCredit.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.txtMemberUseCredit.EditValue = "0"
+        Me.txtMemberUseCredit.Location = New System.Drawing.Point(365, 321)
+        Me.txtMemberUseCredit.Name = "txtMemberUseCredit"
+        Me.txtMemberUseCredit.Properties.ReadOnly = True
+        Me.txtMemberUseCredit.Size = New System.Drawing.Size(73, 20)
+        Me.txtMemberUseCredit.TabIndex = 41
+        '
+        'lblNetTotal2
+        '
+        Me.lblNetTotal2.Location = New System.Drawing.Point(253, 4)
+        Me.lblNetTotal2.Name = "lblNetTotal2"
+        Me.lblNetTotal2.Properties.ReadOnly = True
+        Me.lblNetTotal2.Size = New System.Drawing.Size(74, 20)
+        Me.lblNetTotal2.TabIndex = 43
+        '
+        'ContextMenu1
+        '
+        Me.ContextMenu1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuSaveLayout, Me.mnuLoadDefault})
+        '
+        'mnuSaveLayout
+        '
+        Me.mnuSaveLayout.Index = 0
+        Me.mnuSaveLayout.Text = "Save Layout"
+        '
+        'mnuLoadDefault
+        '
+        Me.mnuLoadDefault.Index = 1
+        Me.mnuLoadDefault.Text = "Load Default Layout"
+        '
+        'LabelControl24
+        '
+        Me.LabelControl24.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.LabelControl24.Location = New System.Drawing.Point(1140, 65)
+        Me.LabelControl24.Name = "LabelControl24"
+        Me.LabelControl24.Size = New System.Drawing.Size(27, 13)
+        Me.LabelControl24.TabIndex = 44
+        Me.LabelControl24.Text = " Term"
+        '
+        'cboTerm
+        '
+        Me.cboTerm.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.cboTerm.EditValue = "C.O.D"
+        Me.cboTerm.Location = New System.Drawing.Point(1173, 62)
+        Me.cboTerm.Name = "cboTerm"
+        Me.cboTerm.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cboTerm.Properties.Items.AddRange(New Object() {"C.O.D", "7 Days", "14 Days", "30 Days", "45 Days", "60 Days", "90 Days"})
+        Me.cboTerm.Size = New System.Drawing.Size(109, 20)
+        Me.cboTerm.TabIndex = 45
+        '
+        'btnF4
+        '
+        Me.btnF4.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.btnF4.Location = New System.Drawing.Point(173, 515)
+        Me.btnF4.Name = "btnF4"
+        Me.btnF4.Size = New System.Drawing.Size(75, 23)
+        Me.btnF4.TabIndex = 47
+        Me.btnF4.Text = "F4 Serial No"
+        '
+        'btnF3
+        '
+        Me.btnF3.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.btnF3.Location = New System.Drawing.Point(92, 515)
+        Me.btnF3.Name = "btnF3"
+        Me.btnF3.Size = New System.Drawing.Size(75, 23)
+        Me.btnF3.TabIndex = 46
+        Me.btnF3.Text = "F3 Barcode"
+        '
+        'btnSearchItem
+        '
+        Me.btnSearchItem.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.btnSearchItem.Location = New System.Drawing.Point(254, 515)
+        Me.btnSearchItem.Name = "btnSearchItem"
+        Me.btnSearchItem.Size = New System.Drawing.Size(83, 23)
+        Me.btnSearchItem.TabIndex = 48
+        Me.btnSearchItem.Text = "F5 Search Item"
+        '
+        'btnBarcodeWithSerialNo
+        '
+        Me.btnBarcodeWithSerialNo.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.btnBarcodeWithSerialNo.Location = New System.Drawing.Point(343, 515)
+        Me.btnBarcodeWithSerialNo.Name = "btnBarcodeWithSerialNo"
+        Me.btnBarcodeWithSerialNo.Size = New System.Drawing.Size(149, 23)
+        Me.btnBarcodeWithSerialNo.TabIndex = 49
+        Me.btnBarcodeWithSerialNo.Text = "F6 Barcode With Serial No"
+        '
+        'lblItemBrand
+        '
+        Me.lblItemBrand.AutoSize = True
+        Me.lblItemBrand.Location = New System.Drawing.Point(620, 258)
+        Me.lblItemBrand.Name = "lblItemBrand"
+        Me.lblItemBrand.Size = New System.Drawing.Size(0, 13)
+        Me.lblItemBrand.TabIndex = 50
+        '
+        'btnRefreshCustomerAndItems
+        '
+        Me.btnRefreshCustomerAndItems.Image = CType(resources.GetObject("btnRefreshCustomerAndItems.Image"), System.Drawing.Image)
+        Me.btnRefreshCustomerAndItems.Location = New System.Drawing.Point(338, 65)
+        Me.btnRefreshCustomerAndItems.Name = "btnRefreshCustomerAndItems"
+        Me.btnRefreshCustomerAndItems.Size = New System.Drawing.Size(173, 23)
+        Me.btnRefreshCustomerAndItems.TabIndex = 51
+        Me.btnRefreshCustomerAndItems.Text = "Refresh Customer && Items"
+        '
+        'btnPrintDeliverAddress
+        '
+        Me.btnPrintDeliverAddress.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.btnPrintDeliverAddress.Enabled = False
+        Me.btnPrintDeliverAddress.Image = CType(resources.GetObject("btnPrintDeliverAddress.Image"), System.Drawing.Image)
+        Me.btnPrintDeliverAddress.Location = New System.Drawing.Point(498, 515)
+        Me.btnPrintDeliverAddress.Name = "btnPrintDeliverAddress"
+        Me.btnPrintDeliverAddress.Size = New System.Drawing.Size(75, 23)
+        Me.btnPrintDeliverAddress.TabIndex = 52
+        Me.btnPrintDeliverAddress.Text = "Address"
+        '
+        'txtRemarks
+        '
+        Me.txtRemarks.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtRemarks.Location = New System.Drawing.Point(1150, 298)
+        Me.txtRemarks.Name = "txtRemarks"
+        Me.txtRemarks.Size = New System.Drawing.Size(100, 96)
+        Me.txtRemarks.TabIndex = 54
+        '
+        'txtDiscountRate
+        '
+        Me.txtDiscountRate.EditValue = "0"
+        Me.txtDiscountRate.EnterMoveNextControl = True
+        Me.txtDiscountRate.Location = New System.Drawing.Point(584, 265)
+        Me.txtDiscountRate.Name = "txtDiscountRate"
+        Me.txtDiscountRate.Size = New System.Drawing.Size(72, 20)
+        Me.txtDiscountRate.TabIndex = 55
+        '
+        'txtRemark2
+        '
+        Me.txtRemark2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtRemark2.Location = New System.Drawing.Point(61, 86)
+        Me.txtRemark2.Name = "txtRemark2"
+        Me.txtRemark2.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.txtRemark2.Properties.PopupFormSize = New System.Drawing.Size(400, 400)
+        Me.txtRemark2.Size = New System.Drawing.Size(826, 20)
+        Me.txtRemark2.TabIndex = 63
+        '
+        'LabelControl28
+        '
+        Me.LabelControl28.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.LabelControl28.Location = New System.Drawing.Point(10, 89)
+        Me.LabelControl28.Name = "LabelControl28"
+        Me.LabelControl28.Size = New System.Drawing.Size(45, 13)
+        Me.LabelControl28.TabIndex = 62
+        Me.LabelControl28.Text = "Remark 2"
+        '
+        'txtRemark1
+        '
+        Me.txtRemark1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtRemark1.Location = New System.Drawing.Point(61, 60)
+        Me.txtRemark1.Name = "txtRemark1"
+        Me.txtRemark1.Size = New System.Drawing.Size(826, 20)
+        Me.txtRemark1.TabIndex = 61
+        '
+        'LabelControl29
+        '
+        Me.LabelControl29.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.LabelControl29.Location = New System.Drawing.Point(10, 63)
+        Me.LabelControl29.Name = "LabelControl29"
+        Me.LabelControl29.Size = New System.Drawing.Size(45, 13)
+        Me.LabelControl29.TabIndex = 60
+        Me.LabelControl29.Text = "Remark 1"
+        '
+        'ContextMenu2
+        '
+        Me.ContextMenu2.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.lnkTransferFromQuotation, Me.lnkTransferFromSalesOrder})
+        '
+        'lnkTransferFromQuotation
+        '
+        Me.lnkTransferFromQuotation.Index = 0
+        Me.lnkTransferFromQuotation.Text = "Transfer From Quotation"
+        '
+        'lnkTransferFromSalesOrder
+        '
+        Me.lnkTransferFromSalesOrder.Index = 1
+        Me.lnkTransferFromSalesOrder.Text = "Transafer From Sales Order"
+        '
+        'XtraTabControl2
+        '
+        Me.XtraTabControl2.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.XtraTabControl2.Location = New System.Drawing.Point(10, 133)
+        Me.XtraTabControl2.Name = "XtraTabControl2"
+        Me.XtraTabControl2.SelectedTabPage = Me.XtraTabPage3
+        Me.XtraTabControl2.Size = New System.Drawing.Size(1105, 373)
+        Me.XtraTabControl2.TabIndex = 57
+        Me.XtraTabControl2.TabPages.AddRange(New DevExpress.XtraTab.XtraTabPage() {Me.XtraTabPage3, Me.XtraTabPage4})
+        '
+        'XtraTabPage3
+        '
+        Me.XtraTabPage3.Controls.Add(Me.Panel1)
+        Me.XtraTabPage3.Controls.Add(Me.GridControl1)
+        Me.XtraTabPage3.Controls.Add(Me.btnDelete)
+        Me.XtraTabPage3.Controls.Add(Me.btnUp)
+        Me.XtraTabPage3.Controls.Add(Me.btnDown)
+        Me.XtraTabPage3.Controls.Add(Me.btnNewItem)
+        Me.XtraTabPage3.Controls.Add(Me.LabelControl12)
+        Me.XtraTabPage3.Controls.Add(Me.txtMemberUseCredit)
+        Me.XtraTabPage3.Controls.Add(Me.LabelControl22)
+        Me.XtraTabPage3.Controls.Add(Me.txtDeposit)
+        Me.XtraTabPage3.Name = "XtraTabPage3"
+        Me.XtraTabPage3.Size = New System.Drawing.Size(1099, 347)
+        Me.XtraTabPage3.Text = "Invoice Items"
+        '
+        'Panel1
+        '
+        Me.Panel1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Panel1.Controls.Add(Me.txtRoundingAdj)
+        Me.Panel1.Controls.Add(Me.lblNetTotal2)
+        Me.Panel1.Controls.Add(Me.LabelControl14)
+        Me.Panel1.Controls.Add(Me.LabelControl32)
+        Me.Panel1.Location = New System.Drawing.Point(762, 317)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(334, 30)
+        Me.Panel1.TabIndex = 42
+        '
+        'txtRoundingAdj
+        '
+        Me.txtRoundingAdj.Location = New System.Drawing.Point(95, 4)
+        Me.txtRoundingAdj.Name = "txtRoundingAdj"
+        Me.txtRoundingAdj.Properties.ReadOnly = True
+        Me.txtRoundingAdj.Size = New System.Drawing.Size(74, 20)
+        Me.txtRoundingAdj.TabIndex = 60
+        '
+        'LabelControl32
+        '
+        Me.LabelControl32.Location = New System.Drawing.Point(13, 8)
+        Me.LabelControl32.Name = "LabelControl32"
+        Me.LabelControl32.Size = New System.Drawing.Size(76, 13)
+        Me.LabelControl32.TabIndex = 44
+        Me.LabelControl32.Text = "ROUNDING ADJ"
+        '
+        'XtraTabPage4
+        '
+        Me.XtraTabPage4.Controls.Add(Me.lnkFullAmount)
+        Me.XtraTabPage4.Controls.Add(Me.cboPaymentReceivedDate)
+        Me.XtraTabPage4.Controls.Add(Me.LabelControl27)
+        Me.XtraTabPage4.Controls.Add(Me.txtPaymentInfo)
+        Me.XtraTabPage4.Controls.Add(Me.btnDeletePayment)
+        Me.XtraTabPage4.Controls.Add(Me.GridControl2)
+        Me.XtraTabPage4.Controls.Add(Me.btnAddToListPayment)
+        Me.XtraTabPage4.Controls.Add(Me.GroupControl5)
+        Me.XtraTabPage4.Controls.Add(Me.LabelControl18)
+        Me.XtraTabPage4.Controls.Add(Me.txtReceivedAmount)
+        Me.XtraTabPage4.Controls.Add(Me.LabelControl17)
+        Me.XtraTabPage4.Controls.Add(Me.txtChequeNo)
+        Me.XtraTabPage4.Controls.Add(Me.LabelControl16)
+        Me.XtraTabPage4.Controls.Add(Me.LabelControl13)
+        Me.XtraTabPage4.Controls.Add(Me.cboPaymentMethod)
+        Me.XtraTabPage4.Name = "XtraTabPage4"
+        Me.XtraTabPage4.Size = New System.Drawing.Size(1099, 347)
+        Me.XtraTabPage4.Text = "Payment && Other"
+        '
+        'lnkFullAmount
+        '
+        Me.lnkFullAmount.EditValue = "Full Amount"
+        Me.lnkFullAmount.Location = New System.Drawing.Point(791, 11)
+        Me.lnkFullAmount.Name = "lnkFullAmount"
+        Me.lnkFullAmount.Properties.Appearance.BackColor = System.Drawing.Color.Transparent
+        Me.lnkFullAmount.Properties.Appearance.Options.UseBackColor = True
+        Me.lnkFullAmount.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
+        Me.lnkFullAmount.Size = New System.Drawing.Size(73, 18)
+        Me.lnkFullAmount.TabIndex = 69
+        '
+        'cboPaymentReceivedDate
+        '
+        Me.cboPaymentReceivedDate.EditValue = Nothing
+        Me.cboPaymentReceivedDate.Location = New System.Drawing.Point(580, 11)
+        Me.cboPaymentReceivedDate.Name = "cboPaymentReceivedDate"
+        Me.cboPaymentReceivedDate.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.cboPaymentReceivedDate.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton})
+        Me.cboPaymentReceivedDate.Size = New System.Drawing.Size(85, 20)
+        Me.cboPaymentReceivedDate.TabIndex = 68
+        '
+        'LabelControl27
+        '
+        Me.LabelControl27.Location = New System.Drawing.Point(551, 14)
+        Me.LabelControl27.Name = "LabelControl27"
+        Me.LabelControl27.Size = New System.Drawing.Size(23, 13)
+        Me.LabelControl27.TabIndex = 67
+        Me.LabelControl27.Text = "Date"
+        '
+        'txtPaymentInfo
+        '
+        Me.txtPaymentInfo.Location = New System.Drawing.Point(430, 10)
+        Me.txtPaymentInfo.Name = "txtPaymentInfo"
+        Me.txtPaymentInfo.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.txtPaymentInfo.Properties.Items.AddRange(New Object() {"Al-Rajhi Islamic Bank", "Affin Bank", "Affin Islamic", "Alliance Bank", "AmBank", "Bank Islam", "Bank Rakyat", "Bank Simpanan Nasional", "Bank Muamalat", "CIMB Bank", "Citibank", "EON Bank", "Hong Leong Bank", "Maybank", "Public Bank", "RHB Bank", "Standard Chartered Bank", "United Overseas Bank", "OCBC Bank", "Kuwait Finance House"})
+        Me.txtPaymentInfo.Size = New System.Drawing.Size(115, 20)
+        Me.txtPaymentInfo.TabIndex = 66
+        '
+        'btnDeletePayment
+        '
+        Me.btnDeletePayment.Image = CType(resources.GetObject("btnDeletePayment.Image"), System.Drawing.Image)
+        Me.btnDeletePayment.Location = New System.Drawing.Point(927, 38)
+        Me.btnDeletePayment.Name = "btnDeletePayment"
+        Me.btnDeletePayment.Size = New System.Drawing.Size(85, 23)
+        Me.btnDeletePayment.TabIndex = 65
+        Me.btnDeletePayment.Text = "Delete"
+        '
+        'GridControl2
+        '
+        Me.GridControl2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.GridControl2.Location = New System.Drawing.Point(15, 38)
+        Me.GridControl2.MainView = Me.GridView2
+        Me.GridControl2.Name = "GridControl2"
+        Me.GridControl2.Size = New System.Drawing.Size(906, 155)
+        Me.GridControl2.TabIndex = 32
+        Me.GridControl2.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView2})
+        '
+        'GridView2
+        '
+        Me.GridView2.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GridColumn13, Me.GridColumn_TotalReceiveAmount, Me.GridColumn15, Me.GridColumn16, Me.GridColumn17, Me.GridColumn14})
+        Me.GridView2.GridControl = Me.GridControl2
+        Me.GridView2.Name = "GridView2"
+        Me.GridView2.OptionsBehavior.Editable = False
+        Me.GridView2.OptionsView.ShowFooter = True
+        Me.GridView2.OptionsView.ShowGroupPanel = False
+        '
+        'GridColumn13
+        '
+        Me.GridColumn13.Caption = "Payment Method"
+        Me.GridColumn13.FieldName = "PaymentMethod"
+        Me.GridColumn13.Name = "GridColumn13"
+        Me.GridColumn13.Visible = True
+        Me.GridColumn13.VisibleIndex = 0
+        '
+        'GridColumn_TotalReceiveAmount
+        '
+        Me.GridColumn_TotalReceiveAmount.Caption = "Amount"
+        Me.GridColumn_TotalReceiveAmount.FieldName = "Amount"
+        Me.GridColumn_TotalReceiveAmount.Name = "GridColumn_TotalReceiveAmount"
+        Me.GridColumn_TotalReceiveAmount.Summary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridColumnSummaryItem(DevExpress.Data.SummaryItemType.Sum)})
+        Me.GridColumn_TotalReceiveAmount.Visible = True
+        Me.GridColumn_TotalReceiveAmount.VisibleIndex = 1
+        '
+        'GridColumn15
+        '
+        Me.GridColumn15.Caption = "ChequeNo"
+        Me.GridColumn15.FieldName = "ChequeNo"
+        Me.GridColumn15.Name = "GridColumn15"
+        Me.GridColumn15.Visible = True
+        Me.GridColumn15.VisibleIndex = 2
+        '
+        'GridColumn16
+        '
+        Me.GridColumn16.Caption = "BankName"
+        Me.GridColumn16.FieldName = "BankName"
+        Me.GridColumn16.Name = "GridColumn16"
+        Me.GridColumn16.Visible = True
+        Me.GridColumn16.VisibleIndex = 3
+        '
+        'GridColumn17
+        '
+        Me.GridColumn17.Caption = "Date"
+        Me.GridColumn17.DisplayFormat.FormatString = "dd/MM/yyyy"
+        Me.GridColumn17.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Custom
+        Me.GridColumn17.FieldName = "TTDate"
+        Me.GridColumn17.Name = "GridColumn17"
+        Me.GridColumn17.Visible = True
+        Me.GridColumn17.VisibleIndex = 4
+        '
+        'GridColumn14
+        '
+        Me.GridColumn14.Caption = "ID"
+        Me.GridColumn14.FieldName = "ID"
+        Me.GridColumn14.Name = "GridColumn14"
+        '
+        'btnAddToListPayment
+        '
+        Me.btnAddToListPayment.Image = CType(resources.GetObject("btnAddToListPayment.Image"), System.Drawing.Image)
+        Me.btnAddToListPayment.Location = New System.Drawing.Point(927, 6)
+        Me.btnAddToListPayment.Name = "btnAddToListPayment"
+        Me.btnAddToListPayment.Size = New System.Drawing.Size(85, 23)
+        Me.btnAddToListPayment.TabIndex = 31
+        Me.btnAddToListPayment.Text = "Add to List"
+        '
+        'GroupControl5
+        '
+        Me.GroupControl5.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.GroupControl5.Controls.Add(Me.LabelControl30)
+        Me.GroupControl5.Controls.Add(Me.txtRemark3)
+        Me.GroupControl5.Controls.Add(Me.cboCourierCompany)
+        Me.GroupControl5.Controls.Add(Me.LabelControl25)
+        Me.GroupControl5.Controls.Add(Me.LabelControl21)
+        Me.GroupControl5.Controls.Add(Me.txtCourierNo)
+        Me.GroupControl5.Controls.Add(Me.lblCredit)
+        Me.GroupControl5.Controls.Add(Me.LabelControl23)
+        Me.GroupControl5.Controls.Add(Me.chkUseCredit)
+        Me.GroupControl5.Controls.Add(Me.chkOfficeUse)
+        Me.GroupControl5.Controls.Add(Me.lblOrderNo)
+        Me.GroupControl5.Controls.Add(Me.txtRemark2)
+        Me.GroupControl5.Controls.Add(Me.txtOrderNo)
+        Me.GroupControl5.Controls.Add(Me.txtRemark1)
+        Me.GroupControl5.Controls.Add(Me.LabelControl29)
+        Me.GroupControl5.Controls.Add(Me.LabelControl28)
+        Me.GroupControl5.Location = New System.Drawing.Point(15, 202)
+        Me.GroupControl5.Name = "GroupControl5"
+        Me.GroupControl5.Size = New System.Drawing.Size(906, 138)
+        Me.GroupControl5.TabIndex = 64
+        Me.GroupControl5.Text = "Other"
+        '
+        'LabelControl30
+        '
+        Me.LabelControl30.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.LabelControl30.Location = New System.Drawing.Point(10, 114)
+        Me.LabelControl30.Name = "LabelControl30"
+        Me.LabelControl30.Size = New System.Drawing.Size(45, 13)
+        Me.LabelControl30.TabIndex = 65
+        Me.LabelControl30.Text = "Remark 3"
+        '
+        'txtRemark3
+        '
+        Me.txtRemark3.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtRemark3.Location = New System.Drawing.Point(61, 112)
+        Me.txtRemark3.Name = "txtRemark3"
+        Me.txtRemark3.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.txtRemark3.Properties.PopupFormSize = New System.Drawing.Size(400, 400)
+        Me.txtRemark3.Size = New System.Drawing.Size(826, 20)
+        Me.txtRemark3.TabIndex = 64
+        '
+        'lblPaymentStatus
+        '
+        Me.lblPaymentStatus.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lblPaymentStatus.Location = New System.Drawing.Point(1173, 88)
+        Me.lblPaymentStatus.Name = "lblPaymentStatus"
+        Me.lblPaymentStatus.Properties.Appearance.BackColor = System.Drawing.Color.Transparent
+        Me.lblPaymentStatus.Properties.Appearance.Font = New System.Drawing.Font("Tahoma", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblPaymentStatus.Properties.Appearance.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.lblPaymentStatus.Properties.Appearance.Options.UseBackColor = True
+        Me.lblPaymentStatus.Properties.Appearance.Options.UseFont = True
+        Me.lblPaymentStatus.Properties.Appearance.Options.UseForeColor = True
+        Me.lblPaymentStatus.Properties.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
+        Me.lblPaymentStatus.Size = New System.Drawing.Size(109, 27)
+        Me.lblPaymentStatus.TabIndex = 59
+        '
+        'INVOICE
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1293, 551)
+        Me.Controls.Add(Me.lblPaymentStatus)
+        Me.Controls.Add(Me.XtraTabControl2)
+        Me.Controls.Add(Me.btnPrintDeliverAddress)
+        Me.Controls.Add(Me.btnRefreshCustomerAndItems)
+        Me.Controls.Add(Me.lblItemBrand)
+        Me.Controls.Add(Me.btnBarcodeWithSerialNo)
+        Me.Controls.Add(Me.btnSearchItem)
+        Me.Controls.Add(Me.btnF4)
+        Me.Controls.Add(Me.btnF3)
+        Me.Controls.Add(Me.cboTerm)
+        Me.Controls.Add(Me.LabelControl24)
+        Me.Controls.Add(Me.btnSwapMember)
+        Me.Controls.Add(Me.btnPrint)
+        Me.Controls.Add(Me.txtMasterCode)
+        Me.Controls.Add(Me.LabelControl20)
+        Me.Controls.Add(Me.btnSave)
+        Me.Controls.Add(Me.lblCategory)
+        Me.Controls.Add(Me.txtQty)
+        Me.Controls.Add(Me.cboSalesPerson)
+        Me.Controls.Add(Me.LabelControl19)
+        Me.Controls.Add(Me.btnAddToList)
+        Me.Controls.Add(Me.txtSubTotal)
+        Me.Controls.Add(Me.GroupControl1)
+        Me.Controls.Add(Me.LabelControl10)
+        Me.Controls.Add(Me.btnClose)
+        Me.Controls.Add(Me.txtDiscount)
+        Me.Controls.Add(Me.LabelControl9)
+        Me.Controls.Add(Me.cboDate)
+        Me.Controls.Add(Me.LabelControl2)
+        Me.Controls.Add(Me.cboUOM)
+        Me.Controls.Add(Me.cboCustomer)
+        Me.Controls.Add(Me.LabelControl1)
+        Me.Controls.Add(Me.LabelControl8)
+        Me.Controls.Add(Me.cboCategory)
+        Me.Controls.Add(Me.txtUnitPrice)
+        Me.Controls.Add(Me.LabelControl5)
+        Me.Controls.Add(Me.LabelControl7)
+        Me.Controls.Add(Me.LabelControl6)
+        Me.Controls.Add(Me.cboItem)
+        Me.Controls.Add(Me.GroupControl3)
+        Me.Controls.Add(Me.GroupControl2)
+        Me.Controls.Add(Me.txtRemarks)
+        Me.Controls.Add(Me.txtDiscountRate)
+        Me.KeyPreview = True
+        Me.Name = "INVOICE"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "INVOICE"
+        CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemMemoExEdit1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemMemoEdit1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cboCustomer.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cboDate.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cboDate.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GroupControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupControl1.ResumeLayout(False)
+        Me.GroupControl1.PerformLayout()
+        CType(Me.txtGSTType.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtReceiveCost.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkNoNeedStockControl.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureEdit1.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtCode.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtLastSellingPrice.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtBalance.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtUnitCost.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtSubTotal.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDiscount.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cboUOM.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtUnitPrice.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cboItem.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cboCategory.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GroupControl2, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupControl2.ResumeLayout(False)
+        CType(Me.txtBarcode.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GroupControl3, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupControl3.ResumeLayout(False)
+        CType(Me.txtSerialNo.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDeposit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cboCourierCompany.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtCourierNo.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkOfficeUse.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtOrderNo.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkUseCredit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtReceivedAmount.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtChequeNo.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cboPaymentMethod.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cboSalesPerson.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtQty.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DxValidationProvider1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtMasterCode.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtMemberUseCredit.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblNetTotal2.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cboTerm.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtRemarks.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtDiscountRate.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtRemark2.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtRemark1.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.XtraTabControl2, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.XtraTabControl2.ResumeLayout(False)
+        Me.XtraTabPage3.ResumeLayout(False)
+        Me.XtraTabPage3.PerformLayout()
+        Me.Panel1.ResumeLayout(False)
+        Me.Panel1.PerformLayout()
+        CType(Me.txtRoundingAdj.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.XtraTabPage4.ResumeLayout(False)
+        Me.XtraTabPage4.PerformLayout()
+        CType(Me.lnkFullAmount.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cboPaymentReceivedDate.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cboPaymentReceivedDate.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtPaymentInfo.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridControl2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GroupControl5, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupControl5.ResumeLayout(False)
+        Me.GroupControl5.PerformLayout()
+        CType(Me.txtRemark3.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lblPaymentStatus.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+End Class

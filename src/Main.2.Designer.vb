@@ -1,0 +1,50 @@
+Partial Class Main
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents DefaultLookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents RibbonPage_Sales As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonStatusBar1 As DevExpress.XtraBars.Ribbon.RibbonStatusBar
+    Friend WithEvents RibbonPage_Setting As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup2 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPage_Report As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup3 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPage_Stock As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup4 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnCustomer As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSupplier As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSalesPerson As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPage_System As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup5 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnUser As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnBranch As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCashBill As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnInvoice As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnQuotation As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents XtraTabbedMdiManager1 As DevExpress.XtraTabbedMdi.XtraTabbedMdiManager
+    Friend WithEvents btnPOS As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnServerConnected As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnUserName As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCompanyProfile As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnAdjustment As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnReceive As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnItems As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnReportManager As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnItemCategory As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnItemList As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnTopUp As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPage_Member As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup7 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnTopUpRecords As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPage_AdminRecords As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup8 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnCashBillRecords As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnReceiveRecords As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnAdjustmentRecord As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnItemRedemption As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnREDEM As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnRedemRecords As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnAddPoint As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnAddPointRecords As DevExpress.XtraBars.BarButtonItem
+End Class
