@@ -1,0 +1,133 @@
+Imports System.Data.SqlClient
+Imports System.IO
+Imports System.Reflection
+
+''' <summary>
+''' Runs the stand-in SQL server for the tests, gives each test a fresh database made by the
+''' program's own schema path, and answers the program's message boxes and dialogs.
+''' </summary>
+Public Module Harness
+    Private server As Process
+    Private port As Integer
+    Private template As String
+    Private WithEvents ticker As Timer
+    Private ReadOnly handlers As New Dictionary(Of Type, Action(Of Form))
+    ''' <summary>Texts of the message boxes that the program showed, in order.</summary>
+    Public ReadOnly Messages As New List(Of String)
+    ''' <summary>What a Yes/No message box is answered.</summary>
+    Public Answer As DialogResult = DialogResult.Yes
+
+    Public ReadOnly Property Root As String
+        Get
+            Dim d As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+            Do Until Directory.Exists(Path.Combine(d.FullName, "stubs"))
+                d = d.Parent
+            Loop
+            Return d.FullName
+        End Get
+    End Property
+
+    Public ReadOnly Property ConnectionString As String
+        Get
+            Return "Data Source=127.0.0.1," & port & ";Initial Catalog=IXTAVEL;User Id=sa;Password=sa;"
+        End Get
+    End Property
+
+    ''' <summary>When a modal form of type T opens, runs the action on it (once).</summary>
+    Public Sub OnDialog(Of T As Form)(action As Action(Of T))
+        handlers(GetType(T)) = Sub(f) action(CType(f, T))
+    End Sub
+
+    Private Sub ticker_Tick(sender As Object, e As EventArgs) Handles ticker.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not f.Modal OrElse f.IsDisposed Then Continue For
+            Dim act As Action(Of Form) = Nothing
+            If handlers.TryGetValue(f.GetType(), act) Then
+                handlers.Remove(f.GetType())
+                act(f)
+            ElseIf f.GetType().Name = "MessageBoxForm" Then
+                Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
+                Messages.Add(CStr(f.GetType().GetField("msgbox_text", flags).GetValue(f)))
+                Dim buttons = CType(f.GetType().GetField("msgbox_buttons", flags).GetValue(f), MessageBoxButtons)
+                f.DialogResult = If(buttons = MessageBoxButtons.YesNo OrElse buttons = MessageBoxButtons.YesNoCancel, Answer, DialogResult.OK)
+            End If
+        Next
+    End Sub
+
+    Private Function FreePort() As Integer
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start()
+        Dim p = CType(l.LocalEndpoint, Net.IPEndPoint).Port
+        l.Stop()
+        Return p
+    End Function
+
+    Private Sub StartServer(dataDir As String)
+        StopServer()
+        port = FreePort()
+        Dim exe = Path.Combine(Root, "stubs", "SqlServer", "bin", "Debug", "net48", "SqlServer.exe")
+        Dim psi As New ProcessStartInfo("mono", """" & exe & """ " & port & " """ & dataDir & """")
+        psi.UseShellExecute = False
+        psi.RedirectStandardOutput = True
+        server = Process.Start(psi)
+        Do
+            Dim line = server.StandardOutput.ReadLine()
+            If line Is Nothing Then Throw New Exception("the stand-in SQL server did not start")
+            If line.Contains("listening") Then Exit Do
+        Loop
+    End Sub
+
+    Private Sub StopServer()
+        SqlConnection.ClearAllPools()
+        If server IsNot Nothing AndAlso Not server.HasExited Then server.Kill() : server.WaitForExit()
+        server = Nothing
+    End Sub
+
+    ''' <summary>A fresh database with the program's schema, its connection open in
+    ''' moNetwork.gCnnPCE, signed in as the seeded ADMIN.</summary>
+    Public Sub Start()
+        Messages.Clear()
+        handlers.Clear()
+        Answer = DialogResult.Yes
+        If ticker IsNot Nothing Then ticker.Dispose()
+        ticker = New Timer With {.Interval = 50}
+        ticker.Start()
+        If template Is Nothing Then
+            template = Path.Combine(Path.GetTempPath(), "syvaro-template-" & Process.GetCurrentProcess().Id)
+            Directory.CreateDirectory(template)
+            StartServer(template)
+            Connect()
+            CreateSchema()
+            StopServer()
+        End If
+        Dim fresh = Path.Combine(Path.GetTempPath(), "syvaro-test-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(fresh)
+        For Each f In Directory.GetFiles(template)
+            File.Copy(f, Path.Combine(fresh, Path.GetFileName(f)))
+        Next
+        StartServer(fresh)
+        Connect()
+        SignIn()
+    End Sub
+
+    Private Sub Connect()
+        moNetwork.gConnectionStr = ConnectionString
+        My.Settings.Conn = ConnectionString
+        moNetwork.gCnnPCE = New SqlConnection(ConnectionString)
+        moNetwork.gCnnPCE.Open()
+    End Sub
+
+    ''' <summary>Rows of a query on the test database.</summary>
+    Public Function Rows(sql As String) As DataTable
+        Dim dt As New DataTable
+        Using cn As New SqlConnection(ConnectionString)
+            Call New SqlDataAdapter(sql, cn).Fill(dt)
+        End Using
+        Return dt
+    End Function
+
+    Public Function Scalar(sql As String) As Object
+        Dim dt = Rows(sql)
+        Return If(dt.Rows.Count = 0, Nothing, dt.Rows(0)(0))
+    End Function
+End Module
