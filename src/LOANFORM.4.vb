@@ -80,7 +80,7 @@ Partial Public Class LOANFORM
             Exit Sub
         End If
         ' The result is used as the grid row handle of the selected line.
-        Dim spot As Integer = Me.moPublicFunction.ArrayToString(GridView1.GetSelectedRows())
+        Dim spot As Integer = moPublicFunction.ArrayToString(GridView1.GetSelectedRows())
         If spot = 0 Then
             MsgBox("Already Top", MsgBoxStyle.Exclamation)
             Exit Sub
@@ -115,7 +115,7 @@ Partial Public Class LOANFORM
         If GridView1.RowCount = 0 Then
             Exit Sub
         End If
-        Dim spot As Integer = Me.moPublicFunction.ArrayToString(GridView1.GetSelectedRows())
+        Dim spot As Integer = moPublicFunction.ArrayToString(GridView1.GetSelectedRows())
         ' The last visible row cannot move down.
         If spot = GridView1.RowCount - 1 Then
             MsgBox("Already Bottom", MsgBoxStyle.Exclamation)
@@ -148,7 +148,7 @@ Partial Public Class LOANFORM
         If GridView1.RowCount < 1 Then
             Exit Sub
         End If
-        Dim intSelectedIndex As Integer = Me.moPublicFunction.ArrayToString(GridView1.GetSelectedRows())
+        Dim intSelectedIndex As Integer = moPublicFunction.ArrayToString(GridView1.GetSelectedRows())
 
         Dim intID As Integer = GridView1.GetRowCellValue(intSelectedIndex, GridView1.Columns("ID"))
 

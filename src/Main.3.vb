@@ -75,6 +75,7 @@ Partial Public Class Main
             gCnnPCE.Open()
             btnServerConnected.Enabled = True
             btnServerConnected.Caption = "Server Connected"
+            If gCnnPCE.GetSchema("Tables", New String() {Nothing, Nothing, "Version", Nothing}).Rows.Count = 0 Then FirstDBUpdate.ShowDialog() ' new, empty database: HotFix.xml schema first
         Catch ex As Exception
             ' After a failed open, a login dialog is shown with login disabled, and loading then
             ' continues with the normal login below.

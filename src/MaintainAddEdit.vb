@@ -211,7 +211,7 @@ Public Class MaintainAddEdit
         ds.Tables.Add(dt)
 
         re.Text = "SERVICE FORM"
-        re.ReportCategory = RptCategory.ServiceReportO3
+        re.ReportCategory = ReportCategory.ServiceReportO3
         re.ds = ds
         re.ShowDialog()
     End Sub

@@ -55,7 +55,7 @@ Public Class PaySchoolFeeDetail
         dsview.Tables.Add(nTableD)
         dsview.Tables.Add(nTableE)
         de.Text = "School Fee"
-        de.ReportCategory = ReportFormCategory.SchoolFee
+        de.ReportCategory = ReportCategory.SchoolFee
         de.ds = dsview
         de.ShowDialog()
         Me.Close()
@@ -87,7 +87,7 @@ Public Class PaySchoolFeeDetail
         dsview.Tables.Add(nTableD)
         dsview.Tables.Add(nTableE)
         printForm.Text = "School Fee"
-        printForm.ReportCategory = ReportFormCategory.SchoolFee
+        printForm.ReportCategory = ReportCategory.SchoolFee
         printForm.ds = dsview
         printForm.ShowDialog()
 

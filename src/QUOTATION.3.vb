@@ -331,7 +331,7 @@ Partial Public Class QUOTATION
 
         Report.Text = "QUOTATION"
 
-        Report.ReportCategory = CR_Common.ReportType.SalesOrder
+        Report.ReportCategory = ReportCategory.SalesOrder
 
         Report.ds = ds
 

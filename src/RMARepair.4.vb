@@ -338,7 +338,7 @@ Partial Public Class RMARepair
 
         frm.Text = "REPAIR FORM"
 
-        frm.ReportCategory = ReportCategoryMaster.REPAIR
+        frm.ReportCategory = ReportCategory.REPAIR
         frm.ds = ds
 
         frm.ShowDialog()

@@ -371,7 +371,7 @@ Partial Public Class RMAReplace
         ds.Tables.Add(dtPOSCustomer1)
 
         CP.Text = "REPLACE FORM"
-        CP.ReportCategory = ReportType.ReplaceForm
+        CP.ReportCategory = ReportCategory.ReplaceForm
         CP.ds = ds
         CP.ShowDialog()
     End Sub

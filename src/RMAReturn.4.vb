@@ -423,7 +423,7 @@ Partial Public Class RMAReturn
         ds.Tables.Add(dtCus)
 
         rpt.Text = "RETURN FORM"
-        rpt.ReportCategory = moReportCategory.RMAReturn
+        rpt.ReportCategory = ReportCategory.RMAReturn
         rpt.ds = ds
         rpt.ShowDialog()
     End Sub

@@ -53,7 +53,7 @@ Partial Public Class SALESORDER
         mds.Tables.Add(dt3)
         mds.Tables.Add(dt4)
         mrptRep.Text = "SALES ORDER"
-        mrptRep.ReportCategory = enuReportCategory.SalesOrder
+        mrptRep.ReportCategory = ReportCategory.SalesOrder
         mrptRep.ds = mds
         mrptRep.ShowDialog()
     End Sub

@@ -293,7 +293,7 @@ Public Class SalesOrderList
 
 
         frmReport.Text = "DAILY COLLECTION REPORT"
-        frmReport.ReportCategory = Report.ReportCategoryItem.DAILY_COLLECTION
+        frmReport.ReportCategory = ReportCategory.DAILY_COLLECTION
         frmReport.ds = ds1
         frmReport.ShowDialog()
     End Sub

@@ -62,7 +62,7 @@ Public Class ServiceRecordsReport
         dsReport.Tables("DateFromTo").Rows(0)("strDate") = cboDate.DateTime.ToString("dd/MM/yyyy") & " to " & cboDateTo.DateTime.ToString("dd/MM/yyyy")
 
         frmPrintPreview.Text = "SERVICE RECORDS REPORT"
-        frmPrintPreview.ReportCategory = CommonPrint.PrintOutCategory.enumReportCategory.GENERAL_REPORT
+        frmPrintPreview.ReportCategory = ReportCategory.GENERAL_REPORT
         frmPrintPreview.ds = dsReport
         frmPrintPreview.ShowDialog()
 

@@ -416,7 +416,7 @@ Public Class StudentRegister
 
 
         RegisterForm.Text = "Register Form"
-        RegisterForm.ReportCategory = ReportType.StudentRegister
+        RegisterForm.ReportCategory = ReportCategory.StudentRegister
         RegisterForm.ds = ds
         RegisterForm.ShowDialog()
     End Sub

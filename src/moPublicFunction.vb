@@ -302,6 +302,10 @@ Module moPublicFunction
         End Using
 
     End Function
+    ''' <summary>Restores a grid's layout saved by SaveLayoutToXml; with no file the designer layout stays.</summary>
+    Public Sub loadLayout(ByVal grid As DevExpress.XtraGrid.GridControl, ByVal Filename As String)
+        If System.IO.File.Exists(Filename) Then grid.MainView.RestoreLayoutFromXml(Filename)
+    End Sub
     Public Function ArrayToString(ByVal arr As Integer()) As String
 
         Dim strResult As String

@@ -4,10 +4,10 @@ Imports System.Data.SqlClient
 Namespace SQLDMO
 
     Public Class SQLServer
-        Private ReadOnly mApp As New Application()
+        Private ReadOnly mApp As New DMOApplication()
         Private mConnStr As String
 
-        Public ReadOnly Property Application As Application
+        Public ReadOnly Property Application As DMOApplication
             Get
                 Return mApp
             End Get
@@ -48,7 +48,7 @@ Namespace SQLDMO
         End Property
     End Class
 
-    Public Class Application
+    Public Class DMOApplication
         ' The network listing finds the stand-in server when it listens on this machine's default port.
         Public Function ListAvailableSQLServers() As NameList
             Dim n As New NameList()
