@@ -12,6 +12,7 @@ Public Module Harness
     Private template As String
     Private WithEvents ticker As Timer
     Private ReadOnly handlers As New Dictionary(Of Type, Action(Of Form))
+    Private ReadOnly answered As New HashSet(Of Form)
     ''' <summary>Texts of the message boxes that the program showed, in order.</summary>
     Public ReadOnly Messages As New List(Of String)
     ''' <summary>What a Yes/No message box is answered.</summary>
@@ -19,7 +20,7 @@ Public Module Harness
 
     Public ReadOnly Property Root As String
         Get
-            Dim d As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+            Dim d As New DirectoryInfo(Path.GetDirectoryName(Assembly.GetExecutingAssembly().Location))
             Do Until Directory.Exists(Path.Combine(d.FullName, "stubs"))
                 d = d.Parent
             Loop
@@ -44,12 +45,15 @@ Public Module Harness
             Dim act As Action(Of Form) = Nothing
             If handlers.TryGetValue(f.GetType(), act) Then
                 handlers.Remove(f.GetType())
-                act(f)
-            ElseIf f.GetType().Name = "MessageBoxForm" Then
+                ' Queued, so that a message box that the action raises is answered by the next tick.
+                f.BeginInvoke(New MethodInvoker(Sub() act(f)))
+            ElseIf f.GetType().Name = "MessageBoxForm" AndAlso answered.Add(f) Then
                 Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
                 Messages.Add(CStr(f.GetType().GetField("msgbox_text", flags).GetValue(f)))
                 Dim buttons = CType(f.GetType().GetField("msgbox_buttons", flags).GetValue(f), MessageBoxButtons)
-                f.DialogResult = If(buttons = MessageBoxButtons.YesNo OrElse buttons = MessageBoxButtons.YesNoCancel, Answer, DialogResult.OK)
+                Dim result = If(buttons = MessageBoxButtons.YesNo OrElse buttons = MessageBoxButtons.YesNoCancel, Answer, DialogResult.OK)
+                ' A message box may belong to a worker thread: close it on its own thread.
+                f.BeginInvoke(New MethodInvoker(Sub() f.DialogResult = result))
             End If
         Next
     End Sub
@@ -69,7 +73,9 @@ Public Module Harness
         Dim psi As New ProcessStartInfo("mono", """" & exe & """ " & port & " """ & dataDir & """")
         psi.UseShellExecute = False
         psi.RedirectStandardOutput = True
+        psi.RedirectStandardError = True
         server = Process.Start(psi)
+        server.BeginErrorReadLine()
         Do
             Dim line = server.StandardOutput.ReadLine()
             If line Is Nothing Then Throw New Exception("the stand-in SQL server did not start")
@@ -93,6 +99,7 @@ Public Module Harness
         ticker = New Timer With {.Interval = 50}
         ticker.Start()
         If template Is Nothing Then
+            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() StopServer()
             template = Path.Combine(Path.GetTempPath(), "syvaro-template-" & Process.GetCurrentProcess().Id)
             Directory.CreateDirectory(template)
             StartServer(template)
@@ -108,13 +115,49 @@ Public Module Harness
         StartServer(fresh)
         Connect()
         SignIn()
+        moPublicValue.CurrBrandID = New clsCompanyProfile().GetBranchID()
     End Sub
 
     Private Sub Connect()
         moNetwork.gConnectionStr = ConnectionString
-        My.Settings.Conn = ConnectionString
+        SYVARO.My.MySettings.Default.Conn = ConnectionString
         moNetwork.gCnnPCE = New SqlConnection(ConnectionString)
         moNetwork.gCnnPCE.Open()
+    End Sub
+
+    ''' <summary>Runs the program's first-start path on the new, empty database: the schema
+    ''' (HotFix.xml) through FirstDBUpdate, as Main's start opens it.</summary>
+    Private Sub CreateSchema()
+        ' FirstDBUpdate writes the script into the working folder and reads it from StartupPath.
+        Directory.SetCurrentDirectory(Application.StartupPath)
+        Dim f As New FirstDBUpdate
+        f.Show()
+        f.btnUpdate.PerformClick()
+        WaitFor(Function() f.btnUpdate.Text = "Close", 300)
+        f.Close()
+    End Sub
+
+    ''' <summary>Signs in through Login as the seeded ADMIN.</summary>
+    Public Sub SignIn(Optional user As String = "ADMIN", Optional password As String = "ADMIN")
+        Dim l As New Login
+        l.Show()
+        SignInOn(l, user, password)
+    End Sub
+
+    Public Sub SignInOn(l As Login, user As String, password As String)
+        l.txtUserID.Text = user
+        l.txtPassword.Text = password
+        l.btnLogin.PerformClick()
+    End Sub
+
+    ''' <summary>Pumps the message loop until the condition holds.</summary>
+    Public Sub WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 20)
+        Dim until = Now.AddSeconds(seconds)
+        Do Until condition()
+            If Now > until Then Throw New TimeoutException("condition not met")
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
     End Sub
 
     ''' <summary>Rows of a query on the test database.</summary>
@@ -125,6 +168,13 @@ Public Module Harness
         End Using
         Return dt
     End Function
+
+    Public Sub Execute(sql As String)
+        Using cn As New SqlConnection(ConnectionString)
+            cn.Open()
+            Call New SqlCommand(sql, cn).ExecuteNonQuery()
+        End Using
+    End Sub
 
     Public Function Scalar(sql As String) As Object
         Dim dt = Rows(sql)

@@ -2,9 +2,24 @@
 ''' Items, customers, suppliers, sales persons and cars, through the screens that Main opens.
 ''' </summary>
 Friend Module PartyFixtures
+    ''' <summary>Runs the steps on a dialog after the harness hands it over, so that the message
+    ''' boxes they raise are answered too.</summary>
+    Sub Later(f As Form, steps As Action)
+        f.BeginInvoke(New MethodInvoker(Sub()
+                                            Try
+                                                steps()
+                                            Catch ex As Exception
+                                                ' A failing step closes the dialog, so the test goes on to fail instead of hanging.
+                                                LaterError = ex
+                                                f.Close()
+                                            End Try
+                                        End Sub))
+    End Sub
+    Public LaterError As Exception
+
     ''' <summary>Adds an item through the item list's Add (ItemDetail), category GENERAL, taxes TX/SR.</summary>
     Sub AddItem(list As ItemList, code As String, price As String, Optional balance As String = "0")
-        Harness.OnDialog(Of ItemDetail)(Sub(d)
+        Harness.OnDialog(Of ItemDetail)(Sub(d) Later(d, Sub()
                                             d.cboCategory.EditValue = CInt(Harness.Scalar("SELECT ID FROM Category_Item WHERE CategoryName = 'GENERAL'"))
                                             d.txtItemCode.Text = code
                                             d.txtItemName.Text = "ITEM " & code
@@ -18,8 +33,10 @@ Friend Module PartyFixtures
                                             d.cboPurchaseTax.EditValue = CInt(Harness.Scalar("SELECT ID FROM GSTSetting WHERE GSTCode = 'TX'"))
                                             d.cboSuppllyTax.EditValue = CInt(Harness.Scalar("SELECT ID FROM GSTSetting WHERE GSTCode = 'SR'"))
                                             d.btnSave.PerformClick()
-                                        End Sub)
+                                        End Sub))
+        LaterError = Nothing
         list.btnAdd.PerformClick()
+        If LaterError IsNot Nothing Then Throw New Exception("ItemDetail: " & LaterError.Message, LaterError)
     End Sub
 
     Function ItemID(code As String) As Integer
@@ -52,10 +69,10 @@ Public Class PartyTests
         Dim bill As New CASHBILL
         bill.Action = "ADD"
         bill.Show()
-        Harness.OnDialog(Of ItemList)(Sub(l)
+        Harness.OnDialog(Of ItemList)(Sub(l) Later(l, Sub()
                                           l.txtSearch.Text = "A001"
                                           l.btnSelect.PerformClick()
-                                      End Sub)
+                                      End Sub))
         bill.btnSearchItem.PerformClick()
         Assert.Equal(ItemID("A001"), CInt(bill.cboItem.EditValue))
         bill.btnAddToList.PerformClick()
@@ -68,16 +85,18 @@ Public Class PartyTests
     Public Sub MemberIsAddedThenEditedFromTheCustomerList()
         Harness.Start()
         Dim before = CInt(Harness.Scalar("SELECT COUNT(*) FROM Customer"))
-        Harness.OnDialog(Of CustomerDetail)(Sub(d)
+        Dim afterRefused As Integer
+        Harness.OnDialog(Of CustomerDetail)(Sub(d) Later(d, Sub()
                                                 d.btnSave.PerformClick() ' no name: refused
-                                                Assert.Equal(before, CInt(Harness.Scalar("SELECT COUNT(*) FROM Customer")))
+                                                afterRefused = CInt(Harness.Scalar("SELECT COUNT(*) FROM Customer"))
                                                 d.txtName.Text = "ALICE"
                                                 d.txtMobileNo.Text = "0123"
                                                 d.btnSave.PerformClick()
-                                            End Sub)
+                                            End Sub))
         Dim add As New CustomerDetail ' as Main's Add Member
         add.Action = "ADD"
         add.ShowDialog()
+        Assert.Equal(before, afterRefused)
         Assert.Equal(before + 1, CInt(Harness.Scalar("SELECT COUNT(*) FROM Customer")))
 
         Dim list As New CustomerList
@@ -85,12 +104,14 @@ Public Class PartyTests
         Dim row = GridValues(list.GridView1, "Name").IndexOf("ALICE")
         Assert.True(row >= 0)
         list.GridView1.FocusedRowHandle = row
-        Harness.OnDialog(Of CustomerDetail)(Sub(d)
-                                                Assert.Equal("0123", d.txtMobileNo.Text)
+        Dim mobile As String = Nothing
+        Harness.OnDialog(Of CustomerDetail)(Sub(d) Later(d, Sub()
+                                                mobile = d.txtMobileNo.Text
                                                 d.txtName.Text = "ALICE TAN"
                                                 d.btnSave.PerformClick()
-                                            End Sub)
+                                            End Sub))
         list.btnEdit.PerformClick()
+        Assert.Equal("0123", mobile)
         Assert.Contains("ALICE TAN", GridValues(list.GridView1, "Name"))
         Assert.DoesNotContain("ALICE", GridValues(list.GridView1, "Name"))
         list.Close()
@@ -99,12 +120,13 @@ Public Class PartyTests
     <Fact>
     Public Sub SupplierIsAddedAndListed()
         Harness.Start()
+        moPublicValue.CurrBrandID = New clsCompanyProfile().GetBranchID() ' as Main's start does after Login
         Dim list As New SupplierList
         list.Show()
-        Harness.OnDialog(Of SupplierDetail)(Sub(d)
+        Harness.OnDialog(Of SupplierDetail)(Sub(d) Later(d, Sub()
                                                 d.txtName.Text = "ACME TRADING"
                                                 d.btnSave.PerformClick()
-                                            End Sub)
+                                            End Sub))
         list.btnAdd.PerformClick()
         Assert.Contains("ACME TRADING", GridValues(list.GridView1, "Name"))
         list.Close()
@@ -115,12 +137,12 @@ Public Class PartyTests
         Harness.Start()
         Dim list As New SalesPersonList
         list.Show()
-        Harness.OnDialog(Of SalesPersonDetail)(Sub(d)
+        Harness.OnDialog(Of SalesPersonDetail)(Sub(d) Later(d, Sub()
                                                    d.txtCommision.Text = "5"
                                                    d.btnSave.PerformClick() ' no name: refused
                                                    d.txtName.Text = "BOB"
                                                    d.btnSave.PerformClick()
-                                               End Sub)
+                                               End Sub))
         list.btnAdd.PerformClick()
         Assert.Contains("Please Fill In Name", Harness.Messages)
         Assert.Contains("BOB", GridValues(list.GridView1, "Name"))
@@ -132,11 +154,11 @@ Public Class PartyTests
         Harness.Start()
         Dim list As New CarList
         list.Show()
-        Harness.OnDialog(Of CarProfile)(Sub(d)
+        Harness.OnDialog(Of CarProfile)(Sub(d) Later(d, Sub()
                                             d.cboCustomerName.EditValue = 1
                                             d.txtCarNo.Text = "WXY 1234"
                                             d.btnSave.PerformClick()
-                                        End Sub)
+                                        End Sub))
         list.btnAdd.PerformClick()
         Assert.Equal({"WXY 1234"}, GridValues(list.GridView1, "CarNo"))
         Assert.Equal("CASH", CStr(list.GridView1.GetRowCellValue(0, list.GridView1.Columns("CustomerName"))))

@@ -39,17 +39,19 @@ Public Class StockTests
     <Fact>
     Public Sub LocationIsAddedAndListed()
         Harness.Start()
-        Harness.OnDialog(Of StockLocation)(Sub(f)
+        Dim listed As List(Of String) = Nothing
+        Harness.OnDialog(Of StockLocation)(Sub(f) Later(f, Sub()
                                                f.btnAdd.PerformClick()
                                                f.btnSave.PerformClick() ' empty: refused
                                                f.txtLocationName.Text = "SHELF A"
                                                f.btnSave.PerformClick()
-                                               Assert.Equal({"SHELF A"}, GridValues(f.GridView1, "LocationName"))
+                                               listed = GridValues(f.GridView1, "LocationName")
                                                f.Close()
-                                           End Sub)
+                                           End Sub))
         Dim loc As New StockLocation
         loc.ShowDialog()
         Assert.Contains("Please Fill In Location", Harness.Messages)
+        Assert.Equal({"SHELF A"}, listed)
         Assert.Equal(1, CInt(Harness.Scalar("SELECT COUNT(*) FROM StockLocation")))
     End Sub
 

@@ -73,23 +73,10 @@ Namespace DevExpress.XtraEditors.DXErrorProvider
             Return If(CaseSensitive, s, s.ToUpperInvariant())
         End Function
 
-        ''' <summary>Whether the value is one of Values, or (when Values is empty) of the editor's own list.</summary>
-        Private Function InList(control As Control, value As Object) As Boolean
-            Dim list As IEnumerable = Values
-            If Values.Count = 0 Then
-                If TypeOf control Is LookUpEdit Then
-                    Dim p = DirectCast(control, LookUpEdit).Properties
-                    list = p.GetRows().Cast(Of Object)().Select(Function(r) Repository.RepositoryItemLookUpEdit.FieldOf(r, p.ValueMember)).ToList()
-                ElseIf TypeOf control Is ComboBoxEdit Then
-                    list = DirectCast(control, ComboBoxEdit).Properties.Items
-                End If
-                If Not list.Cast(Of Object)().Any() Then Return Not Blank(value)
-            End If
-            For Each o In list
-                If TypeOf o Is Controls.ImageComboBoxItem Then o = DirectCast(o, Controls.ImageComboBoxItem).Value
-                If Repository.RepositoryItem.SameValue(o, value) Then Return True
-            Next
-            Return False
+        ''' <summary>Whether the value is one of Values (an empty Values list constrains nothing).</summary>
+        Private Function InList(value As Object, dflt As Boolean) As Boolean
+            If Values.Count = 0 Then Return dflt
+            Return Values.Any(Function(o) Repository.RepositoryItem.SameValue(o, value))
         End Function
 
         Public Overrides Function Validate(control As Control, value As Object) As Boolean
@@ -97,8 +84,8 @@ Namespace DevExpress.XtraEditors.DXErrorProvider
                 Case ConditionOperator.None : Return True
                 Case ConditionOperator.IsBlank : Return Blank(value)
                 Case ConditionOperator.IsNotBlank : Return Not Blank(value)
-                Case ConditionOperator.AnyOf : Return InList(control, value)
-                Case ConditionOperator.NotAnyOf : Return Not InList(control, value)
+                Case ConditionOperator.AnyOf : Return InList(value, True)
+                Case ConditionOperator.NotAnyOf : Return Values.Count = 0 OrElse Not InList(value, False)
                 Case ConditionOperator.Equals : Return Compare(value, Value1) = 0
                 Case ConditionOperator.NotEquals : Return Compare(value, Value1) <> 0
                 Case ConditionOperator.Less : Return Compare(value, Value1) < 0

@@ -1,0 +1,150 @@
+''' <summary>
+''' F&amp;B tables and their bills, service and maintenance records, school fees and teacher
+''' commission.
+''' </summary>
+<Collection("db")>
+Public Class FnbServiceSchoolTests
+    <Fact>
+    Public Sub TableOrderIsBilledAndTheTableIsFreeAgain()
+        Harness.Start()
+        Dim list As New ItemList
+        list.Show()
+        AddItem(list, "A001", "10.50", "5")
+        list.Close()
+
+        Dim tm As New TableManager ' Main: Table
+        tm.Show()
+        tm.btnNew.PerformClick()
+        tm.txtTableNo.Text = "T1"
+        tm.txtMaxPax.Text = "4"
+        tm.btnSave.PerformClick()
+        tm.btnEdit.PerformClick()
+        tm.txtTableDesc.Text = "WINDOW"
+        tm.btnSave.PerformClick()
+        Assert.Equal({"T1"}, GridValues(tm.GridView1, "TableNo"))
+        Assert.Equal({"WINDOW"}, GridValues(tm.GridView1, "TableDesc"))
+        tm.Close()
+
+        Dim tl As New TableList ' Main: Table List
+        tl.Show()
+        tl.btnOpen.PerformClick()
+        tl.cboItem.EditValue = ItemID("A001")
+        tl.txtQty.Text = "2"
+        tl.btnAddItem.PerformClick()
+        Assert.Equal({"BUSY"}, GridValues(tl.GridView1, "TableStatus"))
+        Assert.Equal({"21.00"}, New List(Of String) From {tl.lblTotal.Text})
+        Harness.OnDialog(Of CASHBILL)(Sub(b)
+                                          b.btnSave.PerformClick()
+                                          b.Close()
+                                      End Sub)
+        tl.btnBill.PerformClick()
+        Assert.Equal({"READY"}, GridValues(tl.GridView1, "TableStatus"))
+        Assert.Equal(0, tl.GridView3.RowCount)
+        Assert.Equal(21D, CDec(Harness.Scalar("SELECT NetAmount FROM TTMaster WHERE Category = 'CASH BILL'")))
+        tl.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ServiceAndMaintenanceTicketsShowInTheirRecordsAndReopen()
+        Harness.Start()
+        For Each kind In {"SERVICE", "MAINTENANCE"}
+            Dim records As Form = If(kind = "SERVICE", CType(New ServiceRecords, Form), New MaintainRecords)
+            records.Show()
+            Dim fill = Sub(f As Object)
+                           f.cboCustomer.EditValue = 1
+                           f.cboServiceCategory.Text = "REPAIR"
+                           f.cboServiceBy.Text = "ADMIN"
+                           f.cboCaseStatus.Text = "OPEN"
+                           f.txtServiceHour.Text = "1"
+                           f.txtServiceDesc.Text = kind & " TICKET"
+                           f.btnSave.PerformClick()
+                           f.Close()
+                       End Sub
+            Dim reopened As String = Nothing
+            Dim check = Sub(f As Object)
+                            reopened = f.txtServiceDesc.Text
+                            f.Close()
+                        End Sub
+            If kind = "SERVICE" Then
+                Harness.OnDialog(Of ServicesAddEdit)(Sub(f) fill(f))
+            Else
+                Harness.OnDialog(Of MaintainAddEdit)(Sub(f) fill(f))
+            End If
+            CObj(records).btnAdd.PerformClick()
+            Assert.Equal({kind & " TICKET"}, GridValues(CObj(records).GridView1, "ServiceDesc"))
+            If kind = "SERVICE" Then
+                Harness.OnDialog(Of ServicesAddEdit)(Sub(f) check(f))
+            Else
+                Harness.OnDialog(Of MaintainAddEdit)(Sub(f) check(f))
+            End If
+            CObj(records).btnEdit.PerformClick()
+            Assert.Equal(kind & " TICKET", reopened)
+            records.Close()
+        Next
+    End Sub
+
+    Private Shared Function AddStudentRegisteredWith(ParamArray teachers As String()) As Integer
+        Harness.OnDialog(Of CustomerDetail)(Sub(d)
+                                                d.txtName.Text = "DAVID"
+                                                d.txtMobileNo.Text = "0199"
+                                                d.txtMemberCardNo.Text = "S001"
+                                                d.btnSave.PerformClick()
+                                            End Sub)
+        Dim add As New CustomerDetail ' as StudentRegister's New Student
+        add.rbCategory.EditValue = 4
+        add.Action = "ADD"
+        add.ShowDialog()
+        Dim student = CInt(Harness.Scalar("SELECT ID FROM Customer WHERE MemberCardNo = 'S001'"))
+        Dim daTeacher As New clsTeacher, daSubject As New clsSubject
+        For i As Integer = 0 To teachers.Length - 1
+            Dim name = teachers(i).Split("|"c)(0)
+            daTeacher.INSERT2Teacher("TUITION", name, "", "", "", New Byte() {}, CDec(teachers(i).Split("|"c)(1)), "")
+            daSubject.INSERT2Subject("TUITION", "SUBJECT " & i, "F1", 0, 0, 100 * (i + 1), "")
+            daSubject.INSERT2TTDetailRegister("RG" & i, student, CInt(Harness.Scalar("SELECT ID FROM Subject WHERE SubjectName = 'SUBJECT " & i & "'")), _
+                                             CInt(Harness.Scalar("SELECT ID FROM Teacher WHERE TName = '" & name & "'")), "TUITION", "SUBJECT " & i, "F1", name, _
+                                             100 * (i + 1), Now, Now.Date, Now.Date.AddMonths(6), 6, 1)
+        Next
+        Return student
+    End Function
+
+    <Fact>
+    Public Sub SchoolFeeIsPaidAndShowsInTheStudentsPayments()
+        Harness.Start()
+        Dim student = AddStudentRegisteredWith("MS LEE|10")
+        Dim pay As New PaySchoolFee ' Main: School Fee
+        pay.Show()
+        pay.cboStudent.EditValue = student
+        Assert.Equal({"SUBJECT 0"}, GridValues(pay.GridView1, "SubjectName"))
+        Harness.OnDialog(Of PaySchoolFeeDetail)(Sub(d)
+                                                    Assert.Equal("100", d.lblTotalFee.Text)
+                                                    Harness.OnDialog(Of CommonPrint)(Sub(p) p.Close())
+                                                    d.btnPay.PerformClick()
+                                                End Sub)
+        pay.btnPay.PerformClick()
+        Assert.Equal({"1"}, GridValues(pay.GridView2, "PaymentStatus"))
+        Assert.Equal({"100.00"}, GridValues(pay.GridView2, "Amount").Select(Function(a) CDec(a).ToString("0.00")).ToList())
+        pay.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TeacherCommisionListsEveryTeacher()
+        Harness.Start()
+        Dim student = AddStudentRegisteredWith("MS LEE|10", "MR TAN|20")
+        Dim pay As New PaySchoolFee
+        pay.Show()
+        pay.cboStudent.EditValue = student
+        Harness.OnDialog(Of PaySchoolFeeDetail)(Sub(d)
+                                                    Harness.OnDialog(Of CommonPrint)(Sub(p) p.Close())
+                                                    d.btnPay.PerformClick()
+                                                End Sub)
+        pay.btnPay.PerformClick()
+        pay.Close()
+
+        Dim all As New AllTeacherCommision ' Main: Teacher Commision
+        all.Show()
+        Assert.Equal({"MR TAN", "MS LEE"}, GridValues(all.GridView1, "TName"))
+        Assert.Equal({"40.00", "10.00"}, GridValues(all.GridView1, "Commision").Select(Function(a) CDec(a).ToString("0.00")).ToList())
+        Assert.Equal({"200.00", "100.00"}, GridValues(all.GridView1, "Amount").Select(Function(a) CDec(a).ToString("0.00")).ToList())
+        all.Close()
+    End Sub
+End Class

@@ -1,0 +1,93 @@
+''' <summary>
+''' The POS screen (item buttons, barcode, ItemQty, cash and change, bill, new bill) and the sales
+''' order's save (btnSave2).
+''' </summary>
+<Collection("db")>
+Public Class PosTests
+    Private Shared Sub AddItemWithBarcode(list As ItemList, code As String, price As String, barcode As String)
+        Harness.OnDialog(Of ItemDetail)(Sub(d)
+                                            d.cboCategory.EditValue = CInt(Harness.Scalar("SELECT ID FROM Category_Item WHERE CategoryName = 'GENERAL'"))
+                                            d.txtItemCode.Text = code
+                                            d.txtBarcode.Text = barcode
+                                            d.txtItemName.Text = "ITEM " & code
+                                            d.txtUnitCost.Text = "4"
+                                            d.txtUnitPrice.Text = price
+                                            d.txtPoint.Text = "0"
+                                            d.txtLastSellingPrice.Text = price
+                                            d.txtBalanceQty.Text = "10"
+                                            d.txtWarrantyMonth.Text = "0"
+                                            d.txtReOrderLevel.Text = "0"
+                                            d.cboPurchaseTax.EditValue = CInt(Harness.Scalar("SELECT ID FROM GSTSetting WHERE GSTCode = 'NR'"))
+                                            d.cboSuppllyTax.EditValue = CInt(Harness.Scalar("SELECT ID FROM GSTSetting WHERE GSTCode = 'ES'"))
+                                            d.btnSave.PerformClick()
+                                        End Sub)
+        list.btnAdd.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub ItemsAreSoldByButtonAndBarcodeAndTheBillIsSaved()
+        Harness.Start()
+        Dim list As New ItemList
+        list.Show()
+        AddItemWithBarcode(list, "A001", "10.50", "8880001")
+        AddItemWithBarcode(list, "A002", "20", "8880002")
+        AddItemWithBarcode(list, "C003", "7", "8880003")
+        list.Close()
+
+        Dim pos As New POSSALE ' as Main's POS
+        pos.Action = "ADD"
+        pos.Show()
+        Assert.StartsWith("ITEM A001", pos.btnItem01.Text)
+        Assert.False(pos.btnItem04.Enabled)
+        For Each b In {pos.btnItem01, pos.btnItem02}
+            b.PerformClick()
+            pos.btnAddToList.PerformClick()
+        Next
+        pos.txtBarcode.Text = "8880003"
+        PressKey(pos.txtBarcode, Keys.Enter)
+        pos.txtBarcode.Text = "NOPE"
+        PressKey(pos.txtBarcode, Keys.Enter)
+        Assert.Contains("No Item Found", Harness.Messages)
+        Assert.Equal({"ITEM A001", "ITEM A002", "ITEM C003"}, GridValues(pos.GridView1, "ItemName"))
+
+        pos.GridView1.FocusedRowHandle = 0
+        Harness.OnDialog(Of ItemQty)(Sub(q)
+                                         q.txtQty.Text = "3"
+                                         q.btnOK.PerformClick()
+                                     End Sub)
+        PressKey(pos, Keys.F2)
+        Assert.Equal("3", GridValues(pos.GridView1, "Quantity")(0))
+        Assert.Equal(58.5, CDbl(pos.lblNetAmount.Text))
+
+        pos.btnBILL.PerformClick()
+        pos.txtCashReceived.Text = "100"
+        PressKey(pos.txtCashReceived, Keys.Enter)
+        Assert.Equal(41.5, CDbl(pos.lblChange.Text))
+        Dim code = CStr(Harness.Scalar("SELECT MasterCode FROM TTMaster WHERE Category = 'CASH BILL'"))
+        Assert.Equal(58.5, CDbl(Harness.Scalar("SELECT NetAmount FROM TTMaster WHERE MasterCode = '" & code & "'")))
+        Assert.Equal(3, CInt(Harness.Scalar("SELECT COUNT(*) FROM TTDetail WHERE MasterCode = '" & code & "'")))
+        Assert.Equal(3.0, CDbl(Harness.Scalar("SELECT Quantity FROM TTDetail WHERE MasterCode = '" & code & "' AND ItemCode = 'A001'")))
+        Assert.Equal(58.5, CDbl(Harness.Scalar("SELECT Amount FROM TTDetailPayment WHERE BillNo = '" & code & "'")))
+
+        pos.btnNewBill.PerformClick()
+        Assert.Equal(0, pos.GridView1.RowCount)
+        Assert.Equal(0.0, CDbl(pos.lblNetAmount.Text))
+        pos.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SalesOrderIsSavedBySave2()
+        Harness.Start()
+        Dim o As New Order ' as Main's Sales Order (OOS mode)
+        o.Action = "ADD"
+        o.Show()
+        o.txtName.Text = "CAROL"
+        o.txtICNo.Text = "800101015555"
+        o.txtAddress1.Text = "1 JALAN"
+        o.txtPriceFrame.Text = "100"
+        o.btnSave2.PerformClick()
+        Assert.Equal("CAROL", CStr(Harness.Scalar("SELECT Name FROM Orders WHERE SONo = '" & o.txtCode.Text & "'")))
+        Assert.False(o.btnSave2.Enabled)
+        o.Close()
+    End Sub
+End Class

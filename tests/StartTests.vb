@@ -1,0 +1,44 @@
+''' <summary>J1 start and J2 logout: the first start's schema, Login and Main's ribbon by user level.</summary>
+<Collection("db")>
+Public Class StartTests
+
+    <Fact>
+    Public Sub StartSignsInThroughLoginAndShowsAdminPages()
+        Harness.Start()
+        Assert.Equal(CStr(moUpdateScript.CurrentDBVersion_int), CStr(moPublicFunction.GetDBVersion_int()))
+        Harness.OnDialog(Of Login)(Sub(l)
+                                       l.txtUserID.Text = "ADMIN"
+                                       l.txtPassword.Text = "ADMIN"
+                                       l.btnLogin.PerformClick()
+                                   End Sub)
+        Dim m As New Main
+        m.Show()
+        Assert.Equal("ADMIN", m.btnUserName.Caption)
+        Assert.True(m.RibbonPage_System.Visible)
+        Assert.Equal(CStr(moUpdateScript.CurrentDBVersion_int), CStr(moPublicFunction.GetDBVersion_int()))
+        m.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub WrongPasswordIsRefused()
+        Harness.Start()
+        moPublicValue.CurrUserName = ""
+        Harness.SignIn("ADMIN", "admin")
+        Assert.Contains("Invalid User ID or Password", Harness.Messages)
+        Assert.Equal("", moPublicValue.CurrUserName)
+    End Sub
+
+    <Fact>
+    Public Sub LogoutSignsInAnotherUserAndRibbonFollowsLevel()
+        Harness.Start()
+        Harness.Execute("INSERT INTO Users (UserLoginID, UserName, UserLoginPassword, UserLevel, Status) VALUES ('CASHIER', 'CASHIER', 'pw', 'FIRST LEVEL STAFF', 1)")
+        Harness.OnDialog(Of Login)(Sub(l) Harness.SignInOn(l, "ADMIN", "ADMIN"))
+        Dim m As New Main
+        m.Show()
+        Harness.OnDialog(Of Login)(Sub(l) Harness.SignInOn(l, "CASHIER", "pw"))
+        m.btnLogout.PerformClick()
+        Assert.Equal("CASHIER", m.btnUserName.Caption)
+        Assert.False(m.RibbonPage_System.Visible)
+        m.Dispose()
+    End Sub
+End Class
