@@ -15,6 +15,10 @@ Public Module Harness
     Private ReadOnly answered As New HashSet(Of Form)
     ''' <summary>Texts of the message boxes that the program showed, in order.</summary>
     Public ReadOnly Messages As New List(Of String)
+    ''' <summary>Modal forms that no OnDialog handler took, by type name, in order; each was closed.</summary>
+    Public ReadOnly Opened As New List(Of String)
+    ''' <summary>Errors thrown by OnDialog actions.</summary>
+    Public ReadOnly DialogErrors As New List(Of Exception)
     ''' <summary>What a Yes/No message box is answered.</summary>
     Public Answer As DialogResult = DialogResult.Yes
 
@@ -45,8 +49,17 @@ Public Module Harness
             Dim act As Action(Of Form) = Nothing
             If handlers.TryGetValue(f.GetType(), act) Then
                 handlers.Remove(f.GetType())
-                ' Queued, so that a message box that the action raises is answered by the next tick.
-                f.BeginInvoke(New MethodInvoker(Sub() act(f)))
+                answered.Add(f)
+                ' Queued, so that a message box that the action raises is answered by the next tick;
+                ' an action that fails closes its dialog, so the test goes on to report it.
+                f.BeginInvoke(New MethodInvoker(Sub()
+                                                    Try
+                                                        act(f)
+                                                    Catch ex As Exception
+                                                        DialogErrors.Add(ex)
+                                                        f.Close()
+                                                    End Try
+                                                End Sub))
             ElseIf f.GetType().Name = "MessageBoxForm" AndAlso answered.Add(f) Then
                 Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
                 Messages.Add(CStr(f.GetType().GetField("msgbox_text", flags).GetValue(f)))
@@ -54,6 +67,10 @@ Public Module Harness
                 Dim result = If(buttons = MessageBoxButtons.YesNo OrElse buttons = MessageBoxButtons.YesNoCancel, Answer, DialogResult.OK)
                 ' A message box may belong to a worker thread: close it on its own thread.
                 f.BeginInvoke(New MethodInvoker(Sub() f.DialogResult = result))
+            ElseIf answered.Add(f) Then
+                ' A dialog that the test did not ask for is noted and closed.
+                Opened.Add(f.GetType().Name)
+                f.BeginInvoke(New MethodInvoker(Sub() f.Close()))
             End If
         Next
     End Sub
@@ -94,6 +111,8 @@ Public Module Harness
     Public Sub Start()
         Messages.Clear()
         handlers.Clear()
+        Opened.Clear()
+        DialogErrors.Clear()
         Answer = DialogResult.Yes
         If ticker IsNot Nothing Then ticker.Dispose()
         ticker = New Timer With {.Interval = 50}
