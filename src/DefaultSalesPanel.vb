@@ -4,7 +4,7 @@ Public Class DefaultSalesPanel
         ' The three checks share RadioGroupIndex 1, so they act as radio buttons; cash bill starts
         ' checked.
         If chkCashBill.Checked = True Then
-            My.Settings.DefaultSalesPanel = "CASHBILL"
+            My.Settings.DefaultSalesPanel = "CASH BILL"
 
         ElseIf chkInvoice.Checked = True Then
             My.Settings.DefaultSalesPanel = "INVOICE"

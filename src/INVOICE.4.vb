@@ -208,6 +208,7 @@ Partial Public Class INVOICE
                 For i As Integer = 0 To dtTempDetail.Rows.Count - 1
                     Dim intItemID As Integer = dtTempDetail.Rows(i)("ItemID")
                     Dim dblQuantity As Double = dtTempDetail.Rows(i)("Quantity")
+                    strItemDesc = dtTempDetail.Rows(i)("ItemDesc").ToString
 
                     ' Old quantities are added back to stock before the new rows deduct theirs.
                     ' Together the two steps apply only the net change.

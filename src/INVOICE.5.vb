@@ -114,7 +114,7 @@ Partial Public Class INVOICE
         RefreshGrid_Payment()
         RefreshPaymentStatus()
         Dim TotalAmount As Double = GridColumn_TotalReceiveAmount.SummaryItem.SummaryValue
-        daInvoice.UpdateInvoiceReceivedPaymentAmount(txtMasterCode.Text, -TotalAmount)
+        daInvoice.UpdateInvoiceReceivedPaymentAmount_Direct(txtMasterCode.Text, TotalAmount)
 
     End Sub
 

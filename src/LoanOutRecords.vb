@@ -179,7 +179,7 @@ Public Class LoanOutRecords
     Private Sub RefreshByMonth(ByVal DateFrom As Date, ByVal DateTo As Date)
         Dim mo As New clsSales
         Dim dt As New DataTable
-        dt = mo.GetAllMasteDetail_SalesOrder_Month(DateFrom, DateTo)
+        dt = mo.GetAllMasteDetail_CATEGORY_DateRange("LOAN OUT", DateFrom, DateTo)
         GridControl1.DataSource = dt
     End Sub
 End Class

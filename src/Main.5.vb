@@ -46,7 +46,7 @@ Partial Public Class Main
         Dim mstrSerialNo As String
         Dim mdeSalesPrice As Decimal
         Dim ItemTTDetailMasterID As Integer
-        CSConn.ConnectionString = "workstation id= .\sqlexpress ;packet size=4096;integrated security=SSPI;data source= .\sqlexpress ;persist security info=False;initial catalog=MemberDB"
+        CSConn.ConnectionString = New SqlConnectionStringBuilder(gConnectionStr) With {.InitialCatalog = "MemberDB"}.ConnectionString
 
         CSConn.Open()
 
@@ -130,7 +130,7 @@ Partial Public Class Main
         Dim mstrRemark As String
         Dim SelectCmd As String
 
-        CSConn.ConnectionString = "workstation id= .\sqlexpress ;packet size=4096;integrated security=SSPI;data source= .\sqlexpress ;persist security info=False;initial catalog=MemberDB"
+        CSConn.ConnectionString = New SqlConnectionStringBuilder(gConnectionStr) With {.InitialCatalog = "MemberDB"}.ConnectionString
 
         CSConn.Open()
 
@@ -208,7 +208,7 @@ Partial Public Class Main
         Dim mdecCommision As Decimal
         Dim SelectCmd As String
 
-        CSConn.ConnectionString = "workstation id= .\sqlexpress ;packet size=4096;integrated security=SSPI;data source= .\sqlexpress ;persist security info=False;initial catalog=MemberDB"
+        CSConn.ConnectionString = New SqlConnectionStringBuilder(gConnectionStr) With {.InitialCatalog = "MemberDB"}.ConnectionString
 
         CSConn.Open()
 

@@ -75,6 +75,7 @@ Public Class ReceiveBySerialNo
         cboSupplier.EditValue = dtMaster.Rows(0).Item("SupplierID")
         txtOrderNo.Text = dtMaster.Rows(0).Item("OrderNo").ToString
         txtCode.Text = MasterCode
+        ID = dtMaster.Rows(0).Item("ID") ' Save updates the master by ID; SerialNoItem hands over the serial row's ID
     End Sub
 
     Private Sub RefreshGrid()

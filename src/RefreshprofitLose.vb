@@ -73,7 +73,7 @@ Public Class RefreshprofitLose
             Profit = amount - (Quantity * UnitCost)
 
             '-----------------Calculate Commision-------------------------
-            Commision = daSales.CalculateCommision(Profit, rCnt)
+            Commision = daSales.CalculateCommision(Profit, CInt(dsSales.Tables(0).Rows(i)("SalesPerson")))
 
             stSQL = "UPDATE TTDetail SET Profit = @Profit, Commision = @Commision, UnitCost = @UnitCost WHERE ID = @ID"
             Cmd.CommandText = stSQL

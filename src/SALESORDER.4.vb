@@ -80,6 +80,9 @@ Partial Public Class SALESORDER
             ' marked sold against the order code.
             dtDetail.Rows(tmpNewRowIndex)("ItemDesc") = IIf(txtSerialNo.Text = "", "", txtSerialNo.Text)
             dtDetail.Rows(tmpNewRowIndex)("ItemBrand") = lblItemBrand.Text
+            dtDetail.Rows(tmpNewRowIndex)("GSTAmount") = 0 ' this screen charges no GST; the save reads these three
+            dtDetail.Rows(tmpNewRowIndex)("GSTCode") = ""
+            dtDetail.Rows(tmpNewRowIndex)("SubTotalIncGST") = txtSubTotal.Text
 
             RefreshTTDetail()
             CalculateNetTotal()

@@ -304,6 +304,7 @@ Public Class StudentRegister
                     FeePerMonth = dtSubject.Rows(i)("FeePerMonth").ToString
 
                     DateFrom = dtSubject.Rows(i)("DateFrom")
+                    PaymentDay = dtSubject.Rows(i)("PaymentDay")
                     CommissionSchool = daPaymentRecordas.CalculateTeacherCommision(TeacherID, CDbl(FeePerMonth))
 
                     daSubject.INSERT2TTDetailRegister(RegNo, StudentID, SubjectID, TeacherID, Category, SubjectName, Grade, TeacherName, FeePerMonth, TTDate, DateFrom, DateTo, MonthCount, PaymentDay)
@@ -337,6 +338,8 @@ Public Class StudentRegister
                     Grade = dtSubject.Rows(i)("Grade").ToString
                     TeacherName = dtSubject.Rows(i)("TeacherName").ToString
                     FeePerMonth = dtSubject.Rows(i)("FeePerMonth").ToString
+                    DateFrom = dtSubject.Rows(i)("DateFrom")
+                    PaymentDay = dtSubject.Rows(i)("PaymentDay")
 
                     daSubject.INSERT2TTDetailRegister(RegNo, StudentID, SubjectID, TeacherID, Category, SubjectName, Grade, TeacherName, FeePerMonth, TTDate, DateFrom, DateTo, MonthCount, PaymentDay)
                 Next

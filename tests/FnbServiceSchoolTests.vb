@@ -7,10 +7,7 @@ Public Class FnbServiceSchoolTests
     <Fact>
     Public Sub TableOrderIsBilledAndTheTableIsFreeAgain()
         Harness.Start()
-        Dim list As New ItemList
-        list.Show()
-        AddItem(list, "A001", "10.50", "5")
-        list.Close()
+        PosTests.AddItemWithBarcode("A001", 10.5D, "8880001")
 
         Dim tm As New TableManager ' Main: Table
         tm.Show()
@@ -47,40 +44,51 @@ Public Class FnbServiceSchoolTests
     <Fact>
     Public Sub ServiceAndMaintenanceTicketsShowInTheirRecordsAndReopen()
         Harness.Start()
-        For Each kind In {"SERVICE", "MAINTENANCE"}
-            Dim records As Form = If(kind = "SERVICE", CType(New ServiceRecords, Form), New MaintainRecords)
-            records.Show()
-            Dim fill = Sub(f As Object)
-                           f.cboCustomer.EditValue = 1
-                           f.cboServiceCategory.Text = "REPAIR"
-                           f.cboServiceBy.Text = "ADMIN"
-                           f.cboCaseStatus.Text = "OPEN"
-                           f.txtServiceHour.Text = "1"
-                           f.txtServiceDesc.Text = kind & " TICKET"
-                           f.btnSave.PerformClick()
-                           f.Close()
-                       End Sub
-            Dim reopened As String = Nothing
-            Dim check = Sub(f As Object)
-                            reopened = f.txtServiceDesc.Text
-                            f.Close()
-                        End Sub
-            If kind = "SERVICE" Then
-                Harness.OnDialog(Of ServicesAddEdit)(Sub(f) fill(f))
-            Else
-                Harness.OnDialog(Of MaintainAddEdit)(Sub(f) fill(f))
-            End If
-            CObj(records).btnAdd.PerformClick()
-            Assert.Equal({kind & " TICKET"}, GridValues(CObj(records).GridView1, "ServiceDesc"))
-            If kind = "SERVICE" Then
-                Harness.OnDialog(Of ServicesAddEdit)(Sub(f) check(f))
-            Else
-                Harness.OnDialog(Of MaintainAddEdit)(Sub(f) check(f))
-            End If
-            CObj(records).btnEdit.PerformClick()
-            Assert.Equal(kind & " TICKET", reopened)
-            records.Close()
-        Next
+        Dim sr As New ServiceRecords ' Main: Service Records
+        sr.Show()
+        Harness.OnDialog(Of ServicesAddEdit)(Sub(f)
+                                                 f.cboCustomer.EditValue = 1
+                                                 f.cboServiceCategory.Text = "GENERAL"
+                                                 f.cboServiceBy.Text = "ADMIN"
+                                                 f.cboCaseStatus.Text = "PENDING"
+                                                 f.txtServiceHour.Text = "1"
+                                                 f.txtServiceDesc.Text = "SERVICE TICKET"
+                                                 f.btnSave.PerformClick()
+                                                 f.Close()
+                                             End Sub)
+        sr.btnAdd.PerformClick()
+        Assert.Equal({"SERVICE TICKET"}, GridValues(sr.GridView1, "ServiceDesc"))
+        Dim reopened As String = Nothing
+        Harness.OnDialog(Of ServicesAddEdit)(Sub(f)
+                                                 reopened = f.txtServiceDesc.Text
+                                                 f.Close()
+                                             End Sub)
+        sr.btnEdit.PerformClick()
+        Assert.Equal("SERVICE TICKET", reopened)
+        sr.Close()
+
+        Dim mr As New MaintainRecords ' Main: Maintanance Records
+        mr.Show()
+        Assert.Equal(0, mr.GridView1.RowCount)
+        Harness.OnDialog(Of MaintainAddEdit)(Sub(f)
+                                                 f.cboCustomer.EditValue = 1
+                                                 f.cboServiceCategory.Text = "GENERAL"
+                                                 f.cboServiceBy.Text = "ADMIN"
+                                                 f.cboCaseStatus.Text = "PENDING"
+                                                 f.txtServiceHour.Text = "1"
+                                                 f.txtServiceDesc.Text = "MAINTENANCE TICKET"
+                                                 f.btnSave.PerformClick()
+                                                 f.Close()
+                                             End Sub)
+        mr.btnAdd.PerformClick()
+        Assert.Equal({"MAINTENANCE TICKET"}, GridValues(mr.GridView1, "ServiceDesc"))
+        Harness.OnDialog(Of MaintainAddEdit)(Sub(f)
+                                                 reopened = f.txtServiceDesc.Text
+                                                 f.Close()
+                                             End Sub)
+        mr.btnEdit.PerformClick()
+        Assert.Equal("MAINTENANCE TICKET", reopened)
+        mr.Close()
     End Sub
 
     Private Shared Function AddStudentRegisteredWith(ParamArray teachers As String()) As Integer

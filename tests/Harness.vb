@@ -75,19 +75,11 @@ Public Module Harness
         Next
     End Sub
 
-    Private Function FreePort() As Integer
-        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        l.Start()
-        Dim p = CType(l.LocalEndpoint, Net.IPEndPoint).Port
-        l.Stop()
-        Return p
-    End Function
-
     Private Sub StartServer(dataDir As String)
         StopServer()
-        port = FreePort()
         Dim exe = Path.Combine(Root, "stubs", "SqlServer", "bin", "Debug", "net48", "SqlServer.exe")
-        Dim psi As New ProcessStartInfo("mono", """" & exe & """ " & port & " """ & dataDir & """")
+        ' Port 0: the server takes a free port and says which.
+        Dim psi As New ProcessStartInfo("mono", """" & exe & """ 0 """ & dataDir & """")
         psi.UseShellExecute = False
         psi.RedirectStandardOutput = True
         psi.RedirectStandardError = True
@@ -96,7 +88,10 @@ Public Module Harness
         Do
             Dim line = server.StandardOutput.ReadLine()
             If line Is Nothing Then Throw New Exception("the stand-in SQL server did not start")
-            If line.Contains("listening") Then Exit Do
+            If line.Contains("listening") Then
+                port = CInt(line.Substring(line.LastIndexOf(":"c) + 1))
+                Exit Do
+            End If
         Loop
     End Sub
 

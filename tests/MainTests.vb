@@ -5,14 +5,19 @@ Imports System.Threading
 ''' <summary>The sweep: every ribbon item of Main that has an ItemClick handler opens its screen.</summary>
 <Collection("db")>
 Public Class MainTests
-    ' The imports connect to ".\sqlexpress" with Windows sign-in (integrated security=SSPI), which
-    ' Mono's SqlClient can't use; they are clicked but left out of the assertion.
-    Private Shared ReadOnly Unreachable As String() = {"btnImportSerialNo", "btnImportCustomer", "btnImportSalesPerson"}
+    ' The imports read the MemberDB catalog; where they connect to ".\sqlexpress" with Windows
+    ' sign-in (integrated security=SSPI), which Mono's SqlClient can't use, that connection error
+    ' is left out of the assertion.
+    Private Shared ReadOnly ImportItems As String() = {"btnImportSerialNo", "btnImportCustomer", "btnImportSalesPerson"}
 
     <Fact>
     Public Sub EveryRibbonItemOpensItsScreen()
         Harness.Start()
+        ' Shown, through its start and Login, as the program opens it: MDI children load only in a
+        ' parent that has a window.
+        Harness.OnDialog(Of Login)(Sub(l) Harness.SignInOn(l, "ADMIN", "ADMIN"))
         Dim m As New Main
+        m.Show()
         Dim clickEvent = GetType(DevExpress.XtraBars.BarItem).GetField("ItemClickEvent", BindingFlags.NonPublic Or BindingFlags.Instance)
         Dim items = (From f In GetType(Main).GetFields(BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
                      Where GetType(DevExpress.XtraBars.BarItem).IsAssignableFrom(f.FieldType)
@@ -48,11 +53,12 @@ Public Class MainTests
                     End Try
                 Next
                 Application.DoEvents()
-                Dim errors = Harness.Messages.Skip(seen).Where(Function(t) Regex.IsMatch(t, "(?i)error|exception|invalid|syntax|no such|not set|could not|cannot|failed|conversion")).ToList()
+                Dim errors = Harness.Messages.Skip(seen).Where(Function(t) Regex.IsMatch(t, "(?i)error|exception|invalid|incorrect|syntax|ambiguous|no such|not set|not supported|does not exist|could not|cannot|failed|conversion")).ToList()
                 errors.AddRange(thrown.Select(Function(ex) ex.GetType().Name & ": " & ex.Message))
                 errors.AddRange(Harness.DialogErrors.Select(Function(ex) ex.Message))
                 Harness.DialogErrors.Clear()
-                If errors.Count > 0 AndAlso Not Unreachable.Contains(x.Name) Then failures.Add(x.Name & ": " & String.Join(" | ", errors))
+                If ImportItems.Contains(x.Name) Then errors.RemoveAll(Function(t) t.Contains("Snix_Connect"))
+                If errors.Count > 0 Then failures.Add(x.Name & ": " & String.Join(" | ", errors))
             Next
         Finally
             RemoveHandler Application.ThreadException, onThread

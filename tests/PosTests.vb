@@ -4,35 +4,19 @@
 ''' </summary>
 <Collection("db")>
 Public Class PosTests
-    Private Shared Sub AddItemWithBarcode(list As ItemList, code As String, price As String, barcode As String)
-        Harness.OnDialog(Of ItemDetail)(Sub(d)
-                                            d.cboCategory.EditValue = CInt(Harness.Scalar("SELECT ID FROM Category_Item WHERE CategoryName = 'GENERAL'"))
-                                            d.txtItemCode.Text = code
-                                            d.txtBarcode.Text = barcode
-                                            d.txtItemName.Text = "ITEM " & code
-                                            d.txtUnitCost.Text = "4"
-                                            d.txtUnitPrice.Text = price
-                                            d.txtPoint.Text = "0"
-                                            d.txtLastSellingPrice.Text = price
-                                            d.txtBalanceQty.Text = "10"
-                                            d.txtWarrantyMonth.Text = "0"
-                                            d.txtReOrderLevel.Text = "0"
-                                            d.cboPurchaseTax.EditValue = CInt(Harness.Scalar("SELECT ID FROM GSTSetting WHERE GSTCode = 'NR'"))
-                                            d.cboSuppllyTax.EditValue = CInt(Harness.Scalar("SELECT ID FROM GSTSetting WHERE GSTCode = 'ES'"))
-                                            d.btnSave.PerformClick()
-                                        End Sub)
-        list.btnAdd.PerformClick()
+    ''' <summary>An item with a barcode, zero-rated, through the program's item class.</summary>
+    Friend Shared Sub AddItemWithBarcode(code As String, price As Decimal, barcode As String)
+        Dim daItem As New clsItem
+        daItem.INSERT2Items(CInt(Harness.Scalar("SELECT ID FROM Category_Item WHERE CategoryName = 'GENERAL'")), code, barcode, "ITEM " & code, 4, price, 0, price, "", New Byte() {}, 10, 0, 1, Now, "ADMIN", 0, "", False, False, _
+                            CInt(Harness.Scalar("SELECT ID FROM GSTSetting WHERE GSTCode = 'NR'")), CInt(Harness.Scalar("SELECT ID FROM GSTSetting WHERE GSTCode = 'ES'")))
     End Sub
 
     <Fact>
     Public Sub ItemsAreSoldByButtonAndBarcodeAndTheBillIsSaved()
         Harness.Start()
-        Dim list As New ItemList
-        list.Show()
-        AddItemWithBarcode(list, "A001", "10.50", "8880001")
-        AddItemWithBarcode(list, "A002", "20", "8880002")
-        AddItemWithBarcode(list, "C003", "7", "8880003")
-        list.Close()
+        AddItemWithBarcode("A001", 10.5D, "8880001")
+        AddItemWithBarcode("A002", 20D, "8880002")
+        AddItemWithBarcode("C003", 7D, "8880003")
 
         Dim pos As New POSSALE ' as Main's POS
         pos.Action = "ADD"

@@ -59,10 +59,8 @@ Public Class PrintTests
         rm.txtReportName.Text = name
         rm.cboFileName.Text = file
         rm.btnSave.PerformClick()
-        Dim t = Now
-        Do While CInt(Harness.Scalar("SELECT COUNT(*) FROM Reports WHERE ReportName = '" & name & "'")) = 0 AndAlso (Now - t).TotalSeconds < 20
-            Application.DoEvents()
-        Loop
+        ' The save runs on a worker thread that clears the name once the grid is refreshed.
+        Harness.WaitFor(Function() rm.txtReportName.Text = "")
         rm.Close()
     End Sub
 

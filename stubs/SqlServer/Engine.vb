@@ -19,7 +19,7 @@ Partial Public Class Session
         CloseDb()
         Db = name
         Attached.Clear()
-        Conn = New SqliteConnection("Data Source=" & Catalog.FileOf(name) & ";Version=3;")
+        Conn = New SqliteConnection("Data Source=" & Catalog.FileOf(name) & ";Version=3;Journal Mode=WAL;") ' Mono.Data.Sqlite would set DELETE mode, which waits for every other session that attached this file
         Conn.Open()
         Dim q = "'" & name.Replace("'", "''") & "'"
         Dim kinds = "CASE type WHEN 'table' THEN 'U' WHEN 'view' THEN 'V' ELSE 'K' END"
@@ -316,6 +316,7 @@ Partial Public Class Session
         ElseIf f.IsW("DECLARE") Then
             Throw New SqlError(50000, "DECLARE is not supported by this server.")
         Else
+            If f.IsW("SELECT") Then t = QualifyOrderBy(t)
             Dim sql = tr.Emit(t)
             Attach(tr.ReferencedDbs)
             RunSql(sql, prm, doneTok, f.IsW("INSERT", "UPDATE", "DELETE"))

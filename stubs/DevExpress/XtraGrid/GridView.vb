@@ -246,6 +246,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 Dim n = RowCount
                 mFocused = If(n = 0, GridControl.InvalidRowHandle, Math.Max(0, Math.Min(value, n - 1)))
                 SyncCurrent()
+                SyncBindings()
             End Set
         End Property
 
@@ -390,7 +391,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Friend Sub GridCurrentChanged()
             If mBuilding OrElse mGrid.Grid.CurrentCell Is Nothing Then Return
             Dim r = mGrid.Grid.CurrentCell.RowIndex
-            If IsValidRow(r) Then mFocused = r
+            If IsValidRow(r) Then mFocused = r : SyncBindings()
         End Sub
 
         Private Sub SyncCurrent()
