@@ -140,6 +140,9 @@ Partial Public Class CASHBILL
                 dtDetail.Rows(i).Item("Commision") = 0
                 dtDetail.Rows(i).Item("Profit") = 0
                 dtDetail.Rows(i).Item("WarrantyMonth") = 0
+                dtDetail.Rows(i).Item("GSTAmount") = 0
+                dtDetail.Rows(i).Item("GSTCode") = ""
+                dtDetail.Rows(i).Item("SubTotalIncGST") = dtOrder.Rows(i).Item("SubTotal")
             Next
 
             Me.GridControl1.DataSource = Me.dtDetail

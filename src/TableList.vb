@@ -129,7 +129,6 @@ Public Class TableList
         frm.Action = "PASS"
         frm.dtPax = dtPax
         frm.dtOrder = dtOrder
-        AddHandler frm.Load, AddressOf CashBill_Load
         frm.ShowDialog()
         If moPublicValue.FGT_CashBillSaveYesNo Then
             moPublicValue.FGT_CashBillSaveYesNo = False
@@ -140,20 +139,6 @@ Public Class TableList
         End If
         RefreshTables()
         OpenTable(TableNo)
-    End Sub
-
-    ''' <summary>
-    ''' Runs after the cash bill has taken the order: table orders carry no GST, so each line is
-    ''' zero-rated (T0), its GST-inclusive subtotal being its subtotal.
-    ''' </summary>
-    Private Sub CashBill_Load(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim dt As DataTable = TryCast(CType(sender, CASHBILL).GridControl1.DataSource, DataTable)
-        If dt Is Nothing Then Exit Sub
-        For Each dr As DataRow In dt.Rows
-            If IsDBNull(dr("GSTAmount")) Then dr("GSTAmount") = 0
-            If IsDBNull(dr("GSTCode")) Then dr("GSTCode") = "T0"
-            If IsDBNull(dr("SubTotalIncGST")) Then dr("SubTotalIncGST") = dr("SubTotal")
-        Next
     End Sub
 
     Private Sub btnCancelTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelTable.Click

@@ -49,7 +49,7 @@ Public Module Harness
             Dim act As Action(Of Form) = Nothing
             If handlers.TryGetValue(f.GetType(), act) Then
                 handlers.Remove(f.GetType())
-                answered.Add(f)
+                Remember(f)
                 ' Queued, so that a message box that the action raises is answered by the next tick;
                 ' an action that fails closes its dialog, so the test goes on to report it.
                 f.BeginInvoke(New MethodInvoker(Sub()
@@ -60,19 +60,45 @@ Public Module Harness
                                                         f.Close()
                                                     End Try
                                                 End Sub))
-            ElseIf f.GetType().Name = "MessageBoxForm" AndAlso answered.Add(f) Then
-                Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
-                Messages.Add(CStr(f.GetType().GetField("msgbox_text", flags).GetValue(f)))
-                Dim buttons = CType(f.GetType().GetField("msgbox_buttons", flags).GetValue(f), MessageBoxButtons)
-                Dim result = If(buttons = MessageBoxButtons.YesNo OrElse buttons = MessageBoxButtons.YesNoCancel, Answer, DialogResult.OK)
-                ' A message box may belong to a worker thread: close it on its own thread.
-                f.BeginInvoke(New MethodInvoker(Sub() f.DialogResult = result))
-            ElseIf answered.Add(f) Then
+            ElseIf f.GetType().Name = "MessageBoxForm" Then
+                ' Answered by AnswerMessageBoxes.
+            ElseIf Remember(f) Then
                 ' A dialog that the test did not ask for is noted and closed.
                 Opened.Add(f.GetType().Name)
                 f.BeginInvoke(New MethodInvoker(Sub() f.Close()))
             End If
         Next
+    End Sub
+
+    ''' <summary>True the first time a form is seen.</summary>
+    Private Function Remember(f As Form) As Boolean
+        SyncLock answered
+            Return answered.Add(f)
+        End SyncLock
+    End Function
+
+    ''' <summary>
+    ''' Answers every message box, whichever thread shows it (the program shows some from worker
+    ''' threads), by posting the answer to the thread that owns it.
+    ''' </summary>
+    Private Sub AnswerMessageBoxes()
+        Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
+        Do
+            Threading.Thread.Sleep(50)
+            Try
+                For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                    If f.GetType().Name <> "MessageBoxForm" OrElse Not f.Modal OrElse Not f.IsHandleCreated OrElse Not Remember(f) Then Continue For
+                    SyncLock Messages
+                        Messages.Add(CStr(f.GetType().GetField("msgbox_text", flags).GetValue(f)))
+                    End SyncLock
+                    Dim buttons = CType(f.GetType().GetField("msgbox_buttons", flags).GetValue(f), MessageBoxButtons)
+                    Dim result = If(buttons = MessageBoxButtons.YesNo OrElse buttons = MessageBoxButtons.YesNoCancel, Answer, DialogResult.OK)
+                    f.BeginInvoke(New MethodInvoker(Sub() f.DialogResult = result))
+                Next
+            Catch ex As InvalidOperationException
+                ' The form list changed while it was read: read it again next time.
+            End Try
+        Loop
     End Sub
 
     Private Sub StartServer(dataDir As String)
@@ -114,6 +140,8 @@ Public Module Harness
         ticker.Start()
         If template Is Nothing Then
             AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() StopServer()
+            Dim answerer As New Threading.Thread(AddressOf AnswerMessageBoxes) With {.IsBackground = True}
+            answerer.Start()
             template = Path.Combine(Path.GetTempPath(), "syvaro-template-" & Process.GetCurrentProcess().Id)
             Directory.CreateDirectory(template)
             StartServer(template)
@@ -169,7 +197,9 @@ Public Module Harness
         Dim until = Now.AddSeconds(seconds)
         Do Until condition()
             If Now > until Then Throw New TimeoutException("condition not met")
-            Application.DoEvents()
+            ' While a worker thread's dialog is up, that thread alone pumps the window system:
+            ' Mono's is not safe for two threads pumping at once.
+            If Not Application.OpenForms.Cast(Of Form).ToArray().Any(Function(f) f.InvokeRequired) Then Application.DoEvents()
             Threading.Thread.Sleep(20)
         Loop
     End Sub

@@ -5,11 +5,6 @@ Imports System.Threading
 ''' <summary>The sweep: every ribbon item of Main that has an ItemClick handler opens its screen.</summary>
 <Collection("db")>
 Public Class MainTests
-    ' The imports read the MemberDB catalog; where they connect to ".\sqlexpress" with Windows
-    ' sign-in (integrated security=SSPI), which Mono's SqlClient can't use, that connection error
-    ' is left out of the assertion.
-    Private Shared ReadOnly ImportItems As String() = {"btnImportSerialNo", "btnImportCustomer", "btnImportSalesPerson"}
-
     <Fact>
     Public Sub EveryRibbonItemOpensItsScreen()
         Harness.Start()
@@ -57,7 +52,6 @@ Public Class MainTests
                 errors.AddRange(thrown.Select(Function(ex) ex.GetType().Name & ": " & ex.Message))
                 errors.AddRange(Harness.DialogErrors.Select(Function(ex) ex.Message))
                 Harness.DialogErrors.Clear()
-                If ImportItems.Contains(x.Name) Then errors.RemoveAll(Function(t) t.Contains("Snix_Connect"))
                 If errors.Count > 0 Then failures.Add(x.Name & ": " & String.Join(" | ", errors))
             Next
         Finally
