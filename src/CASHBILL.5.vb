@@ -157,7 +157,7 @@ Partial Public Class CASHBILL
                 ' same bill code.
                 daSales.DELETE2TTDetail(MasterCode)
 
-                daMember.UpdateMemberPoint(CustomerID, -(dtTempMaster.Rows(0)("CustomerID") + dtTempMaster.Rows(0)("UsedCreditAmount")))
+                daMember.UpdateMemberPoint(CustomerID, -(dtTempMaster.Rows(0)("NetAmount") + dtTempMaster.Rows(0)("UsedCreditAmount")))
                 ' This returns the credit the bill used when it was loaded, before the edited
                 ' amount is taken off below.
                 daMember.UpdateMemberCredit(CustomerID, dtTempMaster.Rows(0)("UsedCreditAmount"))

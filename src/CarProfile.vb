@@ -44,6 +44,7 @@ Public Class CarProfile
     Private Sub btnAddCustomer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddCustomer.Click
         Dim oCustf As New CustomerDetail
         oCustf.Action = "ADD"
+        oCustf.ShowDialog()
         LoadDataToLookUpEdit("SELECT * FROM CustomerListView WHERE Status = 1 ORDER BY Name", "ID", "Name", "Name", cboCustomerName)
     End Sub
 

@@ -124,6 +124,9 @@ Public Class SalesTests
         Assert.Equal({"A001"}, Harness.Rows("SELECT ItemCode FROM TTDetail WHERE MasterCode = '" & code & "'").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
         Assert.Equal(5, CInt(Harness.Scalar("SELECT BalanceQty FROM Items WHERE ItemCode = 'A002'")))
         Assert.Equal(CDec(edit.lblNetTotal2.Text), CDec(Harness.Scalar("SELECT Amount FROM TTDetailPayment WHERE BillNo = '" & code & "'")))
+        ' The old bill's points are taken back before the edited bill's are given.
+        Dim edited = Harness.Rows("SELECT NetAmount, UsedCreditAmount FROM TTMaster WHERE MasterCode = '" & code & "'").Rows(0)
+        Assert.Equal(CInt(CDec(edited(0)) + CDec(edited(1))), CInt(Harness.Scalar("SELECT Point FROM Customer WHERE Name = 'DAVID'")))
         edit.Close()
         records.Close()
         m.Dispose()
