@@ -12,7 +12,7 @@ Public Class CustomerDetail
     Dim TempCardNo As String = ""
     Dim TempNRIC As String = ""
     Dim Point As Integer
-    Dim Credit As Integer
+    Dim Credit As Decimal
     Dim Picture As Byte()
 
     Private Sub CustomerDetail_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -57,7 +57,7 @@ Public Class CustomerDetail
         txtAddress4.Text = r("Address4").ToString
         txtRemarks.Text = r("Remarks").ToString
         Point = CInt(Nz(r("Point"), 0))
-        Credit = CInt(Nz(r("Credit"), 0))
+        Credit = CDec(Nz(r("Credit"), 0))
         If Not IsDBNull(r("Picture")) Then Picture = r("Picture")
         lblPoint.Text = "Point : " & Point
         lblCredit.Text = "Credit : " & Credit

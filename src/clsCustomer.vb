@@ -453,7 +453,7 @@ Public Class clsCustomer
                                             ByVal Email As String, _
                                             ByVal Picture As Byte(), _
                                             ByVal Point As Integer, _
-                                            ByVal Credit As Integer, _
+                                            ByVal Credit As Decimal, _
                                             ByVal Remarks As String, _
                                              ByVal FaxNo As String, _
                                             ByVal NRIC As String, _

@@ -98,6 +98,15 @@ Public Class PartyTests
         add.ShowDialog()
         Assert.Equal(before, afterRefused)
         Assert.Equal(before + 1, CInt(Harness.Scalar("SELECT COUNT(*) FROM Customer")))
+        Dim tu As New Topup ' credit of 50 and 25.50, as Main's TOPUP
+        tu.Show()
+        tu.txtMemberCardNo.Text = CStr(Harness.Scalar("SELECT MemberCardNo FROM Customer WHERE Name = 'ALICE'"))
+        PressKey(tu.txtMemberCardNo, Keys.Enter)
+        For Each amount In {"50", "25.50"}
+            tu.txtAmount.Text = amount
+            tu.btnTopUp.PerformClick()
+        Next
+        tu.Close()
 
         Dim list As New CustomerList
         list.Show()
@@ -114,6 +123,7 @@ Public Class PartyTests
         Assert.Equal("0123", mobile)
         Assert.Contains("ALICE TAN", GridValues(list.GridView1, "Name"))
         Assert.DoesNotContain("ALICE", GridValues(list.GridView1, "Name"))
+        Assert.Equal(75.5D, CDec(Harness.Scalar("SELECT Credit FROM Customer WHERE Name = 'ALICE TAN'")))
         list.Close()
     End Sub
 
