@@ -95,10 +95,11 @@ Public Class AddPayment
         txtMasterCode.Text = dttabpayment.Rows(0)("Code").ToString
         cboCustomer.EditValue = dttabpayment.Rows(0)("CustomerID")
         txtBankName.Text = dttabpayment.Rows(0)("BankName").ToString
-        txtAmount.Text = dttabpayment.Rows(0)("Amount")
         txtCheque.Text = dttabpayment.Rows(0)("ChequeNo").ToString
         cboDate.DateTime = dttabpayment.Rows(0)("TTDate")
         cboBillNo.Text = dttabpayment.Rows(0)("BillNo")
+        ' Set after the bill, whose handler fills in the bill's amount, so the payment's own amount shows.
+        txtAmount.Text = dttabpayment.Rows(0)("Amount")
 
         cboPaymentMethod.Text = dttabpayment.Rows(0)("PaymentMethod").ToString
 

@@ -115,12 +115,16 @@ Public Class PrintTests
 
     <Fact>
     Public Sub PaymentRecordsListTwoPaymentsMadeThroughAddPayment()
-        Harness.Start()
+        Dim bob = Setup()
+        Dim inv = Invoice(bob, "4") ' 42.40
+        Dim bill = inv.txtMasterCode.Text
+        inv.Close()
         For Each amount In {"15", "25"}
             Dim p As New AddPayment
             p.Action = "ADD"
             p.Show()
-            p.cboCustomer.EditValue = 1
+            p.cboCustomer.EditValue = bob
+            If amount = "15" Then p.cboBillNo.Text = bill
             p.cboPaymentMethod.Text = "CASH"
             p.txtAmount.Text = amount
             p.btnSave.PerformClick()
@@ -130,6 +134,19 @@ Public Class PrintTests
         records.Show()
         Assert.Equal(2, records.GridView1.RowCount)
         Assert.Equal(40D, CDec(records.GridView1.GetRowCellValue(0, records.GridView1.Columns("Amount"))) + CDec(records.GridView1.GetRowCellValue(1, records.GridView1.Columns("Amount"))))
+        Assert.Equal(15D, CDec(Harness.Scalar("SELECT ReceivedAmount FROM TTMaster WHERE MasterCode = '" & bill & "'")))
+        ' Edit the bill's 15.00 payment to 20.00: the screen shows 15.00 and the bill then has 20.00.
+        records.GridView1.FocusedRowHandle = If(CStr(records.GridView1.GetRowCellValue(0, records.GridView1.Columns("BillNo"))) = bill, 0, 1)
+        Dim shown As String = Nothing
+        Harness.OnDialog(Of AddPayment)(Sub(e)
+                                            shown = e.txtAmount.Text
+                                            e.txtAmount.Text = "20"
+                                            e.btnSave.PerformClick()
+                                            e.Close()
+                                        End Sub)
+        records.btnEdit.PerformClick()
+        Assert.Equal(15D, CDec(shown))
+        Assert.Equal(20D, CDec(Harness.Scalar("SELECT ReceivedAmount FROM TTMaster WHERE MasterCode = '" & bill & "'")))
         records.Close()
     End Sub
 
