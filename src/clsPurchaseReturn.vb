@@ -209,8 +209,8 @@ Public Class clsPurchaseReturn
             Dim TotalAmount As Double
             Dim dtmaster As New DataTable
             Dim dtdetail As New DataTable
-            dtmaster = sales.GetMasterDetail(MasterCode)
-            dtdetail = sales.GetTTDetail(MasterCode)
+            dtmaster = GetMasterDetailByMasterCode(MasterCode)
+            dtdetail = GetTTDetail(MasterCode)
             CustomerID = dtmaster.Rows(0)("CustomerID")
             TotalAmount = dtmaster.Rows(0)("NetAmount")
             Dim UsedCreditAmount As Double = dtmaster.Rows(0)("UsedCreditAmount")

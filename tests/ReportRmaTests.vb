@@ -218,6 +218,9 @@ Public Class ReportRmaTests
         Dim perf = CType(pf.ChartControl1.DataSource, DataTable)
         Assert.Equal(20D, CDec(perf.Rows(0)("Value")))
         Assert.Equal(Now.Month, CInt(perf.Rows(0)("Argument")))
+        pf.cboDateFrom.DateTime = Now.AddDays(-2)
+        pf.btnShow.PerformClick() ' again, other dates
+        Assert.Equal(20D, CDec(CType(pf.ChartControl1.Controls.OfType(Of DataGridView)().Single().DataSource, DataTable).Rows(0)("Sales")))
 
         Dim sp = Open(Of SalesPersonPeformance)(Sub(m) m.btnSalesPersonPerformance.PerformClick())
         sp.cboDateFrom.DateTime = Now.AddDays(-1)
@@ -225,6 +228,9 @@ Public Class ReportRmaTests
         sp.cboSalesPerson.EditValue = 1
         sp.btnShow.PerformClick()
         Assert.Equal(20D, CDec(CType(sp.ChartControl1.DataSource, DataTable).Rows(0)("Value")))
+        sp.cboDateFrom.DateTime = Now.AddDays(-2)
+        sp.btnShow.PerformClick() ' again, other dates
+        Assert.Equal(20D, CDec(CType(sp.ChartControl1.Controls.OfType(Of DataGridView)().Single().DataSource, DataTable).Rows(0)("Series 1")))
     End Sub
 
     <Fact>
@@ -325,6 +331,10 @@ Public Class ReportRmaTests
         SaveRma(Open(Of RMAPurchaseReturn)(Sub(m) m.btnPurchaseReturn.PerformClick()))
         Dim pr = Open(Of RMAPurchaseReturnRecords)(Sub(m) m.BarButtonItem1.PerformClick())
         Assert.Equal(1, pr.GridView1.RowCount)
+        pr.btnDelete.PerformClick()
+        Assert.Contains("Cancel Successfully", Harness.Messages)
+        Assert.Equal(1, CInt(Harness.Scalar("SELECT Cancelled FROM TTMasterPurchaseReturn")))
+        Assert.Equal({"1"}, GridValues(pr.GridView1, "Cancelled"))
         pr.Close()
     End Sub
 

@@ -69,7 +69,7 @@ Namespace DevExpress.XtraCharts
         Public Property Name As String
         Public Property Label As SeriesLabelBase
         Public Property View As SeriesViewBase
-        Public ReadOnly Property ValueDataMembers As New BarCollection(Of String)
+        Public ReadOnly Property ValueDataMembers As New ValueDataMemberCollection
 
         Public Sub New()
             ValueDataMembers.Notify = Sub() Chart?.ShowData()
@@ -84,6 +84,15 @@ Namespace DevExpress.XtraCharts
                 Chart?.ShowData()
             End Set
         End Property
+    End Class
+
+    ''' <summary>A series' value columns: AddRange sets them, replacing those set before.</summary>
+    Partial Public Class ValueDataMemberCollection
+        Inherits BarCollection(Of String)
+        Public Shadows Sub AddRange(items As IEnumerable(Of String))
+            Clear()
+            MyBase.AddRange(items)
+        End Sub
     End Class
 
     Partial Public Class BorderOptions
