@@ -333,20 +333,21 @@ Partial Public Class Order
             End If
 
             Dim dtSpec As New DataTable
-            ' The customer must have at least one saved prescription, or Rows(0) throws. The
-            ' latest NEW readings become this order's OLD readings.
+            ' The latest NEW readings of the customer's last order become this order's OLD
+            ' readings; a customer's first order has none, so the OLD boxes stay as they are.
             dtSpec = daSalesOrder.GetCustomerLatestSpec(moPublicValue.FGT_MemberID)
 
-            txtSPH_R_OLD.Text = dtSpec.Rows(0)("SPH_R_NEW").ToString
-            txtSPH_L_OLD.Text = dtSpec.Rows(0)("SPH_L_NEW").ToString
-            txtCYL_R_OLD.Text = dtSpec.Rows(0)("CYL_R_NEW").ToString
-            txtCYL_L_OLD.Text = dtSpec.Rows(0)("CYL_L_NEW").ToString
-            txtAX_R_OLD.Text = dtSpec.Rows(0)("AX_R_NEW").ToString
-            txtAX_L_OLD.Text = dtSpec.Rows(0)("AX_L_NEW").ToString
-            txtADD_R_OLD.Text = dtSpec.Rows(0)("ADD_R_NEW").ToString
-            txtADD_L_OLD.Text = dtSpec.Rows(0)("ADD_L_NEW").ToString
+            If dtSpec.Rows.Count > 0 Then
+                txtSPH_R_OLD.Text = dtSpec.Rows(0)("SPH_R_NEW").ToString
+                txtSPH_L_OLD.Text = dtSpec.Rows(0)("SPH_L_NEW").ToString
+                txtCYL_R_OLD.Text = dtSpec.Rows(0)("CYL_R_NEW").ToString
+                txtCYL_L_OLD.Text = dtSpec.Rows(0)("CYL_L_NEW").ToString
+                txtAX_R_OLD.Text = dtSpec.Rows(0)("AX_R_NEW").ToString
+                txtAX_L_OLD.Text = dtSpec.Rows(0)("AX_L_NEW").ToString
+                txtADD_R_OLD.Text = dtSpec.Rows(0)("ADD_R_NEW").ToString
+                txtADD_L_OLD.Text = dtSpec.Rows(0)("ADD_L_NEW").ToString
+            End If
 
-            ' CustomerID is set only after the details and prescription load without error.
             Me.CustomerID = moPublicValue.FGT_MemberID
 
             ' Cleared so that closing the dialog later without a pick fails the > 0 check instead

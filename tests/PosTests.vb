@@ -62,16 +62,35 @@ Public Class PosTests
     <Fact>
     Public Sub SalesOrderIsSavedBySave2()
         Harness.Start()
-        Dim o As New Order ' as Main's Sales Order (OOS mode)
-        o.Action = "ADD"
-        o.Show()
-        o.txtName.Text = "CAROL"
-        o.txtICNo.Text = "800101015555"
-        o.txtAddress1.Text = "1 JALAN"
-        o.txtPriceFrame.Text = "100"
-        o.btnSave2.PerformClick()
-        Assert.Equal("CAROL", CStr(Harness.Scalar("SELECT Name FROM Orders WHERE SONo = '" & o.txtCode.Text & "'")))
-        Assert.False(o.btnSave2.Enabled)
-        o.Close()
+        AddMember("C001", "CAROL") ' a new customer: her first order has no earlier readings
+        Dim carol = CInt(Harness.Scalar("SELECT ID FROM Customer WHERE MemberCardNo = 'C001'"))
+        ' Main as the start shows it: the default instance, which Transfer names as the bill's MdiParent.
+        Harness.OnDialog(Of Login)(Sub(l) Harness.SignInOn(l, "ADMIN", "ADMIN"))
+        SYVARO.My.MyProject.Forms.Main = Nothing
+        Dim m = SYVARO.My.MyProject.Forms.Main
+        m.Show()
+        Dim code As String = Nothing
+        Harness.OnDialog(Of Order)(Sub(o)
+                                       Harness.OnDialog(Of LoadCustomer)(Sub(l)
+                                                                             l.txtSearch.Text = "C001"
+                                                                             l.btnSelect.PerformClick()
+                                                                         End Sub)
+                                       o.btnLoadCustomer.PerformClick()
+                                       o.txtICNo.Text = "800101015555"
+                                       o.txtAddress1.Text = "1 JALAN"
+                                       o.txtPriceFrame.Text = "100"
+                                       o.btnSave2.PerformClick()
+                                       code = o.txtCode.Text
+                                       o.btnTransferToCashSales.PerformClick() ' closes the order and opens the bill
+                                       o.Close() ' (for a failed save or transfer, which leaves it open)
+                                   End Sub)
+        m.btnSalesOrder.PerformClick() ' Sales Order (OOS mode), modal
+        Assert.Empty(Harness.DialogErrors)
+        Assert.Equal("CAROL", CStr(Harness.Scalar("SELECT Name FROM Orders WHERE SONo = '" & code & "'")))
+        Assert.Equal(carol, CInt(Harness.Scalar("SELECT CustomerID FROM Orders WHERE SONo = '" & code & "'")))
+        Assert.Equal(carol, CInt(Harness.Scalar("SELECT CustomerID FROM TTMaster WHERE Category = 'CASH BILL' AND OrderNo = '" & code & "'")))
+        Dim bill = m.MdiChildren.OfType(Of CASHBILL).Single()
+        Assert.Equal("CAROL", bill.cboCustomer.Text)
+        SYVARO.My.MyProject.Forms.Main = Nothing
     End Sub
 End Class
