@@ -92,7 +92,7 @@ Partial Public Class FNB
             dtDetail.Rows(iRow).Item("ItemBrand") = dtItem.Rows(0).Item("ItemBrand").ToString
 
             Me.GridControl1.DataSource = dtDetail
-
+            CalculateSubTotal()
 
             Me.txtBarcode.Text = ""
             Me.txtBarcode.Focus()
@@ -161,7 +161,7 @@ Partial Public Class FNB
         Me.PanelBackground.Visible = True
         Me.PanelBackground.BringToFront()
         Dim page As New FNB_Payment
-
+        page.txtToPay.Text = Me.lblTOPay.Text
 
         page.ShowDialog()
         Me.PanelBackground.Visible = False
@@ -316,11 +316,11 @@ Partial Public Class FNB
         Dim SalesCode As String = daCode.GetNewSalesOrderCode
         Dim CustomerID As Integer
 
-        ' When the last member lookup found nobody, the order is saved against customer 0.
+        ' When the last member lookup found nobody, the order is saved against the cash customer.
         If dtCustomer.Rows.Count > 0 Then
             CustomerID = dtCustomer.Rows(0).Item("ID")
         Else
-            CustomerID = 0
+            CustomerID = daSales.GetCashID()
         End If
 
         Dim MemberCardNo As Integer = 0

@@ -18,6 +18,7 @@ Public Class FnBMenu
     Private Sub btnTakeAway_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTakeAway.Click
         Dim TakeAway As New FnB
         TakeAway.OrderCategory = "TAKEAWAY"
+        TakeAway.Action = "ADD"
         TakeAway.ShowDialog()
     End Sub
 

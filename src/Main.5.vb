@@ -566,6 +566,7 @@ Partial Public Class Main
         Dim oFnb As New FNB
         ' The order screen is opened modally with the "NEW ORDER" category set before ShowDialog.
         oFnb.Category = "NEW ORDER"
+        oFnb.Action = "ADD"
         oFnb.ShowDialog()
     End Sub
 

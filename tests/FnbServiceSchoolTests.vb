@@ -42,6 +42,70 @@ Public Class FnbServiceSchoolTests
     End Sub
 
     <Fact>
+    Public Sub FnbOrdersByBarcodeAreParkedWithTheirTotalsAndReopen()
+        Harness.Start()
+        PosTests.AddItemWithBarcode("A001", 10.5D, "8880001")
+        PosTests.AddItemWithBarcode("A002", 20D, "8880002")
+        Dim total As String = Nothing, due As String = Nothing, toPay As String = Nothing, received As String = Nothing
+        Harness.OnDialog(Of FNB)(Sub(f)
+                                     For Each code In {"8880001", "8880002"}
+                                         f.txtBarcode.Text = code
+                                         PressKey(f.txtBarcode, Keys.Enter)
+                                     Next
+                                     total = f.lblTotal.Text
+                                     due = f.lblTOPay.Text
+                                     Harness.OnDialog(Of FNB_Payment)(Sub(p)
+                                                                          toPay = p.txtToPay.Text
+                                                                          p.btnOK.PerformClick()
+                                                                          received = p.txtAmountReceived.Text
+                                                                          p.Close()
+                                                                      End Sub)
+                                     f.btnPay.PerformClick()
+                                     f.btnPark.PerformClick()
+                                     f.Close() ' still open only if Park saved nothing
+                                 End Sub)
+        Dim menu As New FnBMenu ' Main: Menu
+        menu.Show()
+        menu.btnTakeAway.PerformClick()
+        Assert.Equal("30.50", total)
+        Assert.Contains("30.50", due)
+        Assert.Equal({due, due}, {toPay, received})
+        Assert.Equal(30.5D, CDec(Harness.Scalar("SELECT NetAmount FROM TTMaster WHERE Category = 'SALES ORDER'")))
+
+        ' A table order parked with no member opens again from the bills with its lines.
+        Dim tm As New TableManager
+        tm.Show()
+        tm.btnNew.PerformClick()
+        tm.txtTableNo.Text = "T1"
+        tm.txtMaxPax.Text = "4"
+        tm.txtSeqNo.Text = "1"
+        tm.btnSave.PerformClick()
+        tm.Close()
+        Harness.OnDialog(Of FNB)(Sub(f)
+                                     f.txtBarcode.Text = "8880002"
+                                     PressKey(f.txtBarcode, Keys.Enter)
+                                     f.btnPark.PerformClick()
+                                 End Sub)
+        Dim map As New FnB_Table ' FnBMenu: Dining In
+        map.Category = "ORDER"
+        map.Show()
+        map.btnItem01.PerformClick()
+        map.Close()
+        Dim lines As List(Of String) = Nothing
+        Harness.OnDialog(Of FNB)(Sub(f)
+                                     lines = GridValues(f.GridView1, "ItemName")
+                                     f.Close()
+                                 End Sub)
+        Dim bills As New FnBBill ' FnBMenu: All Bill
+        bills.Show()
+        Assert.Equal({"T1"}, GridValues(bills.GridView1, "TableNo"))
+        bills.btnOpen.PerformClick()
+        Assert.Equal({"ITEM A002"}, lines)
+        bills.Close()
+        menu.Close()
+    End Sub
+
+    <Fact>
     Public Sub ServiceAndMaintenanceTicketsShowInTheirRecordsAndReopen()
         Harness.Start()
         Dim sr As New ServiceRecords ' Main: Service Records
