@@ -73,9 +73,9 @@ Partial Public Class FNB
         ' The detail lines are fetched by the master's MasterCode, not by the order ID.
         dtDetail = daSales.GetTTDetail(dt.Rows(0)("MasterCode").ToString)
 
-        ' The subtotal label takes the stored TotalAmount here instead of the grid summary.
-        lblSubTotal.Text = dt.Rows(0)("TotalAmount")
         GridControl1.DataSource = dtDetail
+        ' The labels are worked out from the lines, as when they are entered.
+        CalculateSubTotal()
         txtCustomer.Text = dt.Rows(0)("MemberCardNo").ToString
         GetMemberDetail()
 

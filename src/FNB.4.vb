@@ -376,43 +376,56 @@ Partial Public Class FNB
                 End If
 
                 'INSERT DETAIL
-                For i As Integer = 0 To dtDetail.Rows.Count - 1
-                    Dim RowNum As Integer = 0
-                    Dim ItemID As Integer = dtDetail.Rows(i).Item("ItemID")
-                    Dim ItemCode As String = dtDetail.Rows(i).Item("ItemCode").ToString
-                    Dim ItemName As String = dtDetail.Rows(i).Item("ItemName").ToString
-                    Dim BatchNo As String = ""
-                    Dim CategoryName As String = dtDetail.Rows(i).Item("ItemCategory").ToString
-                    Dim Category As Integer = dtDetail.Rows(i).Item("ItemCategoryID")
-                    Dim ItemDesc As String = ""
-                    Dim UnitPrice As Decimal = dtDetail.Rows(i).Item("UnitPrice")
-                    Dim Quantity As Double = dtDetail.Rows(i).Item("Quantity")
-                    Dim UOM As String = dtDetail.Rows(i).Item("UOM").ToString
-                    Dim DiscountPercent As Decimal = dtDetail.Rows(i).Item("Discount")
-                    Dim SubTotalDT As Decimal = dtDetail.Rows(i).Item("SubTotal")
-                    ' Assigning the Decimal subtotal to an Integer rounds half to even, so a 13.50
-                    ' line stores a PV of 14 and a 12.50 line stores 12.
-                    Dim PV As Integer = dtDetail.Rows(i).Item("SubTotal")
-                    Dim CostPrice As Decimal
-
-                    ' CInt rounds the quantity to a whole number for the profit calculation.
-                    Dim CalProfit As Decimal = daSales.CalculateProfit(CDbl(SubTotalDT), CInt(Quantity), ItemID, BatchNo, CostPrice, 0)
-                    Dim Com As Decimal = daSales.CalculateCommision(CDbl(CalProfit), CurrUserID)
-
-                    Dim SalesPaymentID As Integer = 0
-                    Dim Reftablelink As String = ""
-
-                    daSales.INSERT2TTDetail(RowNum, SalesCode, ItemID, ItemCode, ItemName, BatchNo, CategoryName, Category, ItemDesc, UnitPrice, Quantity, UOM, DiscountPercent, SubTotalDT, PV, Com, CalProfit, SalesPaymentID, Reftablelink, CostPrice, 0.0, "", 0.0)
-                Next
+                InsertDetail(SalesCode)
 
                 Me.Close()
 
             End If
 
         ElseIf Action = "EDIT" Then
-
+            ' The table's open order, found as LoadDetail finds it, keeps its code, customer, date
+            ' and table; its totals come from the labels and its lines are written again.
+            Dim dtOrder As DataTable = daSales.GetAllMasteDetail_SalesOrder_ID(SelectOrderIDByTableNo(TableNo))
+            SalesCode = dtOrder.Rows(0).Item("MasterCode").ToString
+            If daSales.UPDATE2TTMaster(dtOrder.Rows(0).Item("ID"), SalesType, SalesCode, dtOrder.Rows(0).Item("CustomerID"), MemberCardNo, Credit, SubTotal, Discount, Total, DiscountAmount, TotalDiscountAmount, TotalPoint, TableTotalPax, TableNumber, TotalPax, MachineID, MachineName, InvoiceNo, dtOrder.Rows(0).Item("TTDate"), dtOrder.Rows(0).Item("CreatedBy").ToString, Now, LastModify, _
+                            PONo, CreditNoteNo, Remark, PaymentMethod, PaymentRefNo, TotalRounded, GST, GSTAmount, TableNumber1, ChequeNo, ChequeBank, ChequeDate, 0, 0, 0) = True Then
+                daSales.DELETE2TTDetail(SalesCode)
+                InsertDetail(SalesCode)
+                Me.Close()
+            End If
         End If
 
+    End Sub
+
+    Private Sub InsertDetail(ByVal SalesCode As String)
+        For i As Integer = 0 To dtDetail.Rows.Count - 1
+            Dim RowNum As Integer = 0
+            Dim ItemID As Integer = dtDetail.Rows(i).Item("ItemID")
+            Dim ItemCode As String = dtDetail.Rows(i).Item("ItemCode").ToString
+            Dim ItemName As String = dtDetail.Rows(i).Item("ItemName").ToString
+            Dim BatchNo As String = ""
+            Dim CategoryName As String = dtDetail.Rows(i).Item("ItemCategory").ToString
+            Dim Category As Integer = dtDetail.Rows(i).Item("ItemCategoryID")
+            Dim ItemDesc As String = ""
+            Dim UnitPrice As Decimal = dtDetail.Rows(i).Item("UnitPrice")
+            Dim Quantity As Double = dtDetail.Rows(i).Item("Quantity")
+            Dim UOM As String = dtDetail.Rows(i).Item("UOM").ToString
+            Dim DiscountPercent As Decimal = dtDetail.Rows(i).Item("Discount")
+            Dim SubTotalDT As Decimal = dtDetail.Rows(i).Item("SubTotal")
+            ' Assigning the Decimal subtotal to an Integer rounds half to even, so a 13.50
+            ' line stores a PV of 14 and a 12.50 line stores 12.
+            Dim PV As Integer = dtDetail.Rows(i).Item("SubTotal")
+            Dim CostPrice As Decimal
+
+            ' CInt rounds the quantity to a whole number for the profit calculation.
+            Dim CalProfit As Decimal = daSales.CalculateProfit(CDbl(SubTotalDT), CInt(Quantity), ItemID, BatchNo, CostPrice, 0)
+            Dim Com As Decimal = daSales.CalculateCommision(CDbl(CalProfit), CurrUserID)
+
+            Dim SalesPaymentID As Integer = 0
+            Dim Reftablelink As String = ""
+
+            daSales.INSERT2TTDetail(RowNum, SalesCode, ItemID, ItemCode, ItemName, BatchNo, CategoryName, Category, ItemDesc, UnitPrice, Quantity, UOM, DiscountPercent, SubTotalDT, PV, Com, CalProfit, SalesPaymentID, Reftablelink, CostPrice, 0.0, "", 0.0)
+        Next
     End Sub
 
     Private Sub btnNextCategory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNextCategory.Click

@@ -928,7 +928,10 @@ Public Class FnB_Table
     End Sub
 
     Private Sub btnPageNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPageNext.Click
-
+        ' lblPageNo holds "page/total", so the next page is shown only while there is one.
+        Dim arrPage() As String = lblPageNo.Text.Split("/")
+        If CInt(arrPage(0)) >= CInt(arrPage(1)) Then Exit Sub
+        LoadItemByCategory(CInt(arrPage(0)) + 1)
     End Sub
 
 End Class

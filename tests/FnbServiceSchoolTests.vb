@@ -90,17 +90,32 @@ Public Class FnbServiceSchoolTests
         map.Category = "ORDER"
         map.Show()
         map.btnItem01.PerformClick()
+        ' The busy table's order reopens with its totals, takes a line and is parked again.
+        Dim reopened As String = Nothing
+        Harness.OnDialog(Of FNB)(Sub(f)
+                                     reopened = f.lblTOPay.Text
+                                     f.txtBarcode.Text = "8880001"
+                                     PressKey(f.txtBarcode, Keys.Enter)
+                                     f.btnPark.PerformClick()
+                                     f.Close() ' still open only if Park saved nothing
+                                 End Sub)
+        map.btnItem01.PerformClick()
         map.Close()
+        Assert.Contains("20.00", reopened)
+        Assert.Equal("BUSY", Harness.Scalar("SELECT TableStatus FROM TableList"))
         Dim lines As List(Of String) = Nothing
         Harness.OnDialog(Of FNB)(Sub(f)
                                      lines = GridValues(f.GridView1, "ItemName")
+                                     reopened = f.lblTOPay.Text
                                      f.Close()
                                  End Sub)
         Dim bills As New FnBBill ' FnBMenu: All Bill
         bills.Show()
         Assert.Equal({"T1"}, GridValues(bills.GridView1, "TableNo"))
+        Assert.Equal(30.5D, CDec(GridValues(bills.GridView1, "NetAmount")(0)))
         bills.btnOpen.PerformClick()
-        Assert.Equal({"ITEM A002"}, lines)
+        Assert.Equal({"ITEM A002", "ITEM A001"}, lines)
+        Assert.Contains("30.50", reopened)
         bills.Close()
         menu.Close()
     End Sub
