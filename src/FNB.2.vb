@@ -32,8 +32,8 @@ Partial Public Class FNB
     End Sub
     Private Sub FNB_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadIcon(Me)
-        ' LoadDetail later replaces dtDetail with another table, so these ID settings belong to
-        ' the empty table only.
+        ' New lines number themselves, so Qty and Delete can find them by ID. LoadDetail does the
+        ' same for the table it loads.
         dtDetail = GetEmptyDataSet()
         dtDetail.Columns("ID").AutoIncrement = True
         dtDetail.Columns("ID").AutoIncrementSeed = 1
@@ -72,6 +72,10 @@ Partial Public Class FNB
         dt = daSales.GetAllMasteDetail_SalesOrder_ID(OrderID)
         ' The detail lines are fetched by the master's MasterCode, not by the order ID.
         dtDetail = daSales.GetTTDetail(dt.Rows(0)("MasterCode").ToString)
+        ' Lines added now count down from -1, so no loaded line has their ID.
+        dtDetail.Columns("ID").AutoIncrement = True
+        dtDetail.Columns("ID").AutoIncrementSeed = -1
+        dtDetail.Columns("ID").AutoIncrementStep = -1
 
         GridControl1.DataSource = dtDetail
         ' The labels are worked out from the lines, as when they are entered.

@@ -87,6 +87,8 @@ Public Class TableManager
             Exit Sub
         End If
         If MsgBox("Are You Sure Want to Delete ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+        ' SeqNo 0 takes the table off the table map, which shows SeqNo 1 and up.
+        daTable.UpdateTableSeqNo(GridView1.GetRowCellValue(row, GridView1.Columns("ID")), 0)
         daTable.DeleteTable(GridView1.GetRowCellValue(row, GridView1.Columns("ID")))
         btnNew_Click(sender, e)
         RefreshGrid()

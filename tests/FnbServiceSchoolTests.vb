@@ -80,6 +80,11 @@ Public Class FnbServiceSchoolTests
         tm.txtMaxPax.Text = "4"
         tm.txtSeqNo.Text = "1"
         tm.btnSave.PerformClick()
+        tm.btnNew.PerformClick()
+        tm.txtTableNo.Text = "T2"
+        tm.txtMaxPax.Text = "4"
+        tm.txtSeqNo.Text = "2"
+        tm.btnSave.PerformClick()
         tm.Close()
         Harness.OnDialog(Of FNB)(Sub(f)
                                      f.txtBarcode.Text = "8880002"
@@ -90,18 +95,31 @@ Public Class FnbServiceSchoolTests
         map.Category = "ORDER"
         map.Show()
         map.btnItem01.PerformClick()
-        ' The busy table's order reopens with its totals, takes a line and is parked again.
-        Dim reopened As String = Nothing
+        ' The busy table's order reopens with its totals, takes lines, one of them twice and one
+        ' deleted again, and is parked again.
+        Dim reopened As String = Nothing, subTotal As String = Nothing
         Harness.OnDialog(Of FNB)(Sub(f)
                                      reopened = f.lblTOPay.Text
-                                     f.txtBarcode.Text = "8880001"
-                                     PressKey(f.txtBarcode, Keys.Enter)
+                                     For Each code In {"8880001", "8880002"}
+                                         f.txtBarcode.Text = code
+                                         PressKey(f.txtBarcode, Keys.Enter)
+                                     Next
+                                     f.GridView1.FocusedRowHandle = 1
+                                     Harness.OnDialog(Of FNB_ChangeQty)(Sub(q)
+                                                                            q.btnAdd.PerformClick()
+                                                                            q.btnOK.PerformClick()
+                                                                        End Sub)
+                                     f.btnQty.PerformClick()
+                                     subTotal = GridValues(f.GridView1, "SubTotal")(1) & " " & f.lblTotal.Text
+                                     f.GridView1.FocusedRowHandle = 2
+                                     f.btnDelete.PerformClick()
                                      f.btnPark.PerformClick()
                                      f.Close() ' still open only if Park saved nothing
                                  End Sub)
         map.btnItem01.PerformClick()
         map.Close()
         Assert.Contains("20.00", reopened)
+        Assert.Equal("21.00 61.00", subTotal)
         Assert.Equal("BUSY", Harness.Scalar("SELECT TableStatus FROM TableList"))
         Dim lines As List(Of String) = Nothing
         Harness.OnDialog(Of FNB)(Sub(f)
@@ -112,12 +130,23 @@ Public Class FnbServiceSchoolTests
         Dim bills As New FnBBill ' FnBMenu: All Bill
         bills.Show()
         Assert.Equal({"T1"}, GridValues(bills.GridView1, "TableNo"))
-        Assert.Equal(30.5D, CDec(GridValues(bills.GridView1, "NetAmount")(0)))
+        Assert.Equal(41D, CDec(GridValues(bills.GridView1, "NetAmount")(0)))
         bills.btnOpen.PerformClick()
         Assert.Equal({"ITEM A002", "ITEM A001"}, lines)
-        Assert.Contains("30.50", reopened)
+        Assert.Contains("41.00", reopened)
         bills.Close()
         menu.Close()
+
+        ' A table deleted through Table leaves the map.
+        tm = New TableManager
+        tm.Show()
+        tm.GridView1.FocusedRowHandle = GridValues(tm.GridView1, "TableNo").IndexOf("T2")
+        tm.btnDelete.PerformClick()
+        tm.Close()
+        map = New FnB_Table With {.Category = "ORDER"}
+        map.Show()
+        Assert.Equal("", map.btnItem02.Text)
+        map.Close()
     End Sub
 
     <Fact>
