@@ -74,8 +74,8 @@ Partial Public Class FNB
         dtDetail = daSales.GetTTDetail(dt.Rows(0)("MasterCode").ToString)
         ' Lines added now count down from -1, so no loaded line has their ID.
         dtDetail.Columns("ID").AutoIncrement = True
-        dtDetail.Columns("ID").AutoIncrementSeed = -1
         dtDetail.Columns("ID").AutoIncrementStep = -1
+        dtDetail.Columns("ID").AutoIncrementSeed = -1
 
         GridControl1.DataSource = dtDetail
         ' The labels are worked out from the lines, as when they are entered.

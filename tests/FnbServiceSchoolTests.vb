@@ -80,11 +80,6 @@ Public Class FnbServiceSchoolTests
         tm.txtMaxPax.Text = "4"
         tm.txtSeqNo.Text = "1"
         tm.btnSave.PerformClick()
-        tm.btnNew.PerformClick()
-        tm.txtTableNo.Text = "T2"
-        tm.txtMaxPax.Text = "4"
-        tm.txtSeqNo.Text = "2"
-        tm.btnSave.PerformClick()
         tm.Close()
         Harness.OnDialog(Of FNB)(Sub(f)
                                      f.txtBarcode.Text = "8880002"
@@ -95,7 +90,7 @@ Public Class FnbServiceSchoolTests
         map.Category = "ORDER"
         map.Show()
         map.btnItem01.PerformClick()
-        ' The busy table's order reopens with its totals, takes lines, one of them twice and one
+        ' The busy table's order reopens with its totals, takes two lines, one at Qty 2 and one
         ' deleted again, and is parked again.
         Dim reopened As String = Nothing, subTotal As String = Nothing
         Harness.OnDialog(Of FNB)(Sub(f)
@@ -140,10 +135,16 @@ Public Class FnbServiceSchoolTests
         ' A table deleted through Table leaves the map.
         tm = New TableManager
         tm.Show()
+        tm.btnNew.PerformClick()
+        tm.txtTableNo.Text = "T2"
+        tm.txtMaxPax.Text = "4"
+        tm.txtSeqNo.Text = "2"
+        tm.btnSave.PerformClick()
         tm.GridView1.FocusedRowHandle = GridValues(tm.GridView1, "TableNo").IndexOf("T2")
         tm.btnDelete.PerformClick()
         tm.Close()
-        map = New FnB_Table With {.Category = "ORDER"}
+        map = New FnB_Table
+        map.Category = "ORDER"
         map.Show()
         Assert.Equal("", map.btnItem02.Text)
         map.Close()
