@@ -262,7 +262,7 @@ Public Class CustomerList
         Dim Frm As New CommonPrint
         Frm.ReportCategory = 32
         Frm.ds = loDS
-        Frm.ShowDialog()
+        Me.Invoke(New MethodInvoker(Sub() Frm.ShowDialog()))
 
         ' Resets the bar once the print dialog has closed. The bar itself stays visible.
         Me.BeginInvoke(New EventHandler(AddressOf ds111), 0)

@@ -78,7 +78,8 @@ Public Class DBUpdate
 
 
     ''' <summary>
-    ''' This runs on a worker thread, so controls are only touched through BeginInvoke.
+    ''' This runs on a worker thread, so controls are only touched through BeginInvoke and message
+    ''' boxes are shown through Invoke.
     ''' </summary>
     Public Sub ds1()
         Dim dbCommand As SqlCommand
@@ -125,7 +126,7 @@ Public Class DBUpdate
 
         dbCommand.ExecuteNonQuery()
 
-        MsgBox("Database Update Finish", MsgBoxStyle.Information)
+        Me.Invoke(New MethodInvoker(Sub() MsgBox("Database Update Finish", MsgBoxStyle.Information)))
 
         Me.BeginInvoke(New EventHandler(AddressOf ds111), 0)
 
@@ -149,7 +150,7 @@ Public Class DBUpdate
         Try
             dbCommand.ExecuteNonQuery()
         Catch ex As Exception
-            MsgBox(Sql & " - " & ex.Message, MsgBoxStyle.Exclamation)
+            Me.Invoke(New MethodInvoker(Sub() MsgBox(Sql & " - " & ex.Message, MsgBoxStyle.Exclamation)))
             Me.Close()
         Finally
         End Try

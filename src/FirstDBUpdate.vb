@@ -47,7 +47,8 @@ Public Class FirstDBUpdate
                 Dim thread1 As Threading.Thread = New Threading.Thread( _
                                New Threading.ThreadStart(AddressOf ds1))
 
-                ' Runs off the UI thread, so ds1 reaches controls only through BeginInvoke.
+                ' Runs off the UI thread, so ds1 reaches controls only through BeginInvoke and
+                ' shows its message boxes through Invoke.
                 thread1.Start()
 
             Case "Close"
@@ -113,7 +114,7 @@ Public Class FirstDBUpdate
         cmd.ExecuteNonQuery()
 
 
-        MsgBox("Database Update Finish", MsgBoxStyle.Information)
+        Me.Invoke(New MethodInvoker(Sub() MsgBox("Database Update Finish", MsgBoxStyle.Information)))
 
         Me.BeginInvoke(New EventHandler(AddressOf ds111), 0)
 
@@ -137,7 +138,7 @@ Public Class FirstDBUpdate
             cmd.ExecuteNonQuery()
         Catch ex As Exception
             ' Shows the failing SQL with the error, then closes the form.
-            MsgBox(Sql & " - " & ex.Message, MsgBoxStyle.Exclamation)
+            Me.Invoke(New MethodInvoker(Sub() MsgBox(Sql & " - " & ex.Message, MsgBoxStyle.Exclamation)))
             Me.Close()
         Finally
         End Try

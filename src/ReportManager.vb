@@ -205,14 +205,15 @@ Public Class ReportManager
     End Function
     Sub ds1()
         If (SaveReport(cboFileName.Text, cboReportCategory.EditValue, txtReportName.Text)) Then
-            MsgBox("Saved", MsgBoxStyle.Information)
-            ' ds1 runs on the worker thread started in btnSave_Click, so the grid refresh and the
-            ' field reset are posted back to the form's thread. Reloading the names there makes
-            ' the name just saved count as a duplicate.
+            Me.Invoke(New MethodInvoker(Sub() MsgBox("Saved", MsgBoxStyle.Information)))
+            ' ds1 runs on the worker thread started in btnSave_Click, so its message boxes are shown
+            ' on the form's thread through Invoke, and the grid refresh and the field reset are
+            ' posted back to it. Reloading the names there makes the name just saved count as a
+            ' duplicate.
             Me.BeginInvoke(New EventHandler(AddressOf ds111), 0)
 
         Else
-            MsgBox("保存失败", MsgBoxStyle.Information)
+            Me.Invoke(New MethodInvoker(Sub() MsgBox("保存失败", MsgBoxStyle.Information)))
 
         End If
     End Sub
@@ -264,7 +265,7 @@ Public Class ReportManager
             End If
 
         Catch ex As Exception
-            MsgBox(ex.Message)
+            Me.Invoke(New MethodInvoker(Sub() MsgBox(ex.Message)))
             Return False
         End Try
 

@@ -126,8 +126,9 @@ Public Class SalesCommision
     Dim ID As Integer
     Dim RefCommisionRate As Double
     ''' <summary>
-    ''' This runs on a worker thread, and grid and label updates go through BeginInvoke. The loop
-    ''' stops at the first failing row, and rows already updated stay updated.
+    ''' This runs on a worker thread: grid and label updates go through BeginInvoke, and message
+    ''' boxes through Invoke. The loop stops at the first failing row, and rows already updated
+    ''' stay updated.
     ''' </summary>
     Sub ds1()
         intDsCount = dtDetail.Rows.Count
@@ -144,11 +145,11 @@ Public Class SalesCommision
                 ' The 1-based count of finished rows is passed as the sender argument.
                 Me.BeginInvoke(New EventHandler(AddressOf ds11), i + 1)
             Catch ex As Exception
-                MsgBox(i + 1 & " Rows Data Was Invalid. Please Check- " & ex.Message, MsgBoxStyle.Exclamation)
+                Me.Invoke(New MethodInvoker(Sub() MsgBox(i + 1 & " Rows Data Was Invalid. Please Check- " & ex.Message, MsgBoxStyle.Exclamation)))
                 Exit Sub
             End Try
         Next
-        MsgBox(intDsCount & " Records Data Calculate Successfully", MsgBoxStyle.Information)
+        Me.Invoke(New MethodInvoker(Sub() MsgBox(intDsCount & " Records Data Calculate Successfully", MsgBoxStyle.Information)))
         ' The parameterless ds111 is accepted as an EventHandler through Visual Basic relaxed
         ' delegate conversion.
         Me.BeginInvoke(New EventHandler(AddressOf ds111), 0)

@@ -78,8 +78,9 @@ Public Module Harness
     End Function
 
     ''' <summary>
-    ''' Answers every message box, whichever thread shows it (the program shows some from worker
-    ''' threads), by posting the answer to the thread that owns it.
+    ''' Answers every message box, from a thread of its own, by posting the answer to the thread
+    ''' that shows it: the form's thread, where the program's worker threads show theirs too
+    ''' (through Invoke).
     ''' </summary>
     Private Sub AnswerMessageBoxes()
         Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
@@ -197,9 +198,9 @@ Public Module Harness
         Dim until = Now.AddSeconds(seconds)
         Do Until condition()
             If Now > until Then Throw New TimeoutException("condition not met")
-            ' While a worker thread's dialog is up, that thread alone pumps the window system:
-            ' Mono's is not safe for two threads pumping at once.
-            If Not Application.OpenForms.Cast(Of Form).ToArray().Any(Function(f) f.InvokeRequired) Then Application.DoEvents()
+            ' The program's worker threads open their windows on the form's thread too (Invoke),
+            ' so that this thread alone drives Mono's window system, which two threads can't share.
+            Application.DoEvents()
             Threading.Thread.Sleep(20)
         Loop
     End Sub

@@ -256,6 +256,8 @@ Public Class ReportRmaTests
         Assert.Equal(1, sc.GridView1.RowCount)
         sc.btnCalculate.PerformClick()
         Harness.WaitFor(Function() Harness.Messages.Contains("1 Records Data Calculate Successfully"))
+        ' ds1 ends with the grid's refresh: the worker must not outlive its form.
+        Harness.WaitFor(Function() Equals(sc.GridView1.GetRowCellValue(0, sc.GridView1.Columns("Commision")), 5D))
         Dim row = Harness.Rows("SELECT Commision, PushMoney FROM TTMaster").Rows(0)
         Assert.Equal(5D, CDec(row("Commision")))
         Assert.Equal(3D, CDec(row("PushMoney")))
