@@ -29,12 +29,21 @@ Public Class AddNewItemByScanner
 
             If dt.Rows.Count = 0 Then
                 lblStatus.Text = "No Item Found"
+                lblItemName.Text = ""
+                lblItemCode.Text = ""
+                lblUnitPrice.Text = ""
+                lblLastSellingPrice.Text = ""
+                lblStockBalance.Text = ""
+                lblRemarks.Text = ""
+                txtSubTotal.Text = ""
+                Me.PictureEdit1.Image = Nothing
                 txtBarcode.Text = ""
                 Exit Sub
             End If
 
 
 
+            lblStatus.Text = ""
             lblItemCode.Text = dt.Rows(0)("ItemCode").ToString
             txtBarcode.Text = dt.Rows(0)("Barcode").ToString
             lblItemName.Text = dt.Rows(0)("ItemName").ToString
@@ -47,15 +56,15 @@ Public Class AddNewItemByScanner
             txtSubTotal.Text = dt.Rows(0)("UnitPrice").ToString
 
             Try
-                ' A missing or unreadable picture lands in the empty Catch, and the previous
-                ' item's picture stays shown.
+                ' A missing or unreadable picture lands in the Catch, which clears the
+                ' picture box.
                 Dim barr As Byte() = dt.Rows(0)("Picture")
                 ' The stream stays open because an image read with FromStream needs its stream for
                 ' as long as it is used.
                 Dim ms As New System.IO.MemoryStream(barr)
                 Me.PictureEdit1.Image = System.Drawing.Image.FromStream(ms)
             Catch ex As Exception
-
+                Me.PictureEdit1.Image = Nothing
             End Try
 
         End If
