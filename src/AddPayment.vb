@@ -5,6 +5,7 @@ Public Class AddPayment
     Public Action As String
     Public ID As Integer
     Private TmpAmount As Double
+    Private TmpBillNo As String
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
     End Sub
@@ -60,7 +61,7 @@ Public Class AddPayment
                 ' Undo the amount this payment had when loaded, then apply the new one, so the
                 ' bill changes by the difference. Loaded 100, saved as 150: -100 then +150 gives
                 ' +50.
-                oclsPayment.UpdateInvoiceReceivedPaymentAmount(cboBillNo.Text, -TmpAmount)
+                oclsPayment.UpdateInvoiceReceivedPaymentAmount(TmpBillNo, -TmpAmount)
                 oclsPayment.UpdateInvoiceReceivedPaymentAmount(cboBillNo.Text, CDbl(txtAmount.Text))
                 MsgBox("Save Succssfully", vbInformation)
                 btnSave.Enabled = False
@@ -106,6 +107,7 @@ Public Class AddPayment
         ' Keep the loaded amount so a later save can reverse it. It must be taken here, before the
         ' user can edit the field.
         TmpAmount = CDbl(txtAmount.Text)
+        TmpBillNo = dttabpayment.Rows(0)("BillNo").ToString
 
     End Sub
     Private Sub cboCustomer_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboCustomer.EditValueChanged
