@@ -18,6 +18,10 @@ Public Class AddPoint
         If dtCustomer.Rows.Count = 0 Then
             MsgBox("No Member Found", MsgBoxStyle.Exclamation)
             txtMemberCardNo.Text = ""
+            lblMemberID.Text = ""
+            txtCurrentPoint.Text = ""
+            txtName.Text = ""
+            txtMemberCardNo2.Text = ""
         Else
             lblMemberID.Text = CStr(dtCustomer.Rows(0)("ID"))
             txtMemberCardNo.Text = ""
