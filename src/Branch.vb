@@ -43,6 +43,8 @@ Public Class Branch
         txtBranchName.Properties.ReadOnly = False
         txtLocation.Properties.ReadOnly = False
         Action = "ADD"
+        txtBranchName.DataBindings.Clear()
+        txtLocation.DataBindings.Clear()
         txtBranchName.Text = ""
         txtLocation.Text = ""
         txtBranchName.Focus()
