@@ -5,7 +5,11 @@ Partial Public Class CASHBILL
 
     Private Sub mnuSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
         ' This overwrites any layout already saved at Filename.
-        Me.GridControl1.MainView.SaveLayoutToXml(Filename)
+        Try
+            Me.GridControl1.MainView.SaveLayoutToXml(Filename)
+        Catch ex As Exception
+            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
+        End Try
     End Sub
 
     Private Sub mnuLoadDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLoadDefault.Click
@@ -43,11 +47,13 @@ Partial Public Class CASHBILL
         ' The grid footer summary of the GST-inclusive column is the bill total, so the summary
         ' must already hold a value.
         Dim dblTotal As Double = CDbl(GridColumn_TotalIncGST.SummaryItem.SummaryValue)
-        ' Credit used is capped at the bill total. For example, 80 of credit on a 50 bill uses 50.
+        ' Credit used is capped at the bill total less the deposit. For example, 80 of credit on a
+        ' 50 bill with no deposit uses 50.
         ' lblCredit must hold a number or CDbl throws.
         If chkUseCredit.Checked = True Then
-            If CDbl(lblCredit.Text) > dblTotal Then
-                txtMemberUseCredit.Text = dblTotal
+            Dim dblRemaining As Double = Math.Max(0, dblTotal - CDbl(txtDeposit.Text))
+            If CDbl(lblCredit.Text) > dblRemaining Then
+                txtMemberUseCredit.Text = dblRemaining
             Else
                 txtMemberUseCredit.Text = CDbl(lblCredit.Text)
             End If
@@ -77,7 +83,7 @@ Partial Public Class CASHBILL
         End If
 
         '2010.06.16, txtDiscountRate
-        If txtDiscountRate.Text <> "" AndAlso txtDiscountRate.Text <> 0 Then
+        If IsNumeric(txtDiscountRate.Text) AndAlso CDbl(txtDiscountRate.Text) <> 0 Then
             txtDiscount.Text = Math.Round(CDbl(txtUnitPrice.Text) * (CDbl(txtDiscountRate.Text) / 100) * CDbl(txtQty.Text), 2)
         End If
         ' Only a rate-based discount is rounded to 2 places, and the subtotal itself is not
