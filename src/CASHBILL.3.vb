@@ -212,21 +212,20 @@ Partial Public Class CASHBILL
         Dim intGap As Integer
         dtBrand = daItem.GetItemBrand(Me.cboCategory.EditValue)
 
-        ' This returns before the removal below, so a category with no brands leaves the previous
-        ' category's links on screen.
-        If dtBrand.Rows.Count = 0 Then Exit Sub
-
         ' The previous category's links are removed by name before new ones are added, so
         ' switching category does not stack labels. Only eight names exist, so brands after the
         ' eighth row are never shown.
-        Me.Controls.RemoveByKey("lnkBrand01")
-        Me.Controls.RemoveByKey("lnkBrand02")
-        Me.Controls.RemoveByKey("lnkBrand03")
-        Me.Controls.RemoveByKey("lnkBrand04")
-        Me.Controls.RemoveByKey("lnkBrand05")
-        Me.Controls.RemoveByKey("lnkBrand06")
-        Me.Controls.RemoveByKey("lnkBrand07")
-        Me.Controls.RemoveByKey("lnkBrand08")
+        If Me.Controls.ContainsKey("lnkBrand01") Then Me.Controls("lnkBrand01").Dispose()
+        If Me.Controls.ContainsKey("lnkBrand02") Then Me.Controls("lnkBrand02").Dispose()
+        If Me.Controls.ContainsKey("lnkBrand03") Then Me.Controls("lnkBrand03").Dispose()
+        If Me.Controls.ContainsKey("lnkBrand04") Then Me.Controls("lnkBrand04").Dispose()
+        If Me.Controls.ContainsKey("lnkBrand05") Then Me.Controls("lnkBrand05").Dispose()
+        If Me.Controls.ContainsKey("lnkBrand06") Then Me.Controls("lnkBrand06").Dispose()
+        If Me.Controls.ContainsKey("lnkBrand07") Then Me.Controls("lnkBrand07").Dispose()
+        If Me.Controls.ContainsKey("lnkBrand08") Then Me.Controls("lnkBrand08").Dispose()
+
+        ' A category with no brands returns here, after the previous category's links are gone.
+        If dtBrand.Rows.Count = 0 Then Exit Sub
 
         If dtBrand.Rows.Count > 0 Then
             Dim lnkBrand01 As New LinkLabel
@@ -354,7 +353,7 @@ Partial Public Class CASHBILL
 
         ' The discount is the unit price times the rate as a percentage, rounded to 2 decimals.
         ' For example, 199.99 at 15 gives 29.9985, shown as 30.
-        If Not txtDiscountRate.Text = "" AndAlso Not CDbl(txtDiscountRate.Text) = 0 Then
+        If IsNumeric(txtDiscountRate.Text) AndAlso Not CDbl(txtDiscountRate.Text) = 0 Then
             txtDiscount.Text = Math.Round(CDbl(txtUnitPrice.Text * (txtDiscountRate.Text / 100)), 2)
         Else
             txtDiscount.Text = 0
@@ -377,12 +376,13 @@ Partial Public Class CASHBILL
         Dim mstream As System.IO.MemoryStream
 
         ' If the picture is DBNull or not a readable image, the exception is swallowed and the
-        ' previous picture stays shown.
+        ' picture is cleared.
         Try
             bytes = CType(dtItemDetail.Rows(0).Item("Picture"), Byte())
             mstream = New System.IO.MemoryStream(bytes)
             PictureEdit1.Image = Image.FromStream(mstream)
         Catch ex As Exception
+            PictureEdit1.Image = Nothing
         End Try
     End Sub
     ''' <summary>
