@@ -44,13 +44,14 @@ Partial Public Class CASHBILL
         Dim intRow As Integer
         Dim intItemID As Integer = 0
 
-        ' intRow is the count taken before Add, so it indexes the new row. With 3 rows, the new
-        ' row is index 3 and gets SeqNo 4.
+        ' intRow is the count taken before Add, so it indexes the new row. The new row gets a
+        ' SeqNo one above the highest SeqNo already in the table.
         intRow = dtDetail.Rows.Count
+        Dim objMaxSeq As Object = dtDetail.Compute("MAX(SeqNo)", "")
 
         dtDetail.Rows.Add()
 
-        dtDetail.Rows(intRow).Item("SeqNo") = intRow + 1
+        dtDetail.Rows(intRow).Item("SeqNo") = If(IsDBNull(objMaxSeq), 0, CInt(objMaxSeq)) + 1
         dtDetail.Rows(intRow).Item("ItemID") = cboItem.EditValue
         dtDetail.Rows(intRow).Item("ItemCode") = txtCode.Text
         dtDetail.Rows(intRow).Item("ItemCategory") = cboCategory.Text
