@@ -13,7 +13,11 @@ Public Class CashBillRecords
     Private Sub mnuSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
         'SaveLayout
 
-        GridControl1.MainView.SaveLayoutToXml(Filename)
+        Try
+            GridControl1.MainView.SaveLayoutToXml(Filename)
+        Catch ex As Exception
+            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
+        End Try
     End Sub
 
     Private Sub mnuLoadDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLoadDefault.Click
@@ -73,7 +77,7 @@ Public Class CashBillRecords
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         Dim chidForm As Form
 
-        For Each chidForm In Me.MdiChildren
+        For Each chidForm In Main.MdiChildren
             If TypeOf chidForm Is CASHBILL Then
                 chidForm.WindowState = FormWindowState.Normal
                 chidForm.Focus()
@@ -136,7 +140,7 @@ Public Class CashBillRecords
 
         Dim dlg As New SaveFileDialog()
         dlg.Title = "Export To "
-        dlg.Filter = "Microsoft Excel|*.xls|HTML Documents|*html|Text Files|*.txt|XML Document|*.xml"
+        dlg.Filter = "Microsoft Excel|*.xls|HTML Documents|*.html|Text Files|*.txt|XML Document|*.xml"
         If dlg.ShowDialog = DialogResult.OK Then
             Try
                 ' FilterIndex starts at 1 and follows the order of the filter string. Reordering
@@ -186,6 +190,11 @@ Public Class CashBillRecords
         If daSale.CancelBill(MasterCode) Then
             MsgBox("Cancel Syccessfully", MsgBoxStyle.Information)
             RefreshGrid()
+        End If
+        If CurrUserLevel <> "ADMIN" Then
+            Me.btnEdit.Enabled = False
+            Me.btnDelete.Enabled = False
+            txtPassword.Text = ""
         End If
     End Sub
 
