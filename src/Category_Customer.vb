@@ -60,8 +60,8 @@ Public Class Category_Customer
             txtDiscount.DataBindings.Add(New Binding("Text", oDS.Tables("RECORDS"), "Discount", True))
 
             btnAdd.Enabled = True
-            btnDelete.Enabled = True
-            btnEdit.Enabled = True
+            btnDelete.Enabled = Not (CurrUserLevel = "FIRST LEVEL (OOS)".ToUpper Or CurrUserLevel = "SECOND LEVEL (OOS)".ToUpper)
+            btnEdit.Enabled = CurrUserLevel <> "FIRST LEVEL (OOS)".ToUpper
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
@@ -118,8 +118,9 @@ Public Class Category_Customer
             Exit Sub
         End If
 
-        ' A blank or non-numeric discount is rejected before any database call.
-        If txtDiscount.Text = "" Or IsNumeric(txtDiscount.Text) = False Then
+        ' A blank, non-numeric or non-whole-number discount is rejected before any database call.
+        Dim DiscountValue As Integer
+        If txtDiscount.Text = "" Or IsNumeric(txtDiscount.Text) = False Or Integer.TryParse(txtDiscount.Text, DiscountValue) = False Then
             MsgBox("Please Fill In Discount", MsgBoxStyle.Exclamation)
             txtDiscount.Focus()
             Exit Sub
