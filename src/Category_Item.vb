@@ -78,6 +78,7 @@ Public Class Category_Item
 
     Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
         If GridView1.RowCount = 0 Then Exit Sub
+        GridView1_Click(sender, e)
 
         btnAdd.Enabled = False
         btnEdit.Enabled = False
@@ -141,6 +142,8 @@ Public Class Category_Item
             btnDelete.Enabled = True
             btnSave.Enabled = False
             RefreshGrid()
+            btnEdit.Enabled = moPublicValue.CurrUserLevel <> "FIRST LEVEL (OOS)".ToUpper
+            btnDelete.Enabled = Not (moPublicValue.CurrUserLevel = "FIRST LEVEL (OOS)".ToUpper Or moPublicValue.CurrUserLevel = "SECOND LEVEL (OOS)".ToUpper)
         End If
     End Sub
 
