@@ -61,6 +61,7 @@ Public Class Category_ItemDesc
 
     Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
         If GridView1.RowCount = 0 Then Exit Sub
+        GridView1_Click(sender, e)
         btnAdd.Enabled = False
         btnEdit.Enabled = False
         btnDelete.Enabled = False
@@ -93,8 +94,8 @@ Public Class Category_ItemDesc
                     Exit Sub
                 End If
             End If
-            ' The target row is the ID held in lblID, which a grid click sets. Edit assumes a row
-            ' was clicked first.
+            ' The target row is the ID held in lblID, which a grid click sets. Edit reloads it
+            ' from the selected grid row.
             sSQL = "UPDATE Categoy_ItemDesc SET CategoryName = @CategoryName, ShowInFnB = @ShowInFnB WHERE ID = @ID"
         ElseIf Action = "ADD" Then
             If CheckStateNameDuplicate(txtCategoryName.Text) = True Then
@@ -120,6 +121,8 @@ Public Class Category_ItemDesc
             btnDelete.Enabled = True
             btnSave.Enabled = False
             RefreshGrid()
+            btnEdit.Enabled = CurrUserLevel <> "FIRST LEVEL (OOS)".ToUpper
+            btnDelete.Enabled = Not (CurrUserLevel = "FIRST LEVEL (OOS)".ToUpper Or CurrUserLevel = "SECOND LEVEL (OOS)".ToUpper)
         End If
     End Sub
 
