@@ -10,7 +10,11 @@ Public Class CustomerList
 
 #Region "Menu"
     Private Sub mnuSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
-        GridControl1.MainView.SaveLayoutToXml(Filename)
+        Try
+            GridControl1.MainView.SaveLayoutToXml(Filename)
+        Catch ex As Exception
+            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
+        End Try
     End Sub
     Private Sub mnuLoadDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLoadDefault.Click
         If MsgBox("Are You Sure Want to Load Default Layout!", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
@@ -132,7 +136,7 @@ Public Class CustomerList
         Dim loDialog As New SaveFileDialog
         loDialog.Title = "Export To "
 
-        loDialog.Filter = "Microsoft Excel|*.xls|HTML Documents|*html|Text Files|*.txt|XML Document|*.xml"
+        loDialog.Filter = "Microsoft Excel|*.xls|HTML Documents|*.html|Text Files|*.txt|XML Document|*.xml"
         If loDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
             Try
 
@@ -167,7 +171,7 @@ Public Class CustomerList
     Private Sub btnImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImport.Click
 
         Dim lomodule As New clsCustomer
-        Dim cnnBELVAVEX As New SqlConnection
+        Using cnnBELVAVEX As New SqlConnection
         cnnBELVAVEX.ConnectionString = "workstation id= .\sqlexpress ;packet size=4096;integrated security=SSPI;data source= .\sqlexpress ;persist security info=False;initial catalog=BELVAVEX"
         cnnBELVAVEX.Open()
         Dim cmd As SqlCommand
@@ -185,7 +189,7 @@ Public Class CustomerList
         Dim memoryStream As New System.IO.MemoryStream
         Me.PictureEdit1.Image.Save(memoryStream, Me.PictureEdit1.Image.RawFormat)
 
-        Dim byteArray As Byte() = memoryStream.GetBuffer()
+        Dim byteArray As Byte() = memoryStream.ToArray()
 
         For MODRN As Integer = 0 To myDataSet.Tables("People").Rows.Count - 1
             ' Category 2 is the value the grid's Category combo shows as "Company", so every
@@ -216,6 +220,7 @@ Public Class CustomerList
 
             lomodule.INSERT2Customer(Category, CustomerCode, CustomerName, CardNo, BrandID, CarBrand, CarModel, CarPlateNo, CarRemarks, BirthDate, CardStatus, CardRemark, PhoneNo, Email, Pic1, Point, Credit, Remark, EncryptData, NRIC, "", 0, "")
         Next
+        End Using
 
     End Sub
 
