@@ -33,7 +33,12 @@ Public Class EditSerialNoItem
         Dim SQL As String = "UPDATE TTDetailReceive SET SerialNo = @SerialNo, UnitCost = @UnitCost WHERE ID = @ID"
         Dim Cmd As New SqlClient.SqlCommand(SQL, gCnnPCE)
         Cmd.Parameters.AddWithValue("@SerialNo", txtSerialNo.Text.Trim)
-        Cmd.Parameters.AddWithValue("@UnitCost", txtUnitCost.Text)
+        Dim decUnitCost As Decimal
+        If Not Decimal.TryParse(txtUnitCost.Text, decUnitCost) Then
+            MsgBox("Invalid Unit Cost", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+        Cmd.Parameters.AddWithValue("@UnitCost", decUnitCost)
         Cmd.Parameters.AddWithValue("@ID", Me.ID)
         ' If no row matches ID, the form stays open and shows no message.
         If Cmd.ExecuteNonQuery > 0 Then
