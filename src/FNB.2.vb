@@ -131,9 +131,9 @@ Partial Public Class FNB
 
             ' The next line overwrites this value, so only that line sets TotalPageNo.
             TotalPageNo = -(.Rows.Count / 6 > .Rows.Count \ 6)
-            ' Integer division plus one, for example 13 categories give 13 \ 6 = 2, plus 1, so 3
-            ' pages.
-            TotalPageNo = (.Rows.Count \ 6) + 1
+            ' Integer division rounded up, for example 13 categories give (13 + 5) \ 6 = 3 pages,
+            ' and 12 give 2 pages.
+            TotalPageNo = (.Rows.Count + 5) \ 6
         End With
 
 
