@@ -192,7 +192,7 @@ Partial Public Class FNB
         DA.Fill(DS, "RECORDS")
         'Mengupdate tombol berdasarkan hasil data sql
         If DS.Tables("RECORDS").Rows.Count = 0 Then
-            Exit Function
+            Return TotalPage
         End If
         If DS.Tables("RECORDS").Rows.Count > 0 Then
             ' The button shows the name and, on a second line, the price in parentheses. Its Tag
