@@ -1,7 +1,7 @@
 Public Class FNB_ChangeQty
 
     ''' <summary>
-    ''' Set to False on the first digit press and never set back, so only that first press replaces
+    ''' Set to False on the first digit or decimal point press and never set back, so only that first press replaces
     ''' the text. Later presses append, even after DEL.
     ''' </summary>
     Private FirstClick As Boolean = True
@@ -116,6 +116,10 @@ Public Class FNB_ChangeQty
     End Sub
 
     Private Sub btnNumDot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNumDot.Click
+        If FirstClick Then
+            txtQty.Text = ""
+            FirstClick = False
+        End If
         ' Allows only one decimal point.
         If txtQty.Text.Contains(".") Then
 
@@ -146,6 +150,9 @@ Public Class FNB_ChangeQty
     End Sub
 
     Private Sub btnMinus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMinus.Click
+        If txtQty.Text = "" Then
+            txtQty.Text = 0
+        End If
         ' Subtracting from the text converts it to a number first, so "7" becomes 6.
         txtQty.Text = txtQty.Text - 1
     End Sub
@@ -157,7 +164,7 @@ Public Class FNB_ChangeQty
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         If txtQty.Text = "" Then
-            txtQty.Text = 1
+            txtQty.Text = 0
         End If
         ' The empty check is needed because "" cannot convert to a number. Otherwise + adds
         ' numerically, so "5" becomes 6.
