@@ -37,14 +37,14 @@ Public Class FnB_NewMember
         ' The member's default photo is the image held in PictureEdit2, saved in its own format.
         PictureEdit2.Image.Save(ms, PictureEdit2.Image.RawFormat)
 
-        data = ms.GetBuffer
+        data = ms.ToArray
 
         ' Only a result above zero counts as a save; on failure the dialog stays open so the user
         ' can retry.
         If daMember.INSERT2Customer_ReturnCustomerID(1, _
                                                  txtCardNo.Text.Trim, _
                                                  txtName.Text, _
-                                                 txtName.Text, moPublicValue.CurrBrandID, "", "", "", "", "1/1/1900", "MALE", "", txtMobileNo.Text, "", data, 0, 0, "", "", "", "Default", 0) > 0 Then
+                                                 txtName.Text, moPublicValue.CurrBrandID, "", "", "", "", "1/1/1900", "MALE", "", txtMobileNo.Text.Trim, "", data, 0, 0, "", "", "", "Default", 0) > 0 Then
             'successful
             moFNB.FNB_strMemberCardNo = txtCardNo.Text.Trim
             Me.Close()
