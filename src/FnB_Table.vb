@@ -26,8 +26,8 @@ Public Class FnB_Table
         ' The form always opens on the first page, whatever page was shown last time.
         LoadItemByCategory(1)
 
-        ' These counts are taken once at load. Reloading the grid after an order or a refresh does
-        ' not recompute them.
+        ' These counts are taken at load and are taken again each time the grid is reloaded after
+        ' an order or a refresh.
         txtAvaibleTable.Text = daTableList.GetTableByTableStatus("READY").Rows.Count
         txtBusyTable.Text = daTableList.GetTableByTableStatus("BUSY").Rows.Count
         lblCategory.Text = Category
@@ -56,6 +56,9 @@ Public Class FnB_Table
         ' Clear first so that slots beyond the last row of a short page keep empty text and Tag 0.
         ' The click handler treats empty text as "no table here".
         ClearAllButton()
+
+        txtAvaibleTable.Text = daTableList.GetTableByTableStatus("READY").Rows.Count
+        txtBusyTable.Text = daTableList.GetTableByTableStatus("BUSY").Rows.Count
 
         ' Pages map to fixed SeqNo ranges of 30. Page 1 covers SeqNo 1..30 and page 2 covers
         ' 31..60, from (2-1)*30+1 to 2*30.
@@ -877,6 +880,8 @@ Public Class FnB_Table
             ' The form is modal, so the lines after it run only once order entry is closed.
             frmDetail.ShowDialog()
 
+            LoadItemByCategory(1)
+
         ElseIf strStatus = "READY" Then
 
             Dim frmDetail As New FNB
@@ -886,7 +891,7 @@ Public Class FnB_Table
             frmDetail.ShowDialog()
 
             ' After a new order the first page is redrawn, so the button images show whatever
-            ' status the table has now. The BUSY path above does not redraw.
+            ' status the table has now. The BUSY path above redraws the same way.
             LoadItemByCategory(1)
 
         End If
