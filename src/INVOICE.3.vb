@@ -32,21 +32,21 @@ Partial Public Class INVOICE
         Dim daItem As New clsItem
         dtBrand = daItem.GetItemBrand(cboCategory.EditValue)
 
-        If dtBrand.Rows.Count = 0 Then Exit Sub
-
         Dim x As Integer
 
 
         ' Up to eight links from the previous category are removed by name, so these names must
         ' match those assigned below.
-        Me.Controls.RemoveByKey("lnkBrand01")
-        Me.Controls.RemoveByKey("lnkBrand02")
-        Me.Controls.RemoveByKey("lnkBrand03")
-        Me.Controls.RemoveByKey("lnkBrand04")
-        Me.Controls.RemoveByKey("lnkBrand05")
-        Me.Controls.RemoveByKey("lnkBrand06")
-        Me.Controls.RemoveByKey("lnkBrand07")
-        Me.Controls.RemoveByKey("lnkBrand08")
+        RemoveBrandLink("lnkBrand01")
+        RemoveBrandLink("lnkBrand02")
+        RemoveBrandLink("lnkBrand03")
+        RemoveBrandLink("lnkBrand04")
+        RemoveBrandLink("lnkBrand05")
+        RemoveBrandLink("lnkBrand06")
+        RemoveBrandLink("lnkBrand07")
+        RemoveBrandLink("lnkBrand08")
+
+        If dtBrand.Rows.Count = 0 Then Exit Sub
 
         ' At most eight brands get a link; rows past the eighth are not shown.
         If dtBrand.Rows.Count > 0 Then
@@ -136,6 +136,12 @@ Partial Public Class INVOICE
 
     End Sub
 
+    Private Sub RemoveBrandLink(ByVal key As String)
+        Dim lnk As Control = Me.Controls(key)
+        Me.Controls.RemoveByKey(key)
+        If lnk IsNot Nothing Then lnk.Dispose()
+    End Sub
+
     Private Sub Link_Click(ByVal sender As Object, ByVal e As EventArgs)
 
         Dim selectedLink As LinkLabel = CType(sender, LinkLabel)
@@ -180,7 +186,7 @@ Partial Public Class INVOICE
 
         ' The discount is per unit. Example: price 25.00 at rate 10 gives 2.50. A blank or zero
         ' rate clears it.
-        If txtDiscountRate.Text <> "" AndAlso txtDiscountRate.Text <> 0 Then
+        If IsNumeric(txtDiscountRate.Text) AndAlso CDbl(txtDiscountRate.Text) <> 0 Then
             txtDiscount.Text = Round(CDbl(txtUnitPrice.Text) * (CDbl(txtDiscountRate.Text) / 100), 2)
         Else
             txtDiscount.Text = 0
@@ -206,6 +212,7 @@ Partial Public Class INVOICE
             Dim ms As New IO.MemoryStream(imgByte)
             PictureEdit1.Image = Image.FromStream(ms)
         Catch ex As Exception
+            PictureEdit1.Image = Nothing
         End Try
 
     End Sub
@@ -267,11 +274,12 @@ Partial Public Class INVOICE
         End If
 
         Dim rID As Integer = 0
-        ' The row count before Rows.Add is the new row's index. Example: 3 existing lines give
-        ' index 3 and SeqNo 4.
+        ' The row count before Rows.Add is the new row's index. SeqNo follows the highest
+        ' existing SeqNo.
         Dim RowTotal As Integer = dtDetail.Rows.Count
+        Dim MaxSeq As Object = dtDetail.Compute("MAX(SeqNo)", "")
         dtDetail.Rows.Add()
-        dtDetail.Rows(RowTotal)("SeqNo") = RowTotal + 1
+        dtDetail.Rows(RowTotal)("SeqNo") = If(IsDBNull(MaxSeq), 0, CInt(MaxSeq)) + 1
         dtDetail.Rows(RowTotal)("ItemID") = cboItem.EditValue
         dtDetail.Rows(RowTotal)("ItemCode") = txtCode.Text
         dtDetail.Rows(RowTotal)("ItemName") = cboItem.Text
