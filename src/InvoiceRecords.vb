@@ -10,7 +10,11 @@ Public Class InvoiceRecords
     Dim Filename As String = "C:\Program Files\Common Files\SYVARO\InvoiceRecords.xml"
     Dim daUser As New clsUser
     Private Sub mnuSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
-        GridControl1.MainView.SaveLayoutToXml(Filename)
+        Try
+            GridControl1.MainView.SaveLayoutToXml(Filename)
+        Catch ex As Exception
+            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
+        End Try
     End Sub
 
     Private Sub mnuLoadDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLoadDefault.Click
@@ -69,8 +73,8 @@ Public Class InvoiceRecords
         GridControl1.DataSource = dtSales
     End Sub
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
-        For Each frm As Form In Me.MdiChildren
-            If TypeOf frm Is CASHBILL Then
+        For Each frm As Form In Main.MdiChildren
+            If TypeOf frm Is INVOICE Then
                 frm.WindowState = FormWindowState.Normal
                 frm.Focus()
                 Exit Sub
@@ -127,7 +131,7 @@ Public Class InvoiceRecords
 
         Dim dlgSave As New SaveFileDialog
         dlgSave.Title = "Export To "
-        dlgSave.Filter = "Microsoft Excel|*.xls|HTML Documents|*html|Text Files|*.txt|XML Document|*.xml"
+        dlgSave.Filter = "Microsoft Excel|*.xls|HTML Documents|*.html|Text Files|*.txt|XML Document|*.xml"
 
         If dlgSave.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Try
@@ -179,6 +183,11 @@ Public Class InvoiceRecords
             MsgBox("Cancel Syccessfully", MsgBoxStyle.Information)
             ' This reloads every invoice, even if a single month was shown before.
             RefreshGrid()
+        End If
+        If moPublicValue.CurrUserLevel <> "ADMIN" Then
+            btnEdit.Enabled = False
+            btnDelete.Enabled = False
+            txtPassword.Text = ""
         End If
     End Sub
 
