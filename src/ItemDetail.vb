@@ -241,7 +241,7 @@ Public Class ItemDetail
                 End If
             End If
 
-            If txtBarcode.Text <> TempBarcode Then
+            If txtBarcode.Text <> TempBarcode AndAlso txtBarcode.Text <> "" Then
                 If CheckExistBarcode(txtBarcode.Text) Then
                     MsgBox("Code Already Exist, Please Use Another", vbExclamation)
                     Exit Sub
@@ -296,14 +296,16 @@ Public Class ItemDetail
         Dim arrImage() As Byte
 
         If PictureEdit1.Image IsNot Nothing Then
-            PictureEdit1.Image.Save(ImageStream, PictureEdit1.Image.RawFormat)
-            arrImage = ImageStream.GetBuffer()
+            Dim fmt As System.Drawing.Imaging.ImageFormat = PictureEdit1.Image.RawFormat
+            If fmt.Equals(System.Drawing.Imaging.ImageFormat.MemoryBmp) Then fmt = System.Drawing.Imaging.ImageFormat.Png
+            PictureEdit1.Image.Save(ImageStream, fmt)
+            arrImage = ImageStream.ToArray()
         Else
             ' PictureEdit2 sits behind PictureEdit1 in the same place and holds the default
             ' picture from resources. When no picture has been loaded or chosen, that default is
             ' what gets stored.
             PictureEdit2.Image.Save(ImageStream, PictureEdit2.Image.RawFormat)
-            arrImage = ImageStream.GetBuffer()
+            arrImage = ImageStream.ToArray()
         End If
 
 
