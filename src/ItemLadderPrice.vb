@@ -6,6 +6,11 @@ Public Class ItemLadderPrice
     ''' </summary>
     Private Action As String
 
+    ''' <summary>
+    ''' ID of the tier whose values were last loaded into the edit fields by GridView1_Click.
+    ''' </summary>
+    Private LoadedID As Integer
+
     Private Sub GridView1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridView1.Click
         If GridView1.RowCount = 0 Then
             Exit Sub
@@ -28,6 +33,7 @@ Public Class ItemLadderPrice
         ' The lookup lists only items with Status = 1, so a tier whose item is not active has no
         ' matching entry in the list.
         cboItem.EditValue = gDatasetRecords.Tables(0).Rows(0).Item("ItemID")
+        LoadedID = lintID
 
     End Sub
 
@@ -77,7 +83,12 @@ Public Class ItemLadderPrice
             Exit Sub
         End If
 
-        ' EditValue is not checked before this; a Nothing value converts to 0 here.
+        If cboItem.EditValue Is Nothing Then
+            MsgBox("Please Select An Item", MsgBoxStyle.Exclamation)
+            cboItem.Focus()
+            Exit Sub
+        End If
+
         pintItemID = cboItem.EditValue
         pdblQuantity = txtQuantity.Text
         pdecUnitPrice = txtUnitPrice.Text
@@ -99,9 +110,9 @@ Public Class ItemLadderPrice
 
             Dim lintID As Integer
             Dim pintRowHandle As Integer
-            ' The ID comes from the row selected at save time, so that is the row updated.
+            ' The ID comes from the row whose values were loaded, so that is the row updated.
             pintRowHandle = ArrayToString(GridView1.GetSelectedRows)
-            lintID = GridView1.GetRowCellValue(pintRowHandle, GridView1.Columns("ID"))
+            lintID = LoadedID
 
             If clsItemLadderPrice.UPDATE2ItemPriceLadder(lintID, pintItemID, pdblQuantity, pdecUnitPrice) = True Then
                 MsgBox("Save Successfully", MsgBoxStyle.Information)
