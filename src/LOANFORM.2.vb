@@ -14,7 +14,11 @@ Partial Public Class LOANFORM
 
     Private Sub mnuSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
         ' This overwrites any layout already saved at Filename.
-        GridControl1.MainView.SaveLayoutToXml(Filename)
+        Try
+            GridControl1.MainView.SaveLayoutToXml(Filename)
+        Catch ex As Exception
+            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
+        End Try
     End Sub
 
     Private Sub mnuLoadDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLoadDefault.Click
@@ -111,7 +115,7 @@ Partial Public Class LOANFORM
         ' A non-zero rate replaces any typed discount, rounded to 2 decimals. For example, price
         ' 20, quantity 3 and rate 10 give a discount of 6.00 and a subtotal of 54. An empty or
         ' zero rate keeps the typed discount.
-        If txtDiscountRate.Text <> "" AndAlso txtDiscountRate.Text <> 0 Then
+        If txtDiscountRate.Text <> "" AndAlso IsNumeric(txtDiscountRate.Text) AndAlso txtDiscountRate.Text <> 0 Then
             txtDiscount.Text = Math.Round(((txtUnitPrice.Text * (txtDiscountRate.Text / 100)) * txtQty.Text), 2)
         End If
 
