@@ -113,8 +113,8 @@ Partial Public Class LOANFORM
             txtDeposit.Text = dtMaster.Rows(0)("Deposit").ToString
             txtMemberUseCredit.Text = dtMaster.Rows(0)("UsedCreditAmount").ToString
             lblNetTotal2.Text = dtMaster.Rows(0)("NetAmount").ToString
-            cboPaymentMethod.Text = dtMaster.Rows(0)("PaymentMethod")
-            txtChequeNo.Text = dtMaster.Rows(0)("ChequeNo")
+            cboPaymentMethod.Text = dtMaster.Rows(0)("PaymentMethod").ToString
+            txtChequeNo.Text = dtMaster.Rows(0)("ChequeNo").ToString
             txtReceivedAmount.Text = dtMaster.Rows(0)("ReceivedAmount").ToString
             txtPaymentInfo.Text = dtMaster.Rows(0)("PaymentInfo").ToString
             chkUseCredit.EditValue = dtMaster.Rows(0)("UseCreditYeNo")
@@ -143,8 +143,8 @@ Partial Public Class LOANFORM
             txtDeposit.Text = dtMaster.Rows(0)("Deposit").ToString
             txtMemberUseCredit.Text = dtMaster.Rows(0)("UsedCreditAmount").ToString
             lblNetTotal2.Text = dtMaster.Rows(0)("NetAmount").ToString
-            cboPaymentMethod.Text = dtMaster.Rows(0)("PaymentMethod")
-            txtChequeNo.Text = dtMaster.Rows(0)("ChequeNo")
+            cboPaymentMethod.Text = dtMaster.Rows(0)("PaymentMethod").ToString
+            txtChequeNo.Text = dtMaster.Rows(0)("ChequeNo").ToString
             txtReceivedAmount.Text = dtMaster.Rows(0)("ReceivedAmount").ToString
             txtPaymentInfo.Text = dtMaster.Rows(0)("PaymentInfo").ToString
             chkUseCredit.EditValue = dtMaster.Rows(0)("UseCreditYeNo")
@@ -191,21 +191,21 @@ Partial Public Class LOANFORM
         Dim dt As New DataTable
         Dim dbo As New clsItem
         dt = dbo.GetItemBrand(cboCategory.EditValue)
+        ' Links from the previous category are removed by name before new ones are added, so the
+        ' names do not repeat. At most eight brands are shown, and any rows after the eighth are
+        ' ignored.
+        RemoveBrandLink("lnkBrand01")
+        RemoveBrandLink("lnkBrand02")
+        RemoveBrandLink("lnkBrand03")
+        RemoveBrandLink("lnkBrand04")
+        RemoveBrandLink("lnkBrand05")
+        RemoveBrandLink("lnkBrand06")
+        RemoveBrandLink("lnkBrand07")
+        RemoveBrandLink("lnkBrand08")
         ' When the category has no brands, the item list loaded above still applies.
         If dt.Rows.Count = 0 Then
             Exit Sub
         End If
-        ' Links from the previous category are removed by name before new ones are added, so the
-        ' names do not repeat. At most eight brands are shown, and any rows after the eighth are
-        ' ignored.
-        Me.Controls.RemoveByKey("lnkBrand01")
-        Me.Controls.RemoveByKey("lnkBrand02")
-        Me.Controls.RemoveByKey("lnkBrand03")
-        Me.Controls.RemoveByKey("lnkBrand04")
-        Me.Controls.RemoveByKey("lnkBrand05")
-        Me.Controls.RemoveByKey("lnkBrand06")
-        Me.Controls.RemoveByKey("lnkBrand07")
-        Me.Controls.RemoveByKey("lnkBrand08")
 
         ' Each link sits to the right of the one before it, one Gap apart. With widths 40 and 55
         ' and a Gap of 5, link 2 starts at X+45 and link 3 starts at X+105.
@@ -301,6 +301,12 @@ Partial Public Class LOANFORM
         End If
     End Sub
 
+    Private Sub RemoveBrandLink(ByVal LinkName As String)
+        Dim ctl As System.Windows.Forms.Control = Me.Controls(LinkName)
+        Me.Controls.RemoveByKey(LinkName)
+        If ctl IsNot Nothing Then ctl.Dispose()
+    End Sub
+
     Private Sub Link_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim Links As System.Windows.Forms.LinkLabel
         Dim ItemBrand As String
@@ -326,7 +332,7 @@ Partial Public Class LOANFORM
         txtUnitPrice.Text = dt.Rows(0)("UnitPrice").ToString
         ' The discount is a percentage of the unit price, rounded to 2 places. A price of 80 at
         ' rate 15 gives 12. An empty or zero rate gives 0.
-        If txtDiscountRate.Text <> "" AndAlso txtDiscountRate.Text <> 0 Then
+        If txtDiscountRate.Text <> "" AndAlso IsNumeric(txtDiscountRate.Text) AndAlso txtDiscountRate.Text <> 0 Then
             txtDiscount.Text = Math.Round(txtUnitPrice.Text * (txtDiscountRate.Text / 100), 2)
         Else
             txtDiscount.Text = 0
@@ -342,13 +348,13 @@ Partial Public Class LOANFORM
         ' A null NoStockControl is treated as 0, meaning stock control applies.
         chkNoNeedStockControl.EditValue = IIf(IsDBNull(dt.Rows(0)("NoStockControl")), 0, dt.Rows(0)("NoStockControl"))
         txtRemarks.Text = dt.Rows(0)("Remarks").ToString
-        ' If the picture is missing or cannot be read, the error is ignored and the previous
-        ' item's picture stays on screen.
+        ' If the picture is missing or cannot be read, the picture is cleared.
         Try
             Dim b() As Byte = CType(dt.Rows(0).Item("Picture"), Byte())
             Dim ms As New System.IO.MemoryStream(b)
             PictureEdit1.Image = System.Drawing.Image.FromStream(ms)
         Catch ex As Exception
+            PictureEdit1.Image = Nothing
         End Try
     End Sub
 
