@@ -42,12 +42,16 @@ Partial Public Class Main
     Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             LoadIcon(Me)
-            ' If creating this folder fails, the steps down to the connection string are skipped
-            ' and the catch builds the connection from whatever gConnectionStr already holds.
-            If System.IO.Directory.Exists("C:\Program Files\Common Files\SYVARO") = False Then
-                System.IO.Directory.CreateDirectory("C:\Program Files\Common Files\SYVARO")
+            ' If creating this folder fails, the message is shown and loading goes on to the
+            ' connection string.
+            Try
+                If System.IO.Directory.Exists("C:\Program Files\Common Files\SYVARO") = False Then
+                    System.IO.Directory.CreateDirectory("C:\Program Files\Common Files\SYVARO")
 
-            End If
+                End If
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Information)
+            End Try
             If My.Settings.firstrun = False Then
                 My.Settings.firstrun = True
                 My.Settings.Save()
