@@ -11,8 +11,8 @@ Partial Public Class Main
     ''' </summary>
     Sub UserInterfaceAuthorize()
         Select Case moPublicValue.CurrUserLevel
-            ' ADMIN sets nine pages. The Finace, RMA, ServiceForm and LoanOut pages are left as
-            ' they were, and so are the report buttons hidden under SECOND LEVEL (OOS).
+            ' ADMIN sets every page, and shows again the report buttons hidden under
+            ' SECOND LEVEL (OOS) except Refresh Profit Lose, which the designer hides.
             Case "ADMIN"
 
                 RibbonPage_AdminRecords.Visible = True
@@ -24,6 +24,15 @@ Partial Public Class Main
                 RibbonPage_Report.Visible = True
                 RibbonPage_PayRoll.Visible = True
                 RibbonPage_GST.Visible = True
+                RibbonPage_Finace.Visible = True
+                RibbonPage_RMA.Visible = True
+                RibbonPage_ServiceForm.Visible = True
+                RibbonPage_LoanOut.Visible = True
+                btnReportManager.Visibility = BarItemVisibility.Always
+                btnProfitLose.Visibility = BarItemVisibility.Always
+                btnSummary.Visibility = BarItemVisibility.Always
+                btnPerfomance.Visibility = BarItemVisibility.Always
+                btnSalesPersonPerformance.Visibility = BarItemVisibility.Always
             Case "FIRST LEVEL STAFF"
 
                 RibbonPage_AdminRecords.Visible = False
@@ -60,8 +69,8 @@ Partial Public Class Main
                 RibbonPage_System.Visible = False
                 RibbonPage_Report.Visible = True
                 ' The Report page stays visible for this level, but these items inside it are
-                ' hidden. This is the only case that sets these buttons, so the other levels keep
-                ' whatever visibility they already had.
+                ' hidden. ADMIN shows them again (Refresh Profit Lose stays hidden, as the designer
+                ' has it); the other levels keep whatever visibility they already had.
                 btnReportManager.Visibility = BarItemVisibility.Never
                 btnRefreshProfitLost.Visibility = BarItemVisibility.Never
                 btnProfitLose.Visibility = BarItemVisibility.Never
@@ -127,6 +136,7 @@ Partial Public Class Main
         ' Modal, so this handler and the main window wait until the sale form closes. A form shown
         ' modally cannot also be an MDI child, which is why MdiParent is not set here.
         oSales.ShowDialog()
+        oSales.Dispose()
     End Sub
 
     ''' <summary>
