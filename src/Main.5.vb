@@ -49,21 +49,24 @@ Partial Public Class Main
         CSConn.ConnectionString = New SqlConnectionStringBuilder(gConnectionStr) With {.InitialCatalog = "MemberDB"}.ConnectionString
 
         CSConn.Open()
+        Try
+            CSCommand = New SqlCommand("", CSConn)
+            ' Only rows with Sold = 0 are read. Sold serials are never brought across.
+            SelectCmd = "SELECT  * FROM ItemsSerialNo WHERE Sold = 0 "
+            CSCommand.CommandText = SelectCmd
 
-        CSCommand = New SqlCommand("", CSConn)
-        ' Only rows with Sold = 0 are read. Sold serials are never brought across.
-        SelectCmd = "SELECT  * FROM ItemsSerialNo WHERE Sold = 0 "
-        CSCommand.CommandText = SelectCmd
+            CSDataAdapter = New SqlDataAdapter(CSCommand)
+            oDataSet = New DataSet
 
-        CSDataAdapter = New SqlDataAdapter(CSCommand)
-        oDataSet = New DataSet
-
-        oSerialNoItem = New clsSerialNoItem
-        oStockReceive = New clsStock
-        oCode = New clsCode
-        ' The DataSet is new, so the table filled here is the only one and Tables(0) below refers
-        ' to it.
-        CSDataAdapter.Fill(oDataSet, "SERIALNOITEM")
+            oSerialNoItem = New clsSerialNoItem
+            oStockReceive = New clsStock
+            oCode = New clsCode
+            ' The DataSet is new, so the table filled here is the only one and Tables(0) below refers
+            ' to it.
+            CSDataAdapter.Fill(oDataSet, "SERIALNOITEM")
+        Finally
+            CSConn.Close()
+        End Try
 
 
         ' The master record is written once, before the loop, and every detail line below uses the
@@ -133,17 +136,20 @@ Partial Public Class Main
         CSConn.ConnectionString = New SqlConnectionStringBuilder(gConnectionStr) With {.InitialCatalog = "MemberDB"}.ConnectionString
 
         CSConn.Open()
+        Try
+            CSCommand = New SqlCommand("", CSConn)
+            ' Only rows with Active = 1 are imported.
+            SelectCmd = "SELECT  * FROM People WHERE Active = 1 "
+            CSCommand.CommandText = SelectCmd
 
-        CSCommand = New SqlCommand("", CSConn)
-        ' Only rows with Active = 1 are imported.
-        SelectCmd = "SELECT  * FROM People WHERE Active = 1 "
-        CSCommand.CommandText = SelectCmd
-
-        CSDataAdapter = New SqlDataAdapter(CSCommand)
-        oDataSet = New DataSet
+            CSDataAdapter = New SqlDataAdapter(CSCommand)
+            oDataSet = New DataSet
 
 
-        CSDataAdapter.Fill(oDataSet, "CUSTOMER")
+            CSDataAdapter.Fill(oDataSet, "CUSTOMER")
+        Finally
+            CSConn.Close()
+        End Try
 
 
         oCustomer = New clsCustomer
@@ -211,16 +217,19 @@ Partial Public Class Main
         CSConn.ConnectionString = New SqlConnectionStringBuilder(gConnectionStr) With {.InitialCatalog = "MemberDB"}.ConnectionString
 
         CSConn.Open()
+        Try
+            CSCommand = New SqlCommand("", CSConn)
+            SelectCmd = "SELECT  * FROM Users WHERE Status = 1"
+            CSCommand.CommandText = SelectCmd
 
-        CSCommand = New SqlCommand("", CSConn)
-        SelectCmd = "SELECT  * FROM Users WHERE Status = 1"
-        CSCommand.CommandText = SelectCmd
-
-        CSDataAdapter = New SqlDataAdapter(CSCommand)
-        oDataSet = New DataSet
+            CSDataAdapter = New SqlDataAdapter(CSCommand)
+            oDataSet = New DataSet
 
 
-        CSDataAdapter.Fill(oDataSet, "SALESPERSON")
+            CSDataAdapter.Fill(oDataSet, "SALESPERSON")
+        Finally
+            CSConn.Close()
+        End Try
 
 
         oSalesPerson = New clsSalesPerson
