@@ -5,6 +5,7 @@ Partial Public Class Main
         If My.Settings.DefaultSalesPanel = "" Then
             Dim o As New DefaultSalesPanel
             o.ShowDialog()
+            o.Dispose()
 
             ' The Select below reads the combo, not the setting, so the dialog's choice is copied
             ' here. If the dialog closes with nothing chosen, nothing opens.
@@ -54,6 +55,7 @@ Partial Public Class Main
                 o.Action = "ADD"
                 ' Shown modally without an MDI parent, so it blocks this window until closed.
                 o.ShowDialog()
+                o.Dispose()
         End Select
 
 
