@@ -292,7 +292,7 @@ Partial Class OptionSetting
         '
         'LabelControl7
         '
-        Me.LabelControl7.Location = New System.Drawing.Point(204, 319)
+        Me.LabelControl7.Location = New System.Drawing.Point(330, 143)
         Me.LabelControl7.Name = "LabelControl7"
         Me.LabelControl7.Size = New System.Drawing.Size(40, 13)
         Me.LabelControl7.TabIndex = 16
@@ -300,7 +300,7 @@ Partial Class OptionSetting
         '
         'txtTax
         '
-        Me.txtTax.Location = New System.Drawing.Point(250, 316)
+        Me.txtTax.Location = New System.Drawing.Point(376, 140)
         Me.txtTax.Name = "txtTax"
         Me.txtTax.Properties.Mask.EditMask = "n"
         Me.txtTax.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
@@ -309,7 +309,7 @@ Partial Class OptionSetting
         '
         'LabelControl8
         '
-        Me.LabelControl8.Location = New System.Drawing.Point(204, 345)
+        Me.LabelControl8.Location = New System.Drawing.Point(330, 169)
         Me.LabelControl8.Name = "LabelControl8"
         Me.LabelControl8.Size = New System.Drawing.Size(41, 13)
         Me.LabelControl8.TabIndex = 18
@@ -317,7 +317,7 @@ Partial Class OptionSetting
         '
         'txtGST
         '
-        Me.txtGST.Location = New System.Drawing.Point(250, 342)
+        Me.txtGST.Location = New System.Drawing.Point(376, 166)
         Me.txtGST.Name = "txtGST"
         Me.txtGST.Properties.Mask.EditMask = "n"
         Me.txtGST.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
