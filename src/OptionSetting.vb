@@ -43,9 +43,9 @@ Public Class OptionSetting
             For i As Integer = 0 To Readers.GetUpperBound(0)
                 cboSmartCardReader.Properties.Items.Add(New [String](Readers(i)))
             Next
-            ' Runs after Load has put the saved reader name in the box, so whenever readers are
-            ' found the first one replaces it.
-            cboSmartCardReader.SelectedIndex = 0
+            ' Runs after Load has put the saved reader name in the box; the first reader is
+            ' chosen only when no reader was saved.
+            If cboSmartCardReader.Text.Trim = "" Then cboSmartCardReader.SelectedIndex = 0
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
             Exit Sub
@@ -95,6 +95,11 @@ Public Class OptionSetting
             Exit Sub
         End If
 
+        If txtItemWidth.Text = "" Or IsNumeric(txtItemWidth.Text) = False Then
+            MsgBox("Please Key IN Item Width", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+
         ' An empty day is stored as 0, outside the 1 to 31 list.
         If cboDay.Text = "" Then cboDay.Text = 0
 
@@ -124,8 +129,7 @@ Public Class OptionSetting
         My.Settings.moTorraNo = chkTorraNo.EditValue
         My.Settings.moZenbetor = chkPrintAddressZenbetor.EditValue
         My.Settings.MyCardReader = cboSmartCardReader.Text.Trim
-        ' CInt throws on an empty or non-numeric width, so My.Settings.Save is skipped and the
-        ' form stays open, though the table update above has already been written.
+        ' The width was checked as numeric before the table update above, so CInt can convert it.
         My.Settings.ItemWidth = CInt(txtItemWidth.Text)
         My.Settings.Save()
 
