@@ -9,18 +9,21 @@ Partial Public Class Order
             ' parse failure also returns 0, so a failure cannot be told apart from an age of 0.
             If ICNo.Length < 6 Then Return 0
 
-            ' The first six characters are read as YYMMDD with the century fixed at 19, so a
-            ' two-digit year of 85 becomes 1985. A non-digit, or an impossible month or day (13,
+            ' The first six characters are read as YYMMDD. A two-digit year that would fall after
+            ' the current year is placed in the 1900s, so 85 becomes 1985; otherwise it is placed
+            ' in the 2000s. A non-digit, or an impossible month or day (13,
             ' or 31 in a 30-day month), throws here. The catch then returns 0 and the date combos
             ' are left unchanged.
-            Dim dob As Date = New Date(CType(CStr(19) & Mid(ICNo, 1, 2), Integer), CType(Mid(ICNo, 3, 2), Integer), CType(Mid(ICNo, 5, 2), Integer))
-            ' DateDiff by month counts month boundaries crossed and ignores the day. The age
-            ' therefore ticks over at the start of the birth month, not on the birthday. For
-            ' example, 431 boundaries / 12 = 35.92, which is floored to 35.
-            Dim Allage As Integer = Math.Floor(DateDiff(DateInterval.Month, dob, Now) / 12)
+            Dim birthYear As Integer = CType(Mid(ICNo, 1, 2), Integer)
+            birthYear = If(2000 + birthYear > Now.Year, 1900 + birthYear, 2000 + birthYear)
+            Dim dob As Date = New Date(birthYear, CType(Mid(ICNo, 3, 2), Integer), CType(Mid(ICNo, 5, 2), Integer))
+            ' The age counts whole years and ticks over on the birthday itself, not at the start
+            ' of the birth month.
+            Dim Allage As Integer = Now.Year - dob.Year
+            If Now < dob.AddYears(Allage) Then Allage -= 1
             ' The combos get the text exactly as cut from the number, with leading zeros such as
             ' "03". LoadDetail writes plain numbers such as "3".
-            cboYear.Text = CStr(19) & Mid(ICNo, 1, 2)
+            cboYear.Text = CStr(birthYear)
             cboMonth.Text = Mid(ICNo, 3, 2)
             cboDay.Text = Mid(ICNo, 5, 2)
 
