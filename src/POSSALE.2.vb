@@ -108,12 +108,26 @@ Partial Public Class POSSALE
             dtDetail.Rows(row)("UnitPrice") = txtUnitPrice.Text
             dtDetail.Rows(row)("Quantity") = txtQuantity.Text
             dtDetail.Rows(row)("UOM") = "Units"
-            dtDetail.Rows(row)("Discount") = 0
-            dtDetail.Rows(row)("SubTotal") = txtSubTotal.Text
+            If IsNumeric(txtDiscountRate.Text) AndAlso CDbl(txtDiscountRate.Text) <> 0 Then
+                dtDetail.Rows(row)("Discount") = Math.Round(CDbl(txtUnitPrice.Text) * (CDbl(txtDiscountRate.Text) / 100) * CDbl(txtQuantity.Text), 2)
+            Else
+                dtDetail.Rows(row)("Discount") = 0
+            End If
+            dtDetail.Rows(row)("SubTotal") = CDbl(txtSubTotal.Text) - dtDetail.Rows(row)("Discount")
             dtDetail.Rows(row)("Point") = 0
             dtDetail.Rows(row)("Commision") = 0
             dtDetail.Rows(row)("Profit") = 0
             dtDetail.Rows(row)("WarrantyMonth") = 0
+
+            If daGST.GetGSTPercentByID(CInt(dt.Rows(0)("SupplyGST"))) = 0 Then
+                dtDetail.Rows(row)("GSTCode") = "T0"
+                dtDetail.Rows(row)("GSTAmount") = 0
+                dtDetail.Rows(row)("SubTotalIncGST") = dtDetail.Rows(row)("SubTotal")
+            Else
+                dtDetail.Rows(row)("GSTCode") = "T6"
+                dtDetail.Rows(row)("GSTAmount") = Math.Round(dtDetail.Rows(row)("SubTotal") * 0.06, 2)
+                dtDetail.Rows(row)("SubTotalIncGST") = dtDetail.Rows(row)("SubTotal") + dtDetail.Rows(row)("GSTAmount")
+            End If
 
             RefreshTTDetail()
             CalculateNetTotal()
@@ -184,7 +198,7 @@ Partial Public Class POSSALE
 
             ' The member discount is taken per unit here because quantity starts at 1. For
             ' example, 20.00 at 10% gives a discount of 2.00 and a SubTotal of 18.00.
-            If txtDiscountRate.Text <> "" AndAlso CDbl(txtDiscountRate.Text) <> 0 Then
+            If IsNumeric(txtDiscountRate.Text) AndAlso CDbl(txtDiscountRate.Text) <> 0 Then
                 dtDetail.Rows(row)("Discount") = Math.Round(dt.Rows(0)("UnitPrice") * (CDbl(txtDiscountRate.Text) / 100), 2)
             Else
                 dtDetail.Rows(row)("Discount") = 0
@@ -269,7 +283,7 @@ Partial Public Class POSSALE
                     row1("ItemName") = FGT_ItemName
                     row1("UnitPrice") = FGT_ItemUnitPrice
 
-                    If txtDiscountRate.Text <> "" AndAlso CDbl(txtDiscountRate.Text) <> 0 Then
+                    If IsNumeric(txtDiscountRate.Text) AndAlso CDbl(txtDiscountRate.Text) <> 0 Then
                         ' The discount is recalculated for the new quantity. For example, 20.00 ×
                         ' 10% × 3 gives 6.00, so the SubTotal is 54.00.
                         row1("Discount") = Math.Round(row1("UnitPrice") * (CDbl(txtDiscountRate.Text) / 100) * FGT_ItemQty, 2)
@@ -330,6 +344,7 @@ Partial Public Class POSSALE
             End If
         ElseIf dtMember.Rows.Count = 0 Then
             txtMemberCardNo.Text = "No Member Found !"
+            txtDiscountRate.Text = ""
         End If
     End Sub
 
