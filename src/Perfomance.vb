@@ -16,16 +16,16 @@ Public Class Perfomance
         End If
     End Sub
     Private Sub RefreshGrid()
-        ' The query compares with strict > and <, so the window runs from 00:00:01 on the first
-        ' day to 23:59:59 on the last.
-        Dim DateFrom As New Date(cboDateFrom.DateTime.Year, cboDateFrom.DateTime.Month, cboDateFrom.DateTime.Day, 0, 0, 1)
-        Dim DateTo As New Date(cboDateTo.DateTime.Year, cboDateTo.DateTime.Month, cboDateTo.DateTime.Day, 23, 59, 59)
+        ' The query compares with >= and strict <, so the window runs from 00:00:00 on the first
+        ' day up to, but not including, 00:00:00 on the day after the last.
+        Dim DateFrom As New Date(cboDateFrom.DateTime.Year, cboDateFrom.DateTime.Month, cboDateFrom.DateTime.Day, 0, 0, 0)
+        Dim DateTo As Date = New Date(cboDateTo.DateTime.Year, cboDateTo.DateTime.Month, cboDateTo.DateTime.Day, 0, 0, 0).AddDays(1)
 
         Dim MSQL As String
 
         MSQL = "SELECT SUM(SubTotal) AS Value, SUM(Profit) AS Value2, DATEPART(MM,TTDate) AS Argument , DATEPART(YY,TTDate) AS ArgumentB" & _
                              " FROM TTDetailView " & _
-                             " WHERE TTDate > @DateFrom AND TTDate < @DateTo AND Cancelled = 0 AND Category <> 'QUOTATION'" & _
+                             " WHERE TTDate >= @DateFrom AND TTDate < @DateTo AND Cancelled = 0 AND Category <> 'QUOTATION'" & _
                              " GROUP BY DATEPART(MM,TTDate), DATEPART(YY,TTDate) ORDER BY DATEPART(YY,TTDate),DATEPART(MM,TTDate)"
         Dim cmd As New SqlClient.SqlCommand(MSQL, gCnnPCE)
         cmd.Parameters.AddWithValue("@DateFrom", DateFrom)
