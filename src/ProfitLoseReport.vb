@@ -16,7 +16,11 @@ Public Class ProfitLoseReport
     Dim daSales As New clsSales
 
     Private Sub mnuSaveLayout_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
-        GridControl1.MainView.SaveLayoutToXml(Filename)
+        Try
+            GridControl1.MainView.SaveLayoutToXml(Filename)
+        Catch ex As Exception
+            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
+        End Try
     End Sub
 
     Private Sub mnuLoadDefault_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuLoadDefault.Click
@@ -179,6 +183,8 @@ Public Class ProfitLoseReport
         Dim dtFrom As DateTime = New DateTime(cboYear.Text, lstYear.SelectedValue, 1)
         Dim dtNext As DateTime = dtFrom.AddMonths(1)
         Dim dtTO As DateTime = dtNext.AddDays(-1)
+        cboDate.DateTime = dtFrom
+        cboDateTo.DateTime = dtTO
         RefreshGridByMonth(dtFrom, dtTO)
     End Sub
 
