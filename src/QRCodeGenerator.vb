@@ -31,7 +31,6 @@ Public Class QRCodeGenerator
         Dim oQRCodeEncoder As New QRCodeEncoder
         'Set the QR-Code encoding mode (Numeric, Alpha-numeric or Byte)
         oQRCodeEncoder.QRCodeEncodeMode = QRCodeEncoder.ENCODE_MODE.BYTE
-        oQRCodeEncoder.QRCodeEncodeMode = QRCodeEncoder.ENCODE_MODE.ALPHA_NUMERIC
         'Set the Pixel scale per dot
         oQRCodeEncoder.QRCodeScale = 3
         'Set the Version (levels 1-40, Higher version equals more data)
@@ -39,7 +38,13 @@ Public Class QRCodeGenerator
         'Set the Error Correction Level (Highest to lowest: H, Q, M, L)
         oQRCodeEncoder.QRCodeErrorCorrect = QRCodeEncoder.ERROR_CORRECTION.L
         'Actually create the QR-Code
-        Dim image As Image = oQRCodeEncoder.Encode(sData)
+        Dim image As Image
+        Try
+            image = oQRCodeEncoder.Encode(sData)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            Exit Sub
+        End Try
         'Pass the QR-Code into the PictureBox
         Dim bitmap As New Bitmap(image)
 
