@@ -268,9 +268,9 @@ Partial Public Class QUOTATION
             ' If several members share the card number, the first row returned is used.
             cboCustomer.EditValue = dt.Rows(0)("ID")
             lblCredit.Text = dt.Rows(0)("Credit").ToString
-            ' The credit text is rounded to an Integer before the test, so 0.4 counts as 0 and
-            ' leaves the box unchecked.
-            If CInt(lblCredit.Text) > 0 Then
+            ' The credit text is converted to a Decimal before the test, so any positive credit
+            ' checks the box.
+            If CDec(lblCredit.Text) > 0 Then
                 chkUseCredit.Checked = True
             Else
                 chkUseCredit.Checked = False
