@@ -166,8 +166,8 @@ Partial Public Class QUOTATION
             Me.txtMemberUseCredit.Text = Me.dtMaster.Rows(0)("UsedCreditAmount").ToString
 
             lblNetTotal2.Text = Me.dtMaster.Rows(0)("NetAmount").ToString
-            cboPaymentMethod.Text = Me.dtMaster.Rows(0)("PaymentMethod")
-            txtChequeNo.Text = Me.dtMaster.Rows(0)("ChequeNo")
+            cboPaymentMethod.Text = Me.dtMaster.Rows(0)("PaymentMethod").ToString
+            txtChequeNo.Text = Me.dtMaster.Rows(0)("ChequeNo").ToString
             txtReceivedAmount.Text = Me.dtMaster.Rows(0)("ReceivedAmount").ToString
             txtPaymentInfo.Text = Me.dtMaster.Rows(0)("PaymentInfo").ToString
             chkUseCredit.EditValue = Me.dtMaster.Rows(0)("UseCreditYeNo")
@@ -210,10 +210,14 @@ Partial Public Class QUOTATION
             lnGSTAmt = GridView1.GetRowCellValue(e.RowHandle, GridView1.Columns("GSTAmount"))
             lnGSTInc = GridView1.GetRowCellValue(e.RowHandle, GridView1.Columns("SubTotalIncGST"))
 
-            ' GST is taken off the gross line amount. For example, price 10, quantity 3, discount
-            ' 2 and GST 0 give 28. A unit cost of 6 then gives a total cost of 18 and a profit of
-            ' 10.
-            lnSubTot = (lnUnitPrice * lnQty) - lnDisc - lnGSTAmt
+            ' The subtotal is the gross line amount less discount, and GST is recomputed on it for
+            ' T6 lines. For example, price 10, quantity 3 and discount 2 give 28. A unit cost of 6
+            ' then gives a total cost of 18 and a profit of 10.
+            lnSubTot = (lnUnitPrice * lnQty) - lnDisc
+            If Convert.ToString(GridView1.GetRowCellValue(e.RowHandle, GridView1.Columns("GSTCode"))) = "T6" Then
+                lnGSTAmt = Math.Round(lnSubTot * 0.06, 2)
+            End If
+            lnGSTInc = lnSubTot + lnGSTAmt
             lnTotalCost = lnCost * lnQty
             lnProfit = lnSubTot - lnTotalCost
 
@@ -221,6 +225,8 @@ Partial Public Class QUOTATION
             ' The columns set here must not carry any caption listed above, or each set would
             ' raise CellValueChanged again and re-enter this handler.
             GridView1.SetRowCellValue(e.RowHandle, GridView1.Columns("SubTotal"), lnSubTot)
+            GridView1.SetRowCellValue(e.RowHandle, GridView1.Columns("GSTAmount"), lnGSTAmt)
+            GridView1.SetRowCellValue(e.RowHandle, GridView1.Columns("SubTotalIncGST"), lnGSTInc)
             GridView1.SetRowCellValue(e.RowHandle, GridView1.Columns("TotalCost"), lnTotalCost)
             GridView1.SetRowCellValue(e.RowHandle, GridView1.Columns("ProfitMargin"), lnProfit)
 
@@ -260,14 +266,13 @@ Partial Public Class QUOTATION
         txtCode.Text = dtTemp.Rows(0)("ItemCode").ToString
         txtGSTType.Text = dtTemp.Rows(0)("SupplyGSTCode").ToString
 
-        ' If the picture is empty or unreadable, the error is ignored and the previous image stays
-        ' shown.
+        ' If the picture is empty or unreadable, the picture is cleared.
         Try
             Dim tmpArray As Byte() = dtTemp.Rows(0)("Picture")
             Dim tmpStream As New System.IO.MemoryStream(tmpArray)
             PictureEdit1.Image = Image.FromStream(tmpStream)
         Catch ex As Exception
-
+            PictureEdit1.Image = Nothing
         End Try
 
 
@@ -304,11 +309,12 @@ Partial Public Class QUOTATION
         Dim lnCounter As Integer = 0
 
         lnRowCount = dtDetail.Rows.Count
+        Dim lnMaxSeq As Object = dtDetail.Compute("MAX(SeqNo)", "")
 
         dtDetail.Rows.Add()
-        ' lnRowCount is read before Add, so it is the new row's index, and SeqNo is one-based.
-        ' With 3 rows, the new row has index 3 and SeqNo 4.
-        dtDetail.Rows(lnRowCount)("SeqNo") = lnRowCount + 1
+        ' lnRowCount is read before Add, so it is the new row's index. SeqNo is one above the
+        ' highest SeqNo already in the table.
+        dtDetail.Rows(lnRowCount)("SeqNo") = If(IsDBNull(lnMaxSeq), 0, CInt(lnMaxSeq)) + 1
         dtDetail.Rows(lnRowCount)("ItemID") = cboItem.EditValue
         dtDetail.Rows(lnRowCount)("ItemCode") = txtCode.Text
         dtDetail.Rows(lnRowCount)("ItemName") = cboItem.Text
