@@ -14,7 +14,11 @@ Public Class QuotationRecords
     ''' </summary>
     Dim Filename As String = "C:\Program Files\Common Files\SYVARO\QuotationRecords.xml"
     Private Sub mnuSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
-        GridControl1.MainView.SaveLayoutToXml(Filename)
+        Try
+            GridControl1.MainView.SaveLayoutToXml(Filename)
+        Catch ex As Exception
+            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
+        End Try
     End Sub
     Private Sub mnuLoadDefault_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuLoadDefault.Click
         If MsgBox("Are You Sure Want to Load Default Layout!", MsgBoxStyle.OkCancel) = Microsoft.VisualBasic.MsgBoxResult.Ok Then
@@ -67,8 +71,8 @@ Public Class QuotationRecords
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
 
-        For Each ChildForm As System.Windows.Forms.Form In Me.MdiChildren
-            If TypeOf (ChildForm) Is CASHBILL Then
+        For Each ChildForm As System.Windows.Forms.Form In Main.MdiChildren
+            If TypeOf (ChildForm) Is QUOTATION Then
                 ChildForm.WindowState = FormWindowState.Normal
                 ChildForm.Focus()
                 Exit Sub
@@ -120,7 +124,7 @@ Public Class QuotationRecords
         If GridView1.RowCount = 0 Then Exit Sub
         Dim dlg As New SaveFileDialog()
         dlg.Title = "Export To "
-        dlg.Filter = "Microsoft Excel|*.xls|HTML Documents|*html|Text Files|*.txt|XML Document|*.xml"
+        dlg.Filter = "Microsoft Excel|*.xls|HTML Documents|*.html|Text Files|*.txt|XML Document|*.xml"
 
         If dlg.ShowDialog() = DialogResult.OK Then
             Try
