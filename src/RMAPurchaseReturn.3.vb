@@ -120,10 +120,10 @@ Partial Public Class RMAPurchaseReturn
             txtMemberUseCredit.Text = dtMaster.Rows(0)("UsedCreditAmount").ToString
             lblNetTotal2.Text = dtMaster.Rows(0)("NetAmount").ToString
 
-            ' These two fields are assigned without ToString, so a DBNull here throws and the
-            ' fields below are left unset.
-            cboPaymentMethod.Text = dtMaster.Rows(0)("PaymentMethod")
-            txtChequeNo.Text = dtMaster.Rows(0)("ChequeNo")
+            ' These two fields are assigned with ToString, so a DBNull here becomes an empty
+            ' text.
+            cboPaymentMethod.Text = dtMaster.Rows(0)("PaymentMethod").ToString
+            txtChequeNo.Text = dtMaster.Rows(0)("ChequeNo").ToString
 
             txtReceivedAmount.Text = dtMaster.Rows(0)("ReceivedAmount").ToString
             txtPaymentInfo.Text = dtMaster.Rows(0)("PaymentInfo").ToString
@@ -171,18 +171,18 @@ Partial Public Class RMAPurchaseReturn
         Dim oldItem As New clsItem
         dtItem = oldItem.GetItemBrand(cboCategory.EditValue)
 
-        ' With no brands, the links from the previous category stay on screen.
-        If dtItem.Rows.Count = 0 Then Exit Sub
-
         ' At most eight brand links exist; any brand beyond the eighth row is not shown.
-        Me.Controls.RemoveByKey("lnkBrand01")
-        Me.Controls.RemoveByKey("lnkBrand02")
-        Me.Controls.RemoveByKey("lnkBrand03")
-        Me.Controls.RemoveByKey("lnkBrand04")
-        Me.Controls.RemoveByKey("lnkBrand05")
-        Me.Controls.RemoveByKey("lnkBrand06")
-        Me.Controls.RemoveByKey("lnkBrand07")
-        Me.Controls.RemoveByKey("lnkBrand08")
+        Call RemoveBrandLink("lnkBrand01")
+        Call RemoveBrandLink("lnkBrand02")
+        Call RemoveBrandLink("lnkBrand03")
+        Call RemoveBrandLink("lnkBrand04")
+        Call RemoveBrandLink("lnkBrand05")
+        Call RemoveBrandLink("lnkBrand06")
+        Call RemoveBrandLink("lnkBrand07")
+        Call RemoveBrandLink("lnkBrand08")
+
+        ' With no brands, no links are shown.
+        If dtItem.Rows.Count = 0 Then Exit Sub
 
         Dim totalOffset As Integer
 
@@ -296,6 +296,14 @@ Partial Public Class RMAPurchaseReturn
 
     End Sub
 
+    Private Sub RemoveBrandLink(ByVal key As String)
+        Dim ctl As Control = Me.Controls(key)
+        If ctl IsNot Nothing Then
+            Me.Controls.Remove(ctl)
+            ctl.Dispose()
+        End If
+    End Sub
+
     ''' <summary>
     ''' Shared click handler for every brand link; the link text is the brand that filters the item
     ''' list.
@@ -334,13 +342,14 @@ Partial Public Class RMAPurchaseReturn
         txtCode.Text = dtItem.Rows(0)("ItemCode").ToString
         ' A DBNull NoStockControl is treated as 0.
         chkNoNeedStockControl.EditValue = IIf(IsDBNull(dtItem.Rows(0)("NoStockControl")) = True, 0, dtItem.Rows(0)("NoStockControl"))
-        ' A missing or unreadable picture is ignored, and the previous image stays.
+        ' A missing or unreadable picture clears the image.
         Try
             Dim bytes() As Byte = CType(dtItem.Rows(0)("Picture"), Byte())
             Dim ms As New MemoryStream(bytes)
 
             PictureEdit1.Image = Image.FromStream(ms)
         Catch ex As Exception
+            PictureEdit1.Image = Nothing
         End Try
     End Sub
 
@@ -365,10 +374,11 @@ Partial Public Class RMAPurchaseReturn
         ' The count taken before Rows.Add is the index of the new row, and SeqNo puts the row
         ' last.
         Dim i As Integer = dtDetail.Rows.Count
+        Dim objMaxSeq As Object = dtDetail.Compute("MAX(SeqNo)", "")
 
         dtDetail.Rows.Add()
 
-        dtDetail.Rows(i)("SeqNo") = i + 1
+        dtDetail.Rows(i)("SeqNo") = If(IsDBNull(objMaxSeq), 0, CInt(objMaxSeq)) + 1
 
         dtDetail.Rows(i)("ItemID") = cboItem.EditValue
         dtDetail.Rows(i)("ItemCode") = txtCode.Text
