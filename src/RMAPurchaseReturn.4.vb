@@ -125,15 +125,14 @@ Partial Public Class RMAPurchaseReturn
             If bSave Then
                 daCode.UpdatePurchaseReturnCode()
 
-                ' Each line is read partly from dtDetail and partly from GridView1 at the same
-                ' index. The grid must show dtDetail's rows in their own order, unsorted and
-                ' unfiltered, or names and descriptions land on the wrong lines.
+                ' Each line is read from dtDetail alone, so the grid's own order (sorted after
+                ' Up or Down) does not matter.
                 For intRecNo = 0 To dtDetail.Rows.Count - 1
                     intSeqNo = dtDetail.Rows(intRecNo)("SeqNo")
                     intItemID = dtDetail.Rows(intRecNo)("ItemID")
                     strItemCode = dtDetail.Rows(intRecNo)("ItemCode").ToString
-                    strItemName = GridView1.GetRowCellValue(intRecNo, GridView1.Columns("ItemName"))
-                    strItemDesc = GridView1.GetRowCellValue(intRecNo, GridView1.Columns("ItemDesc"))
+                    strItemName = dtDetail.Rows(intRecNo)("ItemName").ToString
+                    strItemDesc = dtDetail.Rows(intRecNo)("ItemDesc").ToString
                     strUitemCategory = dtDetail.Rows(intRecNo)("ItemCategory").ToString
                     intCategoryID = dtDetail.Rows(intRecNo)("ItemCategoryID")
                     strBatchNo = ""
@@ -166,6 +165,9 @@ Partial Public Class RMAPurchaseReturn
                 ' The auto-print below reloads the header by this text, so it must be set before
                 ' printing.
                 txtMasterCode.Text = strMasterCode
+            Else
+                MsgBox("Save Failed", MsgBoxStyle.Exclamation)
+                Exit Sub
             End If
         ElseIf Action = "EDIT" Then
             ' Edits keep the existing code. The code fetched above is dropped and the counter is
@@ -183,8 +185,8 @@ Partial Public Class RMAPurchaseReturn
                     intSeqNo = dtDetail.Rows(intRecNo)("SeqNo")
                     intItemID = dtDetail.Rows(intRecNo)("ItemID")
                     strItemCode = dtDetail.Rows(intRecNo)("ItemCode").ToString
-                    strItemName = GridView1.GetRowCellValue(intRecNo, GridView1.Columns("ItemName"))
-                    strItemDesc = GridView1.GetRowCellValue(intRecNo, GridView1.Columns("ItemDesc"))
+                    strItemName = dtDetail.Rows(intRecNo)("ItemName").ToString
+                    strItemDesc = dtDetail.Rows(intRecNo)("ItemDesc").ToString
                     strUitemCategory = dtDetail.Rows(intRecNo)("ItemCategory").ToString
                     intCategoryID = dtDetail.Rows(intRecNo)("ItemCategoryID")
                     strBatchNo = ""
@@ -296,9 +298,9 @@ Partial Public Class RMAPurchaseReturn
         cboCustomer.EditValue = dtMemberDetail.Rows(0)("ID")
         lblCredit.Text = dtMemberDetail.Rows(0)("Credit").ToString
 
-        ' CInt rounds the credit text, so "0.4" gives 0 and leaves credit unchecked. Empty text
+        ' CDec keeps any fraction of the credit text, so "0.4" counts as credit. Empty text
         ' throws.
-        If CInt(lblCredit.Text) > 0 Then
+        If CDec(lblCredit.Text) > 0 Then
             chkUseCredit.Checked = True
         Else
             chkUseCredit.Checked = False
