@@ -109,8 +109,8 @@ Partial Public Class RMARepair
             txtDeposit.Text = dtMaster.Rows(0).Item("Deposit").ToString
             txtMemberUseCredit.Text = dtMaster.Rows(0).Item("UsedCreditAmount").ToString
             lblNetTotal2.Text = dtMaster.Rows(0).Item("NetAmount").ToString
-            cboPaymentMethod.Text = dtMaster.Rows(0).Item("PaymentMethod")
-            txtChequeNo.Text = dtMaster.Rows(0).Item("ChequeNo")
+            cboPaymentMethod.Text = dtMaster.Rows(0).Item("PaymentMethod").ToString
+            txtChequeNo.Text = dtMaster.Rows(0).Item("ChequeNo").ToString
             txtReceivedAmount.Text = dtMaster.Rows(0).Item("ReceivedAmount").ToString
             txtPaymentInfo.Text = dtMaster.Rows(0).Item("PaymentInfo").ToString
             chkUseCredit.EditValue = dtMaster.Rows(0).Item("UseCreditYeNo")
@@ -156,19 +156,19 @@ Partial Public Class RMARepair
             Dim LinkLWidth As Integer
             dtBrand = daItem.GetItemBrand(cboCategory.EditValue)
 
+            'CLEAR OLD LINK
+            RemoveBrandLink("lnkBrand01")
+            RemoveBrandLink("lnkBrand02")
+            RemoveBrandLink("lnkBrand03")
+            RemoveBrandLink("lnkBrand04")
+            RemoveBrandLink("lnkBrand05")
+            RemoveBrandLink("lnkBrand06")
+            RemoveBrandLink("lnkBrand07")
+            RemoveBrandLink("lnkBrand08")
+
             If dtBrand.Rows.Count = 0 Then
                 Exit Sub
             End If
-
-            'CLEAR OLD LINK
-            Me.Controls.RemoveByKey("lnkBrand01")
-            Me.Controls.RemoveByKey("lnkBrand02")
-            Me.Controls.RemoveByKey("lnkBrand03")
-            Me.Controls.RemoveByKey("lnkBrand04")
-            Me.Controls.RemoveByKey("lnkBrand05")
-            Me.Controls.RemoveByKey("lnkBrand06")
-            Me.Controls.RemoveByKey("lnkBrand07")
-            Me.Controls.RemoveByKey("lnkBrand08")
 
             'ADD BRAND LINK
             If dtBrand.Rows.Count > 0 Then
@@ -259,6 +259,14 @@ Partial Public Class RMARepair
         End If
 
     End Sub
+    Private Sub RemoveBrandLink(ByVal key As String)
+        Dim ctl As Control = Me.Controls(key)
+        If ctl IsNot Nothing Then
+            Me.Controls.Remove(ctl)
+            RemoveHandler ctl.Click, AddressOf Link_Click
+            ctl.Dispose()
+        End If
+    End Sub
     Private Sub Link_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim lnkBrand As LinkLabel
         lnkBrand = sender
@@ -290,8 +298,9 @@ Partial Public Class RMARepair
             ' A null NoStockControl is treated as 0.
             chkNoNeedStockControl.EditValue = IIf(IsDBNull(dtItem.Rows(0).Item("NoStockControl")), 0, dtItem.Rows(0).Item("NoStockControl"))
 
-            ' A missing, null or unreadable picture throws here and is ignored, and the previous
-            ' item's image stays shown.
+            ' A missing, null or unreadable picture throws here and is ignored, and no image is
+            ' shown.
+            PictureEdit1.Image = Nothing
             Try
                 Dim rawData() As Byte = CType(dtItem.Rows(0).Item("Picture"), Byte())
                 Dim mstream As New System.IO.MemoryStream(rawData)
@@ -318,12 +327,12 @@ Partial Public Class RMARepair
         Dim ErrCode As Integer
         ErrCode = 0
 
-        ' iIndex is the count before Add, so it is the new row's index. SeqNo = count + 1 holds
-        ' because moves only swap SeqNos and the values stay the run 1..n. For example, with 3
-        ' rows the new row gets index 3 and SeqNo 4.
+        ' iIndex is the count before Add, so it is the new row's index. Its SeqNo is one above
+        ' the highest SeqNo already in the table.
         iIndex = dtDetail.Rows.Count
+        Dim objMaxSeq As Object = dtDetail.Compute("MAX(SeqNo)", "")
         dtDetail.Rows.Add()
-        dtDetail.Rows(iIndex).Item("SeqNo") = iIndex + 1            'New row = Current Row
+        dtDetail.Rows(iIndex).Item("SeqNo") = If(IsDBNull(objMaxSeq), 0, CInt(objMaxSeq)) + 1            'New row = Current Row
         dtDetail.Rows(iIndex).Item("ItemID") = cboItem.EditValue
         dtDetail.Rows(iIndex).Item("ItemCode") = txtCode.Text
         dtDetail.Rows(iIndex).Item("ItemName") = cboItem.Text
