@@ -123,15 +123,14 @@ Partial Public Class RMARepair
                 ' code counter unchanged.
                 daCode.UpdateRepairCode()
 
-                ' Grid row X must be dtDetail row X. Item name and description come from the grid
-                ' and the rest from the table, so sorting or filtering the grid would pair the
-                ' wrong values.
+                ' Every field comes from dtDetail row X, so the lines stay paired even when the
+                ' grid shows them sorted, as after Up or Down.
                 For X As Integer = 0 To dtDetail.Rows.Count - 1
                     iSeqNo = dtDetail.Rows.Item(X).Item("SeqNo")
                     iItemID = dtDetail.Rows.Item(X).Item("ItemID") 'ItemService ID
                     strItemCode = dtDetail.Rows.Item(X).Item("ItemCode").ToString
-                    strItemName = GridView1.GetRowCellValue(X, GridView1.Columns("ItemName"))
-                    strItemDesc = GridView1.GetRowCellValue(X, GridView1.Columns("ItemDesc")) 'ItemDesc
+                    strItemName = dtDetail.Rows.Item(X).Item("ItemName").ToString
+                    strItemDesc = dtDetail.Rows.Item(X).Item("ItemDesc").ToString 'ItemDesc
                     strItemCategory = dtDetail.Rows.Item(X).Item("ItemCategory").ToString
                     iItemCategoryID = dtDetail.Rows.Item(X).Item("ItemCategoryID")
                     strItemSupplier = ""
@@ -165,6 +164,8 @@ Partial Public Class RMARepair
                 ' Printing reloads the master by this code, so it has to be set before either
                 ' print path runs.
                 txtMasterCode.Text = strMasterCode
+            Else
+                Exit Sub
             End If
 
         ElseIf Action = "EDIT" Then
@@ -185,8 +186,8 @@ Partial Public Class RMARepair
                     iSeqNo = dtDetail.Rows.Item(X).Item("SeqNo")
                     iItemID = dtDetail.Rows.Item(X).Item("ItemID") 'ItemService ID
                     strItemCode = dtDetail.Rows.Item(X).Item("ItemCode").ToString
-                    strItemName = GridView1.GetRowCellValue(X, GridView1.Columns("ItemName"))
-                    strItemDesc = GridView1.GetRowCellValue(X, GridView1.Columns("ItemDesc")) 'ItemDesc
+                    strItemName = dtDetail.Rows.Item(X).Item("ItemName").ToString
+                    strItemDesc = dtDetail.Rows.Item(X).Item("ItemDesc").ToString 'ItemDesc
                     strItemCategory = dtDetail.Rows.Item(X).Item("ItemCategory").ToString
                     iItemCategoryID = dtDetail.Rows.Item(X).Item("ItemCategoryID")
                     strItemSupplier = ""
@@ -288,9 +289,9 @@ Partial Public Class RMARepair
 
             lblCredit.Text = dt.Rows(0).Item("Credit").ToString
 
-            ' CInt rounds to the nearest even number. A credit of 0.4 gives 0 and leaves credit
-            ' unchecked, and 2.5 gives 2. The credit text must be numeric.
-            If CInt(lblCredit.Text) > 0 Then
+            ' Any positive credit, including a fraction, checks the box. The credit text must be
+            ' numeric.
+            If CDec(lblCredit.Text) > 0 Then
                 chkUseCredit.Checked = True
             Else
                 chkUseCredit.Checked = False
