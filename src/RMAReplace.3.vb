@@ -107,9 +107,9 @@ Partial Public Class RMAReplace
             txtDeposit.Text = dtMaster.Rows(0)("Deposit").ToString
             txtMemberUseCredit.Text = dtMaster.Rows(0)("UsedCreditAmount").ToString
             lblNetTotal2.Text = dtMaster.Rows(0)("NetAmount").ToString
-            cboPaymentMethod.Text = dtMaster.Rows(0)("PaymentMethod")
+            cboPaymentMethod.Text = dtMaster.Rows(0)("PaymentMethod").ToString
 
-            txtChequeNo.Text = dtMaster.Rows(0)("ChequeNo")
+            txtChequeNo.Text = dtMaster.Rows(0)("ChequeNo").ToString
 
             txtReceivedAmount.Text = dtMaster.Rows(0)("ReceivedAmount").ToString
             txtPaymentInfo.Text = dtMaster.Rows(0)("PaymentInfo").ToString
@@ -158,21 +158,20 @@ Partial Public Class RMAReplace
         Dim dt As New DataTable
         Dim item As New clsItem
         dt = item.GetItemBrand(cboCategory.EditValue)
-        ' When the category has no brands, the method returns here. The links from the previous
-        ' category then stay on the form.
+        ' Old brand links are removed by name before new ones are added, so each name exists at
+        ' most once.
+        If Me.Controls.ContainsKey("lnkBrand01") Then Me.Controls("lnkBrand01").Dispose()
+        If Me.Controls.ContainsKey("lnkBrand02") Then Me.Controls("lnkBrand02").Dispose()
+        If Me.Controls.ContainsKey("lnkBrand03") Then Me.Controls("lnkBrand03").Dispose()
+        If Me.Controls.ContainsKey("lnkBrand04") Then Me.Controls("lnkBrand04").Dispose()
+        If Me.Controls.ContainsKey("lnkBrand05") Then Me.Controls("lnkBrand05").Dispose()
+        If Me.Controls.ContainsKey("lnkBrand06") Then Me.Controls("lnkBrand06").Dispose()
+        If Me.Controls.ContainsKey("lnkBrand07") Then Me.Controls("lnkBrand07").Dispose()
+        If Me.Controls.ContainsKey("lnkBrand08") Then Me.Controls("lnkBrand08").Dispose()
+        ' When the category has no brands, the method returns here with no links on the form.
         If dt.Rows.Count = 0 Then
             Exit Sub
         End If
-        ' Old brand links are removed by name before new ones are added, so each name exists at
-        ' most once.
-        Me.Controls.RemoveByKey("lnkBrand01")
-        Me.Controls.RemoveByKey("lnkBrand02")
-        Me.Controls.RemoveByKey("lnkBrand03")
-        Me.Controls.RemoveByKey("lnkBrand04")
-        Me.Controls.RemoveByKey("lnkBrand05")
-        Me.Controls.RemoveByKey("lnkBrand06")
-        Me.Controls.RemoveByKey("lnkBrand07")
-        Me.Controls.RemoveByKey("lnkBrand08")
 
         Dim sum As Integer
 
@@ -297,6 +296,7 @@ Partial Public Class RMAReplace
         chkNoNeedStockControl.EditValue = IIf(IsDBNull(dt.Rows(0)("NoStockControl")) = True, 0, dt.Rows(0)("NoStockControl"))
 
         'Load Picture
+        Me.PictureEdit1.Image = Nothing
         Try
             Dim bytImage As Byte() = CType(dt.Rows(0)("Picture"), Byte())
             Dim memStream As New IO.MemoryStream(bytImage)
@@ -324,11 +324,12 @@ Partial Public Class RMAReplace
         Dim rownum As Integer
         Dim row_ID As Integer = 0
 
-        ' The row count before Add is the index of the new row. SeqNo is one more than that, which
-        ' continues the 1-based sequence while no row has been removed.
+        ' The row count before Add is the index of the new row. SeqNo is one above the highest
+        ' SeqNo already in the table.
         rownum = dtDetail.Rows.Count
+        Dim objMaxSeq As Object = dtDetail.Compute("MAX(SeqNo)", "")
         dtDetail.Rows.Add()
-        dtDetail.Rows(rownum)("SeqNo") = rownum + 1
+        dtDetail.Rows(rownum)("SeqNo") = If(IsDBNull(objMaxSeq), 0, CInt(objMaxSeq)) + 1
         dtDetail.Rows(rownum)("ItemID") = cboItem.EditValue
         dtDetail.Rows(rownum)("ItemCode") = txtCode.Text
         dtDetail.Rows(rownum)("ItemName") = cboItem.Text
