@@ -146,11 +146,10 @@ Partial Public Class RMAReplace
                     SeqNo = dtDetail.Rows(i)("SeqNo")
                     iItemID = CInt(dtDetail.Rows(i)("ItemID"))
                     ItemCode = dtDetail.Rows(i)("ItemCode").ToString
-                    ' ItemName and ItemDesc come from grid row i while the other fields come from
-                    ' dtDetail row i. This relies on the grid showing the rows in table order,
-                    ' unsorted and unfiltered.
-                    ItemName = GridView1.GetRowCellValue(i, GridView1.Columns("ItemName"))
-                    ItemDesc = GridView1.GetRowCellValue(i, GridView1.Columns("ItemDesc"))
+                    ' ItemName and ItemDesc come from dtDetail row i like the other fields, so the
+                    ' grid's sort or filter does not affect which line they are saved with.
+                    ItemName = dtDetail.Rows(i)("ItemName").ToString
+                    ItemDesc = dtDetail.Rows(i)("ItemDesc").ToString
                     ItemCategory = dtDetail.Rows(i)("ItemCategory").ToString
                     ItemCat = dtDetail.Rows(i)("ItemCategoryID")
 
@@ -181,6 +180,8 @@ Partial Public Class RMAReplace
                 btnSave.Enabled = False
                 btnPrint.Enabled = True
                 txtMasterCode.Text = Code
+            Else
+                Exit Sub
             End If
 
         ElseIf Action = "EDIT" Then
@@ -207,8 +208,8 @@ Partial Public Class RMAReplace
                     SeqNo = dtDetail.Rows(i)("SeqNo")
                     iItemID = CInt(dtDetail.Rows(i)("ItemID"))
                     ItemCode = dtDetail.Rows(i)("ItemCode").ToString
-                    ItemName = GridView1.GetRowCellValue(i, GridView1.Columns("ItemName"))
-                    ItemDesc = GridView1.GetRowCellValue(i, GridView1.Columns("ItemDesc"))
+                    ItemName = dtDetail.Rows(i)("ItemName").ToString
+                    ItemDesc = dtDetail.Rows(i)("ItemDesc").ToString
                     ItemCategory = dtDetail.Rows(i)("ItemCategory").ToString
                     ItemCat = dtDetail.Rows(i)("ItemCategoryID")
 
@@ -265,6 +266,10 @@ Partial Public Class RMAReplace
             ' The reader is closed here so the shared connection is not left holding an open
             ' reader while the data-access calls below run.
             drLoadLayout.Close()
+            If byteRead Is Nothing Then
+                MsgBox("Report Not Found", MsgBoxStyle.Exclamation)
+                Exit Sub
+            End If
 
             Dim dtCompanyProfile As New DataTable
             Dim dtCustomer As New DataTable
@@ -321,10 +326,10 @@ Partial Public Class RMAReplace
         Else
             cboCustomer.EditValue = dtMemberDetail.Rows(0)("ID")
             lblCredit.Text = (dtMemberDetail.Rows(0)("Credit")).ToString
-            ' CInt rounds the credit, so a credit of 0.40 becomes 0 and leaves "use credit"
-            ' unchecked. Changing Checked also raises chkUseCredit_CheckedChanged, so the total
+            ' Any credit above zero, including fractions, checks "use credit". Changing Checked
+            ' also raises chkUseCredit_CheckedChanged, so the total
             ' may be recalculated twice.
-            If CInt(lblCredit.Text) > 0 Then
+            If CDec(lblCredit.Text) > 0 Then
                 chkUseCredit.Checked = True
             Else
                 chkUseCredit.Checked = False
