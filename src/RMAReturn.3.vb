@@ -98,8 +98,8 @@ Partial Public Class RMAReturn
             txtDeposit.Text = dtMaster.Rows(0).Item("Deposit").ToString
             txtMemberUseCredit.Text = dtMaster.Rows(0).Item("UsedCreditAmount").ToString
             lblNetTotal2.Text = dtMaster.Rows(0).Item("NetAmount").ToString
-            cboPaymentMethod.Text = dtMaster.Rows(0).Item("PaymentMethod")
-            txtChequeNo.Text = dtMaster.Rows(0).Item("ChequeNo")
+            cboPaymentMethod.Text = dtMaster.Rows(0).Item("PaymentMethod").ToString
+            txtChequeNo.Text = dtMaster.Rows(0).Item("ChequeNo").ToString
             txtReceivedAmount.Text = dtMaster.Rows(0).Item("ReceivedAmount").ToString
             txtPaymentInfo.Text = dtMaster.Rows(0).Item("PaymentInfo").ToString
             chkUseCredit.EditValue = dtMaster.Rows(0).Item("UseCreditYeNo")
@@ -149,18 +149,18 @@ Partial Public Class RMAReturn
 
         dtBrand = objItem.GetItemBrand(cboCategory.EditValue)
 
-        If dtBrand.Rows.Count = 0 Then Exit Sub
-
         ' The previous category's links are removed by name before new ones are added. Without
         ' this, links with the same names would pile up on the form.
-        Me.Controls.RemoveByKey("lnkBrand01")
-        Me.Controls.RemoveByKey("lnkBrand02")
-        Me.Controls.RemoveByKey("lnkBrand03")
-        Me.Controls.RemoveByKey("lnkBrand04")
-        Me.Controls.RemoveByKey("lnkBrand05")
-        Me.Controls.RemoveByKey("lnkBrand06")
-        Me.Controls.RemoveByKey("lnkBrand07")
-        Me.Controls.RemoveByKey("lnkBrand08")
+        If Me.Controls.ContainsKey("lnkBrand01") Then Me.Controls("lnkBrand01").Dispose()
+        If Me.Controls.ContainsKey("lnkBrand02") Then Me.Controls("lnkBrand02").Dispose()
+        If Me.Controls.ContainsKey("lnkBrand03") Then Me.Controls("lnkBrand03").Dispose()
+        If Me.Controls.ContainsKey("lnkBrand04") Then Me.Controls("lnkBrand04").Dispose()
+        If Me.Controls.ContainsKey("lnkBrand05") Then Me.Controls("lnkBrand05").Dispose()
+        If Me.Controls.ContainsKey("lnkBrand06") Then Me.Controls("lnkBrand06").Dispose()
+        If Me.Controls.ContainsKey("lnkBrand07") Then Me.Controls("lnkBrand07").Dispose()
+        If Me.Controls.ContainsKey("lnkBrand08") Then Me.Controls("lnkBrand08").Dispose()
+
+        If dtBrand.Rows.Count = 0 Then Exit Sub
 
         Dim Gap As Integer
 
@@ -311,9 +311,10 @@ Partial Public Class RMAReturn
 
         chkNoNeedStockControl.EditValue = IIf(IsDBNull(dtable.Rows(0).Item("NoStockControl")), 0, dtable.Rows(0).Item("NoStockControl"))
 
+        PictureEdit1.Image = Nothing
         Try
             ' A null or unreadable picture raises an error that is swallowed here. In that case
-            ' the previous image stays in place.
+            ' no image is shown.
             Dim arrImage() As Byte = dtable.Rows(0).Item("Picture")
             Dim memoryStream As New MemoryStream(arrImage)
             PictureEdit1.Image = Image.FromStream(memoryStream)
@@ -345,13 +346,13 @@ Partial Public Class RMAReturn
         Dim WarrantyMonth As Integer = 0
 
         Dim NewSeqNo As Integer
-        ' The row count is taken before the add, so it is both the index of the new row and one
-        ' less than its SeqNo. With 3 lines, the new row is index 3 with SeqNo 4. This holds only
-        ' while SeqNo values run from 1 with no gaps.
+        ' The row count is taken before the add, so it is the index of the new row. Its SeqNo is
+        ' one above the highest SeqNo already in the table.
         NewSeqNo = dtDetail.Rows.Count
+        Dim objMaxSeq As Object = dtDetail.Compute("MAX(SeqNo)", "")
 
         dtDetail.Rows.Add()
-        dtDetail.Rows(NewSeqNo).Item("SeqNo") = NewSeqNo + 1
+        dtDetail.Rows(NewSeqNo).Item("SeqNo") = If(IsDBNull(objMaxSeq), 0, CInt(objMaxSeq)) + 1
         dtDetail.Rows(NewSeqNo).Item("ItemID") = cboItem.EditValue
         dtDetail.Rows(NewSeqNo).Item("ItemCode") = txtCode.Text
         dtDetail.Rows(NewSeqNo).Item("ItemName") = cboItem.Text
