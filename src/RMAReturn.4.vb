@@ -98,6 +98,7 @@ Partial Public Class RMAReturn
 
         Dim strTTContactName As String
         Dim strTTContactNo As String
+        Dim blnTTSaved As Boolean = False
 
         ' A new code is fetched on every save; the EDIT branch replaces it with MasterCode and
         ' never advances the counter.
@@ -180,10 +181,9 @@ Partial Public Class RMAReturn
 
                     intTTItemID = dtDetail.Rows(i).Item("ItemID")
                     strTTItemCode = dtDetail.Rows(i).Item("ItemCode").ToString
-                    ' Name and description come from grid row i while everything else comes from
-                    ' dtDetail row i, so the grid must show dtDetail rows in the same order.
-                    strTTItemName = GridView1.GetRowCellValue(i, GridView1.Columns("ItemName"))
-                    strTTItemDesc = GridView1.GetRowCellValue(i, GridView1.Columns("ItemDesc"))
+                    ' Every value, including name and description, comes from dtDetail row i.
+                    strTTItemName = dtDetail.Rows(i).Item("ItemName").ToString
+                    strTTItemDesc = dtDetail.Rows(i).Item("ItemDesc").ToString
                     strTTCateName = dtDetail.Rows(i).Item("ItemCategory").ToString
                     intTTCateID = dtDetail.Rows(i).Item("ItemCategoryID")
                     ' The serial number is always stored blank, including one entered through F4
@@ -218,6 +218,7 @@ Partial Public Class RMAReturn
                 ' Both print paths read the master back by txtMasterCode.Text, so the new code
                 ' must be written here before the direct print below.
                 txtMasterCode.Text = strTTMasterCode
+                blnTTSaved = True
 
             End If
 
@@ -265,8 +266,8 @@ Partial Public Class RMAReturn
 
                     intTTItemID = dtDetail.Rows(i).Item("ItemID")
                     strTTItemCode = dtDetail.Rows(i).Item("ItemCode").ToString
-                    strTTItemName = GridView1.GetRowCellValue(i, GridView1.Columns("ItemName"))
-                    strTTItemDesc = GridView1.GetRowCellValue(i, GridView1.Columns("ItemDesc"))
+                    strTTItemName = dtDetail.Rows(i).Item("ItemName").ToString
+                    strTTItemDesc = dtDetail.Rows(i).Item("ItemDesc").ToString
                     strTTCateName = dtDetail.Rows(i).Item("ItemCategory").ToString
                     intTTCateID = dtDetail.Rows(i).Item("ItemCategoryID")
                     strTTSerialNo = ""
@@ -294,8 +295,9 @@ Partial Public Class RMAReturn
             End If
         End If
 
-        ' Direct printing happens only after ADD or PASS saves.
+        ' Direct printing happens only after successful ADD or PASS saves.
         If Action = "EDIT" Then Exit Sub
+        If Not blnTTSaved Then Exit Sub
 
         'Direct Print Out After Save Click
         If (moOptionSetting.OS_PrintAfterSave = True) Then
@@ -314,11 +316,15 @@ Partial Public Class RMAReturn
             drOS = cmd.ExecuteReader
 
             ' If several rows match, the last one read wins. If none match, arrayBytes stays
-            ' Nothing and the MemoryStream constructor below throws.
+            ' Nothing and nothing is printed.
             While drOS.Read
                 arrayBytes = drOS("ReportFile")
             End While
             drOS.Close()
+            If arrayBytes Is Nothing Then
+                MsgBox("Report Not Found", MsgBoxStyle.Exclamation)
+                Exit Sub
+            End If
 
             Dim dtCompanyProfile As New DataTable
             Dim dtCustomer As New DataTable
@@ -377,7 +383,7 @@ Partial Public Class RMAReturn
         lblCredit.Text = dtMember.Rows(0).Item("Credit").ToString
         ' Setting Checked to its current value raises no CheckedChanged event, so the explicit
         ' recalculation below is still needed.
-        If CInt(lblCredit.Text) > 0 Then
+        If CDec(lblCredit.Text) > 0 Then
             chkUseCredit.Checked = True
         Else
             chkUseCredit.Checked = False
