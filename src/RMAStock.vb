@@ -10,7 +10,11 @@ Public Class RMAStock
 
     Private Sub mnuSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
 
-        GridControl1.MainView.SaveLayoutToXml(Filename)
+        Try
+            GridControl1.MainView.SaveLayoutToXml(Filename)
+        Catch ex As Exception
+            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
+        End Try
 
     End Sub
 
@@ -69,8 +73,8 @@ Public Class RMAStock
     End Sub
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
-        For Each F As Form In Me.MdiChildren
-            If TypeOf F Is CASHBILL Then
+        For Each F As Form In Main.MdiChildren
+            If TypeOf F Is RMARepair AndAlso DirectCast(F, RMARepair).Action = "ADD" Then
                 F.WindowState = Windows.Forms.FormWindowState.Normal
                 F.Focus()
                 Exit Sub
@@ -174,7 +178,7 @@ Public Class RMAStock
         sf.Title = "Export To "
         ' FilterIndex is 1-based, so the order of the filter pairs must match the Case numbers
         ' below.
-        sf.Filter = "Microsoft Excel|*.xls|HTML Documents|*html|Text Files|*.txt|XML Document|*.xml"
+        sf.Filter = "Microsoft Excel|*.xls|HTML Documents|*.html|Text Files|*.txt|XML Document|*.xml"
         If sf.ShowDialog = Windows.Forms.DialogResult.OK Then
             Try
                 Select Case sf.FilterIndex
