@@ -138,9 +138,19 @@ Public Class ReceiveBySerialNo
         End If
 
         If e.KeyCode = Keys.Enter Then
-            ' The trimmed serial is checked, but the untrimmed text is what gets stored.
+            ' The trimmed serial is checked, and the trimmed text is what gets stored.
             If daStock.CheckExistSerialNo(txtSerialNo.Text.Trim) = True Then
                 MsgBox("Serial No Exist Already", MsgBoxStyle.Exclamation)
+                Exit Sub
+            End If
+            For Each Value As DataRow In dtDetail.Rows
+                If Value("SerialNo").ToString.Trim = txtSerialNo.Text.Trim Then
+                    MsgBox("Serial No Exist Already", MsgBoxStyle.Exclamation)
+                    Exit Sub
+                End If
+            Next
+            If cboItem.EditValue Is Nothing OrElse IsDBNull(cboItem.EditValue) Then
+                MsgBox("Please Select An Item", MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
 
@@ -154,7 +164,7 @@ Public Class ReceiveBySerialNo
             dtDetail.Rows(RowCount).Item("ItemCode") = lblItemCode.Text
             dtDetail.Rows(RowCount).Item("ItemName") = cboItem.Text
             dtDetail.Rows(RowCount).Item("Qty") = 1
-            dtDetail.Rows(RowCount).Item("SerialNo") = txtSerialNo.Text
+            dtDetail.Rows(RowCount).Item("SerialNo") = txtSerialNo.Text.Trim
             ' Each scan is one unit (Qty 1), so SubTotal equals the unit cost.
             dtDetail.Rows(RowCount).Item("UnitCost") = txtUnitCost.Text
             dtDetail.Rows(RowCount).Item("SubTotal") = txtUnitCost.Text
