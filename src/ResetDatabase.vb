@@ -16,14 +16,16 @@ Public Class ResetDatabase
             Exit Sub
         End If
 
-        Dim oCmd As New SqlClient.SqlCommand("", gCnnPCE)
+        Dim oTrans As SqlClient.SqlTransaction = gCnnPCE.BeginTransaction()
+        Dim oCmd As New SqlClient.SqlCommand("", gCnnPCE, oTrans)
         Dim sSQLCmd As String
+        Try
 
         '--- DELETE ALL RESIDUE TABLES ---
         sSQLCmd = "TRUNCATE TABLE  AddPointRecords"
         ' TRUNCATE also restarts identity numbering, and SQL Server refuses it on a table
-        ' referenced by a foreign key. Each statement here commits on its own, so an error leaves
-        ' earlier steps applied and the success message is never shown.
+        ' referenced by a foreign key. All statements here run in one transaction, so an error
+        ' rolls back earlier steps and the success message is never shown.
         oCmd.CommandText = sSQLCmd
         oCmd.ExecuteNonQuery()
 
@@ -149,7 +151,12 @@ Public Class ResetDatabase
         oCmd.CommandText = sSQLCmd
         oCmd.ExecuteNonQuery()
 
+        oTrans.Commit()
         MsgBox("Reset Successfully", MsgBoxStyle.Information)
+        Catch ex As Exception
+            oTrans.Rollback()
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+        End Try
 
     End Sub
 End Class
