@@ -4,7 +4,11 @@ Partial Public Class SALESORDER
 
     Private Sub mnuSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
         ' This writes the same file that the load-default option deletes.
-        GridControl1.MainView.SaveLayoutToXml(Filename)
+        Try
+            GridControl1.MainView.SaveLayoutToXml(Filename)
+        Catch ex As Exception
+            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
+        End Try
     End Sub
 
     Private Sub mnuLoadDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLoadDefault.Click
@@ -84,7 +88,7 @@ Partial Public Class SALESORDER
         If txtQty.Text = "" Or Not IsNumeric(txtQty.Text) Then Exit Sub
         If txtDiscount.Text = "" Or Not IsNumeric(txtDiscount.Text) Then Exit Sub
 
-        If txtDiscountRate.Text <> "" AndAlso CDbl(txtDiscountRate.Text) <> 0 Then
+        If txtDiscountRate.Text <> "" AndAlso IsNumeric(txtDiscountRate.Text) AndAlso CDbl(txtDiscountRate.Text) <> 0 Then
             ' A nonzero discount rate overwrites any discount typed by hand. The amount is price
             ' times rate percent times quantity, rounded to 2 places: 50 at 10% for 3 units gives
             ' 15.00.
