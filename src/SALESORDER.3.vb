@@ -131,8 +131,8 @@ Partial Public Class SALESORDER
             txtDeposit.Text = dtMaster.Rows(0)("Deposit").ToString
             txtMemberUseCredit.Text = dtMaster.Rows(0)("UsedCreditAmount").ToString
             lblNetTotal2.Text = dtMaster.Rows(0)("NetAmount").ToString
-            cboPaymentMethod.Text = dtMaster.Rows(0)("PaymentMethod")
-            txtChequeNo.Text = dtMaster.Rows(0)("ChequeNo")
+            cboPaymentMethod.Text = dtMaster.Rows(0)("PaymentMethod").ToString
+            txtChequeNo.Text = dtMaster.Rows(0)("ChequeNo").ToString
             txtReceivedAmount.Text = dtMaster.Rows(0)("ReceivedAmount").ToString
             txtPaymentInfo.Text = dtMaster.Rows(0)("PaymentInfo").ToString
             chkUseCredit.EditValue = dtMaster.Rows(0)("UseCreditYeNo")
@@ -162,8 +162,8 @@ Partial Public Class SALESORDER
             txtDeposit.Text = dtMaster.Rows(0)("Deposit").ToString
             txtMemberUseCredit.Text = dtMaster.Rows(0)("UsedCreditAmount").ToString
             lblNetTotal2.Text = dtMaster.Rows(0)("NetAmount").ToString
-            cboPaymentMethod.Text = dtMaster.Rows(0)("PaymentMethod")
-            txtChequeNo.Text = dtMaster.Rows(0)("ChequeNo")
+            cboPaymentMethod.Text = dtMaster.Rows(0)("PaymentMethod").ToString
+            txtChequeNo.Text = dtMaster.Rows(0)("ChequeNo").ToString
             txtReceivedAmount.Text = dtMaster.Rows(0)("ReceivedAmount").ToString
             txtPaymentInfo.Text = dtMaster.Rows(0)("PaymentInfo").ToString
             chkUseCredit.EditValue = dtMaster.Rows(0)("UseCreditYeNo")
@@ -218,20 +218,21 @@ Partial Public Class SALESORDER
         Dim dt As New DataTable
         Dim da As New clsItem
         dt = da.GetItemBrand(cboCategory.EditValue)
-        If dt.Rows.Count = 0 Then Exit Sub
 
         Dim LeftLoc As Integer
 
         ' Old brand links are removed by name before new ones are added, so repeated category
         ' changes don't stack links. At most eight brands are ever shown.
-        Me.Controls.RemoveByKey("lnkBrand01")
-        Me.Controls.RemoveByKey("lnkBrand02")
-        Me.Controls.RemoveByKey("lnkBrand03")
-        Me.Controls.RemoveByKey("lnkBrand04")
-        Me.Controls.RemoveByKey("lnkBrand05")
-        Me.Controls.RemoveByKey("lnkBrand06")
-        Me.Controls.RemoveByKey("lnkBrand07")
-        Me.Controls.RemoveByKey("lnkBrand08")
+        RemoveBrandLink("lnkBrand01")
+        RemoveBrandLink("lnkBrand02")
+        RemoveBrandLink("lnkBrand03")
+        RemoveBrandLink("lnkBrand04")
+        RemoveBrandLink("lnkBrand05")
+        RemoveBrandLink("lnkBrand06")
+        RemoveBrandLink("lnkBrand07")
+        RemoveBrandLink("lnkBrand08")
+
+        If dt.Rows.Count = 0 Then Exit Sub
 
         If dt.Rows.Count > 0 Then
             Dim newlink As New LinkLabel
@@ -325,6 +326,14 @@ Partial Public Class SALESORDER
         End If
     End Sub
 
+    Private Sub RemoveBrandLink(ByVal key As String)
+        Dim ctl As Control = Me.Controls(key)
+        If ctl IsNot Nothing Then
+            Me.Controls.Remove(ctl)
+            ctl.Dispose()
+        End If
+    End Sub
+
     ''' <summary>
     ''' Narrows the item list to the clicked brand within the current category.
     ''' </summary>
@@ -355,7 +364,7 @@ Partial Public Class SALESORDER
         ' AndAlso stops at the empty-string test, so "" is never compared with 0. That comparison
         ' would fail to convert "" to a number. For example, a price of 120 and a rate of 12.5
         ' give a discount of 15.
-        If txtDiscountRate.Text <> "" AndAlso txtDiscountRate.Text <> 0 Then
+        If txtDiscountRate.Text <> "" AndAlso IsNumeric(txtDiscountRate.Text) AndAlso txtDiscountRate.Text <> 0 Then
             txtDiscount.Text = Math.Round((txtUnitPrice.Text * (txtDiscountRate.Text / 100)), 2)
         Else
             txtDiscount.Text = 0
@@ -372,13 +381,13 @@ Partial Public Class SALESORDER
         ' A DBNull stock-control flag is treated as 0.
         chkNoNeedStockControl.EditValue = IIf(IsDBNull(_dt.Rows(0)("NoStockControl")), 0, _dt.Rows(0)("NoStockControl"))
         txtRemarks.Text = _dt.Rows(0)("Remarks").ToString
-        ' A missing or unreadable picture is ignored, and PictureEdit1 keeps whatever image it
-        ' already showed.
+        ' A missing or unreadable picture clears PictureEdit1.
         Try
             Dim img() As Byte = _dt.Rows(0)("Picture")
             Dim ms As New System.IO.MemoryStream(img)
             PictureEdit1.Image = Image.FromStream(ms)
         Catch ex As Exception
+            PictureEdit1.Image = Nothing
 
         End Try
     End Sub
