@@ -150,6 +150,9 @@ Public Class SQLServer
         Try
             ' The opened connection stays in the global gCnnPCE. Any failure, including a bad
             ' connection string, returns False instead of throwing.
+            If gCnnPCE IsNot Nothing Then
+                gCnnPCE.Close()
+            End If
             gCnnPCE = New SqlConnection(strConn)
             gCnnPCE.Open()
             Return True
@@ -268,18 +271,19 @@ Public Class SQLServer
         Dim count As Byte = 0
 
         conn = New SqlConnection(ConnString)
-        ' sys.objects only lists objects of the database named as the initial catalog in
-        ' ConnString.
-        cmd = New SqlCommand("SELECT * FROM sys.objects WHERE object_id = OBJECT_ID(@name)", conn)
+        ' sys.databases lists every database on the server named in ConnString.
+        cmd = New SqlCommand("SELECT COUNT(*) FROM sys.databases WHERE name = @name", conn)
         cmd.Parameters.AddWithValue("@name", databasename)
 
-        ' Open is not wrapped in Try, so an unreachable server throws to the caller.
-        conn.Open()
-        ' ExecuteScalar returns Nothing when no row matches, and CByte turns Nothing into 0, so a
-        ' missing object makes the function return False.
-        count = CByte(cmd.ExecuteScalar)
-
-        conn.Close()
+        ' Open has no Catch, so an unreachable server throws to the caller.
+        Try
+            conn.Open()
+            ' ExecuteScalar returns the number of matching databases, so a missing database
+            ' makes the function return False.
+            count = CByte(cmd.ExecuteScalar)
+        Finally
+            conn.Close()
+        End Try
 
         Return (count <> 0)
 
