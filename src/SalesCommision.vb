@@ -10,10 +10,15 @@ Public Class SalesCommision
     Dim _Commision As Double
     Dim _PushMoney As Double
     Dim daSalesPerson As New clsSalesPerson
+    Dim calcThread As System.Threading.Thread
     Dim Filename As String = "C:\Program Files\Common Files\SYVARO\SalesCommision.xml"
 
     Private Sub mnuSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
-        GridControl1.MainView.SaveLayoutToXml(Filename)
+        Try
+            GridControl1.MainView.SaveLayoutToXml(Filename)
+        Catch ex As Exception
+            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
+        End Try
     End Sub
 
     Private Sub mnuLoadDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLoadDefault.Click
@@ -36,6 +41,10 @@ Public Class SalesCommision
     End Sub
 
     Private Sub btnSHow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSHow.Click
+        If calcThread IsNot Nothing AndAlso calcThread.IsAlive Then
+            MsgBox("Calculation Is Still Running", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
         If cboDate.EditValue = Nothing Then
             cboDate.DateTime = Now.AddMonths(-6)
         End If
@@ -55,6 +64,10 @@ Public Class SalesCommision
 
     Private Sub btnCalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalculate.Click
         Dim mythrd As System.Threading.Thread
+        If calcThread IsNot Nothing AndAlso calcThread.IsAlive Then
+            MsgBox("Calculation Is Still Running", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
         ' RowCount counts only rows left after the grid's filters, but ds1 processes every row in
         ' dtDetail.
         If GridView1.RowCount = 0 Then
@@ -70,6 +83,7 @@ Public Class SalesCommision
         UpdateAllSalesPersonTempCommisionRate()
 
         mythrd = New System.Threading.Thread(AddressOf ds1)
+        calcThread = mythrd
         mythrd.Start()
     End Sub
 
@@ -81,11 +95,11 @@ Public Class SalesCommision
         Dim TempCommision As Double
         Dim sql As String
         Dim TotalSales As Double
-        ' Only sales with TTDate strictly after 00:00:01 on the first day and strictly before
-        ' 23:59:59 on the last day are summed, because both comparisons are strict.
-        Dim DateFrom As DateTime = New DateTime(cboDate.DateTime.Year, cboDate.DateTime.Month, cboDate.DateTime.Day, 0, 0, 1)
+        ' Sales with TTDate from 00:00:00 on the first day up to, but not including, 00:00:00 on
+        ' the day after the last day are summed.
+        Dim DateFrom As DateTime = New DateTime(cboDate.DateTime.Year, cboDate.DateTime.Month, cboDate.DateTime.Day, 0, 0, 0)
         Dim DateTo As DateTime
-        DateTo = New DateTime(cboDateTo.DateTime.Year, cboDateTo.DateTime.Month, cboDateTo.DateTime.Day, 23, 59, 59)
+        DateTo = New DateTime(cboDateTo.DateTime.Year, cboDateTo.DateTime.Month, cboDateTo.DateTime.Day, 0, 0, 0).AddDays(1)
         Dim SalesPersonID As Integer
 
         sql = "SELECT * FROM SalesPerson WHERE Status = 1"
@@ -99,7 +113,7 @@ Public Class SalesCommision
         For cnt As Integer = 0 To myDataSet.Tables("SalesPerson").Rows.Count - 1
             SalesPersonID = myDataSet.Tables("SalesPerson").Rows(cnt)("ID")
             sql = "SELECT ISNULL(SUM (TotalAmount),0) FROM TTMaster WHERE SalesPerson = @SalesPersonID"
-            sql &= " AND TTMaster.TTDate > @DateFrom AND TTMaster.TTDate < @DateTo "
+            sql &= " AND TTMaster.TTDate >= @DateFrom AND TTMaster.TTDate < @DateTo "
             mySelectCommand.CommandText = sql
             ' The same command is reused for every query, so old parameters are cleared before
             ' each new command text.
@@ -185,6 +199,12 @@ Public Class SalesCommision
 
         Dim dtRECORDS As New DataTable
 
+        If cboDate.EditValue = Nothing Then
+            cboDate.DateTime = Now.AddMonths(-6)
+        End If
+        If cboDateTo.EditValue = Nothing Then
+            cboDateTo.DateTime = Now
+        End If
         dtCompanyInfo = myCompany.GetCompanyProfile
         dtSalesPerson = daSales.GetSalesPerson
         dtRECORDS = daSales.GetAllMasteDetail_WithoutCancelled(cboDate.DateTime, cboDateTo.DateTime)
