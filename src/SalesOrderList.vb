@@ -44,6 +44,8 @@ Public Class SalesOrderList
         ' Clear removes the rows but keeps the "RECORDS" table, so Fill refills that same table
         ' and Tables(0) stays valid.
         ds.Clear()
+        cboDate.EditValue = Nothing
+        cboDateTo.EditValue = Nothing
 
         Dim strSQL As String
         strSQL = "SELECT * FROM Orders ORDER BY TTDate DESC"
@@ -58,14 +60,14 @@ Public Class SalesOrderList
     Private Sub RefreshGrid_Montly(ByVal DateFrom As Date, ByVal DateTo As Date)
 
         ' Only the calendar day of each argument is used. For example, 15/03 14:20 to 15/03 09:00
-        ' becomes 15/03 00:00:01 to 15/03 23:59:59.
-        Dim Date_From As New DateTime(DateFrom.Year, DateFrom.Month, DateFrom.Day, 0, 0, 1)
-        Dim Date_To As New DateTime(DateTo.Year, DateTo.Month, DateTo.Day, 23, 59, 59)
+        ' becomes 15/03 00:00:00 up to, but not including, 16/03 00:00:00.
+        Dim Date_From As New DateTime(DateFrom.Year, DateFrom.Month, DateFrom.Day, 0, 0, 0)
+        Dim Date_To As DateTime = New DateTime(DateTo.Year, DateTo.Month, DateTo.Day, 0, 0, 0).AddDays(1)
 
         ds.Clear()
 
         Dim strSQL As String
-        strSQL = "SELECT * FROM Orders WHERE TTDate > @DateFrom AND TTDate < @DateTo ORDER BY TTDate DESC"
+        strSQL = "SELECT * FROM Orders WHERE TTDate >= @DateFrom AND TTDate < @DateTo ORDER BY TTDate DESC"
         Dim cmd As New SqlCommand(strSQL, gCnnPCE)
 
         cmd.Parameters.AddWithValue("@DateFrom", Date_From)
@@ -135,7 +137,7 @@ Public Class SalesOrderList
     Private Sub btnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExport.Click
         Dim fileDialog As New SaveFileDialog()
         fileDialog.Title = "Export To "
-        fileDialog.Filter = "Microsoft Excel|*.xls|HTML Documents|*html|Text Files|*.txt|XML Document|*.xml"
+        fileDialog.Filter = "Microsoft Excel|*.xls|HTML Documents|*.html|Text Files|*.txt|XML Document|*.xml"
         If fileDialog.ShowDialog() = DialogResult.OK Then
             Try
                 ' FilterIndex counts from 1, in the order of the pairs in Filter, so both must be
@@ -180,9 +182,11 @@ Public Class SalesOrderList
             Row = ArrayToString(GridView1.GetSelectedRows)
             ID = GridView1.GetRowCellValue(Row, GridView1.Columns("ID"))
             SONo = GridView1.GetRowCellValue(Row, GridView1.Columns("SONo"))
-            ' The Transfered check reads the selected grid row, while the order opened is the one
-            ' typed in txtSONo, which may be a different order.
-            Transfered = GridView1.GetRowCellValue(Row, GridView1.Columns("Transfered"))
+            ' The Transfered check reads the order typed in txtSONo, which is the one opened.
+            Dim cmdT As New SqlCommand("SELECT Transfered FROM Orders WHERE SONo = @SONo", gCnnPCE)
+            cmdT.Parameters.AddWithValue("@SONo", txtSONo.Text)
+            Dim objT As Object = cmdT.ExecuteScalar()
+            If objT IsNot Nothing AndAlso Not IsDBNull(objT) Then Transfered = CInt(objT)
 
             If Transfered = 1 Then
                 MsgBox("This Sales Order Already Transfered", MsgBoxStyle.Exclamation)
@@ -245,6 +249,9 @@ Public Class SalesOrderList
         Date_From = New Date(cboYear.Text, lstYear.SelectedValue, 1)
         Date_Temp_AddMonths = Date_From.AddMonths(1)
         Date_To = Date_Temp_AddMonths.AddDays(-1)
+
+        cboDate.DateTime = Date_From
+        cboDateTo.DateTime = Date_To
 
         Call RefreshGrid_Montly(Date_From, Date_To)
     End Sub
