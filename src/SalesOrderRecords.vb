@@ -11,7 +11,11 @@ Public Class SalesOrderRecords
     Dim Filename As String = "C:\Program Files\Common Files\SYVARO\SalesOrderRecords.xml"
 
     Private Sub mnuSaveLayout_Click(sender As System.Object, e As System.EventArgs) Handles mnuSaveLayout.Click
-        GridControl1.MainView.SaveLayoutToXml(Filename)
+        Try
+            GridControl1.MainView.SaveLayoutToXml(Filename)
+        Catch ex As Exception
+            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
+        End Try
     End Sub
 
     Private Sub mnuLoadDefault_Click(sender As System.Object, e As System.EventArgs) Handles mnuLoadDefault.Click
@@ -54,9 +58,9 @@ Public Class SalesOrderRecords
     End Sub
 
     Private Sub btnAdd_Click(sender As System.Object, e As System.EventArgs) Handles btnAdd.Click
-        ' If a SALESORDER form is already open among these MDI children, it is brought forward and
+        ' If a SALESORDER form is already open among the main window's MDI children, it is brought forward and
         ' no new one is created.
-        For Each frm As Form In Me.MdiChildren
+        For Each frm As Form In Main.MdiChildren
             If TypeOf frm Is SALESORDER Then
                 frm.WindowState = FormWindowState.Normal
                 frm.Focus()
@@ -105,7 +109,7 @@ Public Class SalesOrderRecords
 
         Dim saveFileDialog As New SaveFileDialog()
         saveFileDialog.Title = "Export To "
-        saveFileDialog.Filter = "Microsoft Excel|*.xls|HTML Documents|*html|Text Files|*.txt|XML Document|*.xml"
+        saveFileDialog.Filter = "Microsoft Excel|*.xls|HTML Documents|*.html|Text Files|*.txt|XML Document|*.xml"
         If saveFileDialog.ShowDialog() = DialogResult.OK Then
             Try
                 ' FilterIndex is 1-based and follows the order of the Filter string.
