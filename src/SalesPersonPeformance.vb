@@ -20,13 +20,13 @@ Public Class SalesPersonPeformance
         Call RefreshGrid()
     End Sub
     Private Sub RefreshGrid()
-        ' The query compares strictly, so the range runs from 00:00:01 on the first day to
-        ' 23:59:59 on the last.
-        Dim DateFrom As Date = New Date(cboDateFrom.DateTime.Year, cboDateFrom.DateTime.Month, cboDateFrom.DateTime.Day, 0, 0, 1)
+        ' The query includes the start and compares strictly at the end, so the range runs from
+        ' 00:00:00 on the first day to 23:59:59 on the last.
+        Dim DateFrom As Date = New Date(cboDateFrom.DateTime.Year, cboDateFrom.DateTime.Month, cboDateFrom.DateTime.Day, 0, 0, 0)
         Dim DateTo As Date = New Date(cboDateTo.DateTime.Year, cboDateTo.DateTime.Month, cboDateTo.DateTime.Day, 23, 59, 59)
         Dim sSQLCmd As String = "SELECT SUM(TotalAmount) AS Value,  DATEPART(MM,TTDate) AS Argument , DATEPART(YY,TTDate) AS ArgumentB" & _
                                 " FROM TTMasterView " & _
-                                " WHERE TTDate > @DateFrom AND TTDate < @DateTo AND SalesPerson = @SalePersonID AND Cancelled = 0 AND Category <> 'QUOTATION'" & _
+                                " WHERE TTDate >= @DateFrom AND TTDate < @DateTo AND SalesPerson = @SalePersonID AND Cancelled = 0 AND Category <> 'QUOTATION'" & _
                                 " GROUP BY DATEPART(MM,TTDate), DATEPART(YY,TTDate)" & _
                                 " ORDER BY DATEPART(YY,TTDate),DATEPART(MM,TTDate)"
         Dim sCmd As New SqlClient.SqlCommand(sSQLCmd, moNetwork.gCnnPCE)
