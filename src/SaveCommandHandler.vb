@@ -8,6 +8,7 @@ Public Class SaveCommandHandler
     Implements DevExpress.XtraReports.UserDesigner.ICommandHandler
 
     Private panel As DevExpress.XtraReports.UserDesigner.XRDesignPanel
+    Private Shared ReadOnly tempReportPath As String = Path.Combine(Path.GetTempPath(), "TempReport.repx")
     Public Sub New(ByVal panel As DevExpress.XtraReports.UserDesigner.XRDesignPanel)
         Me.panel = panel
     End Sub
@@ -24,26 +25,28 @@ Public Class SaveCommandHandler
         Dim strSQL As String
         strSQL = "UPDATE Reports SET ReportFile = @ReportFile WHERE ID = @ID"
         Dim cmd As SqlCommand = New SqlCommand(strSQL, moNetwork.gCnnPCE)
-        panel.Report.SaveLayout("C:\TempReport.repx")
-        Dim br As BinaryReader = New BinaryReader(New System.IO.FileStream("C:\TempReport.repx", System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.Read))
+        panel.Report.SaveLayout(tempReportPath)
+        Dim br As BinaryReader = New BinaryReader(New System.IO.FileStream(tempReportPath, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.Read))
         Dim b As Byte() = br.ReadBytes(CInt(br.BaseStream.Length))
+        ' The reader is closed right after reading because its open stream would keep File.Delete from
+        ' removing the file.
+        br.Close()
         cmd.Parameters.Add("ReportFile", SqlDbType.Image).Value = b
         cmd.Parameters.AddWithValue("@ID", moReport.intReportID)
-        ' The message, closing the reader and deleting the temporary file happen only when at
+        ' The message and deleting the temporary file happen only when at
         ' least one row with the current report's ID was updated.
         If cmd.ExecuteNonQuery() > 0 Then
             MsgBox("Report Saved.")
-            ' The reader is closed first because its open stream would keep File.Delete from
-            ' removing the file.
-            br.Close()
             DeleteTempReport()
+            ' The designer is marked as saved only when a row was updated.
+            panel.ReportState = DevExpress.XtraReports.UserDesigner.ReportState.Saved
+        Else
+            MsgBox("Report was not saved.")
         End If
-        ' The designer is marked as saved whether or not any row was updated.
-        panel.ReportState = DevExpress.XtraReports.UserDesigner.ReportState.Saved
     End Sub
     Private Sub DeleteTempReport()
         Try
-            If System.IO.File.Exists("C:\TempReport.repx") Then System.IO.File.Delete("C:\TempReport.repx")
+            If System.IO.File.Exists(tempReportPath) Then System.IO.File.Delete(tempReportPath)
         Catch ex As Exception
         End Try
     End Sub
