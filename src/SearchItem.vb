@@ -15,7 +15,11 @@ Public Class SearchItem
     Dim Filename As String = "C:\Program Files\Common Files\SYVARO\ItemList.xml"
     Dim daItem As New clsItem
     Private Sub mnuSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
-        Me.GridControl1.MainView.SaveLayoutToXml(Filename)
+        Try
+            Me.GridControl1.MainView.SaveLayoutToXml(Filename)
+        Catch ex As Exception
+            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
+        End Try
     End Sub
 
     Private Sub mnuLoadDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLoadDefault.Click
@@ -76,7 +80,7 @@ Public Class SearchItem
         End If
         Dim sfdDialog As New SaveFileDialog
         sfdDialog.Title = "Export To "
-        sfdDialog.Filter = "Microsoft Excel|*.xls|HTML Documents|*html|Text Files|*.txt|XML Document|*.xml"
+        sfdDialog.Filter = "Microsoft Excel|*.xls|HTML Documents|*.html|Text Files|*.txt|XML Document|*.xml"
 
         If sfdDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Try
@@ -138,6 +142,7 @@ Public Class SearchItem
     Private Sub lnkCreateNewCategory_OpenLink(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.Controls.OpenLinkEventArgs) Handles lnkCreateNewCategory.OpenLink
         Dim myForm As New Category_Item
         myForm.ShowDialog()
+        myForm.Dispose()
         ' The list reloads even if the dialog was cancelled.
         Me.RefreshItemCategory()
     End Sub
@@ -146,6 +151,7 @@ Public Class SearchItem
         Dim myForm As New ItemDetail
         myForm.Action = "ADD"
         myForm.ShowDialog()
+        myForm.Dispose()
         ' The reload shows all items, which drops any category filter.
         Me.RefreshGrid()
     End Sub
@@ -159,6 +165,7 @@ Public Class SearchItem
         myForm.Action = "EDIT"
         myForm.ID = ID
         myForm.ShowDialog()
+        myForm.Dispose()
         Me.RefreshGrid()
         ' The handle comes from before the reload, so it points to the same item only if the row
         ' order did not change.
