@@ -47,6 +47,7 @@ Public Class SearchMember
             txtFaxNo.Text = dt.Rows(0)("FaxNo").ToString
             txtNRIC.Text = dt.Rows(0)("NRIC").ToString
 
+            PictureEdit1.Image = Nothing
             Try
                 ' A DBNull or undecodable Picture throws here and is ignored by the empty Catch.
                 Dim bytes As Byte() = dt.Rows(0)("Picture")
