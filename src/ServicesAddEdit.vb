@@ -115,7 +115,7 @@ Public Class ServicesAddEdit
         Dim _ServiceDate, _EntryDate, _CloseDate, _ReScheduleDate As Date
         Dim _ServiceBy, _ServiceCode As String
         Dim _CaseStatus, _ActionDesc, _ServiceEmail As String
-        Dim _SendEmail As Boolean
+        Dim _SendEmail, _Saved As Boolean
         Dim BodyMsg As String
 
         _CustomerID = Me.cboCustomer.EditValue
@@ -131,9 +131,8 @@ Public Class ServicesAddEdit
         _ServiceDesc = Me.txtServiceDesc.Text
         _EntryDate = Now
         _ServiceDate = Me.cboServiceDate.DateTime
-        ' Unlike the charge, the hour text is converted directly. Non-numeric input raises an
-        ' exception here, before any insert or update.
-        _ServiceHour = Me.txtServiceHour.Text
+        ' Like the charge, non-numeric or blank hour text is saved as 0.
+        _ServiceHour = IIf(IsNumeric(Me.txtServiceHour.Text) = False, 0, Me.txtServiceHour.Text)
         ' Non-numeric charge text is saved as 0.
         _ServiceCharge = IIf(IsNumeric(Me.txtServiceCHarge.Text) = False, 0, Me.txtServiceCHarge.Text)
         _ServiceBy = Me.cboServiceBy.Text
@@ -167,6 +166,7 @@ Public Class ServicesAddEdit
                                                _ActionDesc, _CaseStatus, _SendEmail, _ServiceEmail, _
                                                _AutoRenewal, _Email) Then
                 daCode.UpdateServiceCode()
+                _Saved = True
                 Me.btnPrint.Enabled = True
                 ' Save is disabled after a successful insert so a second click cannot insert the
                 ' ticket again under a new code.
@@ -183,10 +183,13 @@ Public Class ServicesAddEdit
                                                _ServiceBy, _CloseDate, _ReScheduleDate, _
                                                _ActionDesc, _CaseStatus, _SendEmail, _ServiceEmail, _
                               _AutoRenewal, _Email) Then
+                _Saved = True
                 Me.btnSave.Enabled = False
             End If
         End If
 
+
+        If _Saved = False Then Exit Sub
 
         If chkEmail.Checked = True Then
             If Me.cboEmail.Text <> "" Then
