@@ -6,7 +6,11 @@ Public Class StudentRegisterRecords
     Dim Filename As String = "C:\Program Files\Common Files\SYVARO\StudentRegisterRecords.xml"
 
     Private Sub mnuSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
-        GridControl1.MainView.SaveLayoutToXml(Filename)
+        Try
+            GridControl1.MainView.SaveLayoutToXml(Filename)
+        Catch ex As Exception
+            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
+        End Try
     End Sub
     Private Sub mnuLoadDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLoadDefault.Click
         ' The saved layout is only read when the form loads, so after deleting the file the form
@@ -50,7 +54,7 @@ Public Class StudentRegisterRecords
         End If
         Dim sf As SaveFileDialog = New SaveFileDialog
         sf.Title = "Export To "
-        sf.Filter = "Microsoft Excel|*.xls|HTML Documents|*html|Text Files|*.txt|XML Document|*.xml"
+        sf.Filter = "Microsoft Excel|*.xls|HTML Documents|*.html|Text Files|*.txt|XML Document|*.xml"
 
         If sf.ShowDialog = Windows.Forms.DialogResult.OK Then
             Try
