@@ -8,7 +8,11 @@ Public Class SubjectList
     Public SubjectID As Integer
 
     Private Sub mnuSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
-        GridControl1.MainView.SaveLayoutToXml(Filename)
+        Try
+            GridControl1.MainView.SaveLayoutToXml(Filename)
+        Catch ex As Exception
+            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
+        End Try
     End Sub
 
     Private Sub mnuLoadDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLoadDefault.Click
@@ -153,6 +157,11 @@ Public Class SubjectList
             Return False
         End If
 
+        If Me.txtCourseCount.Text = "" Or Not IsNumeric(Me.txtCourseCount.Text) Then
+            MsgBox("Please Fill In Course Count", MsgBoxStyle.Exclamation)
+            Return False
+        End If
+
         Return True
 
     End Function
@@ -197,6 +206,7 @@ Public Class SubjectList
             ' On failure the form stays in edit mode so the user can correct and save again.
             If blnInsert Then
                 MsgBox("Save Successfully", MsgBoxStyle.Information)
+                SubjectID = 0
                 RefreshGrid()
                 Me.btnAdd.Enabled = True
                 Me.btnEdit.Enabled = True
