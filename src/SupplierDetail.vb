@@ -57,15 +57,19 @@ Public Class SupplierDetail
         Try
             Dim ms As New System.IO.MemoryStream
             If Not PictureEdit1.Image Is Nothing Then
-                PictureEdit1.Image.Save(ms, PictureEdit1.Image.RawFormat)
-                ImageByte = ms.GetBuffer()
+                Dim fmt As System.Drawing.Imaging.ImageFormat = PictureEdit1.Image.RawFormat
+                If fmt.Equals(System.Drawing.Imaging.ImageFormat.MemoryBmp) Then fmt = System.Drawing.Imaging.ImageFormat.Png
+                PictureEdit1.Image.Save(ms, fmt)
+                ImageByte = ms.ToArray()
             Else
                 ' PictureEdit2 holds a default image set in the designer at the same spot, so a
                 ' supplier with no picture of its own is saved with that default.
                 PictureEdit2.Image.Save(ms, PictureEdit2.Image.RawFormat)
-                ImageByte = ms.GetBuffer()
+                ImageByte = ms.ToArray()
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation)
+            Exit Sub
 
         End Try
         Dim CurrBrandID As Integer = moPublicValue.CurrBrandID
