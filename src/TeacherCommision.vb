@@ -5,7 +5,11 @@ Public Class TeacherCommision
     'PrivateFunction
     Private Sub mnuSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
         ' loadLayout reads this same file when the form opens.
-        GridControl1.MainView.SaveLayoutToXml(Filename)
+        Try
+            GridControl1.MainView.SaveLayoutToXml(Filename)
+        Catch ex As Exception
+            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
+        End Try
     End Sub
 
     Private Sub mnuLoadDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLoadDefault.Click
@@ -67,12 +71,13 @@ Public Class TeacherCommision
         dtTeacher = daTeacher.GetAllTeacherByID(cboTeacher.EditValue)
 
         Try
-            ' With no teacher row or no picture the error is ignored and the previous photo stays
-            ' shown.
+            ' With no teacher row or no picture the error is ignored and the photo box is
+            ' cleared.
             Dim img() As Byte = dtTeacher.Rows(0).Item("TPicture")
             Dim ms As New System.IO.MemoryStream(img)
             picTeacher.Image = System.Drawing.Image.FromStream(ms)
         Catch ex As Exception
+            picTeacher.Image = Nothing
 
         End Try
         'Load Grid Control
