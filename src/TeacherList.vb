@@ -6,7 +6,11 @@ Public Class TeacherList
     Public Action As String
     Public TeacherID As Integer
     Private Sub mnuSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
-        GridControl1.MainView.SaveLayoutToXml(Filename)
+        Try
+            GridControl1.MainView.SaveLayoutToXml(Filename)
+        Catch ex As Exception
+            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
+        End Try
 
     End Sub
 
@@ -61,7 +65,7 @@ Public Class TeacherList
                 Dim stream As New IO.MemoryStream(imageBytes)
                 picTeacher.Image = Image.FromStream(stream)
             Catch ex As Exception
-
+                picTeacher.Image = Nothing
             End Try
 
         End If
@@ -172,10 +176,10 @@ Public Class TeacherList
         ' photo loaded, that image is saved instead, so arrImage is never empty.
         If Not picTeacher.Image Is Nothing Then
             picTeacher.Image.Save(MStream, picTeacher.Image.RawFormat)
-            arrImage = MStream.GetBuffer()
+            arrImage = MStream.ToArray()
         Else
             picTeacher2.Image.Save(MStream, picTeacher2.Image.RawFormat)
-            arrImage = MStream.GetBuffer()
+            arrImage = MStream.ToArray()
         End If
         Dim cls As New clsTeacher
         ' Any Action other than "ADD" runs an update on TeacherID.
@@ -245,7 +249,9 @@ Public Class TeacherList
         fdlg.ShowDialog()
         ' A cancelled dialog leaves FileName empty, so the current picture stays.
         If fdlg.FileName <> "" Then
-            picTeacher.Image = Image.FromFile(fdlg.FileName)
+            Dim oldImage As Image = picTeacher.Image
+            picTeacher.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(fdlg.FileName)))
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
 
     End Sub
