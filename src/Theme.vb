@@ -63,8 +63,12 @@ Public Class Theme
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
-        ' Settings are not written, so the next Load applies the saved skin.
         Me.Close()
+    End Sub
+
+    Private Sub Theme_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ' Only Save writes the setting, so a skin that was just previewed gives way to the saved one.
+        DefaultLookAndFeel1.LookAndFeel.SkinName = My.Settings.Theme
     End Sub
     Private Sub btnPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPreview.Click
         ' Empty text is skipped, so the current skin stays.
