@@ -19,6 +19,9 @@ Public Class Topup
         If dt.Rows.Count = 0 Then
             MsgBox("No Member Found", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
             txtMemberCardNo.Text = ""
+            txtMemberCardNo2.Text = ""
+            txtName.Text = ""
+            txtCurrentCredit.Text = ""
             Exit Sub
         End If
 
