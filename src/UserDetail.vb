@@ -96,10 +96,10 @@ Public Class UserDetail
 
             If PictureEdit1.Image Is Nothing = False Then
                 PictureEdit1.Image.Save(ms, PictureEdit1.Image.RawFormat)
-                Buffer = ms.GetBuffer
+                Buffer = ms.ToArray
             Else
                 PictureEdit2.Image.Save(ms, PictureEdit2.Image.RawFormat)
-                Buffer = ms.GetBuffer
+                Buffer = ms.ToArray
             End If
 
             Dim moUser As New clsUser
