@@ -87,7 +87,17 @@ Public Class UserList
         iID = GridView1.GetRowCellValue(iCurRH, GridView1.Columns("ID"))
 
         Dim objUser As New clsUser
-        PictureEdit1.Image = Image.FromStream(objUser.GetUserImage(iID))
+        Dim oldImage As Image = PictureEdit1.Image
+        PictureEdit1.Image = Nothing
+        ' A user saved without a photo (the seeded ADMIN) has no stream, and the box stays empty.
+        Using ms As System.IO.Stream = objUser.GetUserImage(iID)
+            If ms IsNot Nothing Then
+                Using img As Image = Image.FromStream(ms)
+                    PictureEdit1.Image = New Bitmap(img)
+                End Using
+            End If
+        End Using
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub btnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExport.Click
@@ -95,7 +105,7 @@ Public Class UserList
 
         Dim sfd As New SaveFileDialog
         sfd.Title = "Export To "
-        sfd.Filter = "Microsoft Excel|*.xls|HTML Documents|*html|Text Files|*.txt|XML Document|*.xml"
+        sfd.Filter = "Microsoft Excel|*.xls|HTML Documents|*.html|Text Files|*.txt|XML Document|*.xml"
         If sfd.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         Try
             ' FilterIndex is 1-based and follows the order of the entries in Filter above, so both
