@@ -419,9 +419,9 @@ Public Class clsCustomer
 
         If SQLInsertCmd.ExecuteNonQuery > 0 Then
             ' The same command is reused. Its earlier parameters stay attached, but this statement
-            ' does not refer to them. IDENT_CURRENT returns a numeric value, which is converted to
-            ' Integer on return.
-            sqlStr = "SELECT IDENT_CURRENT('Customer')"
+            ' does not refer to them. @@IDENTITY returns this connection's last identity, a numeric
+            ' value, which is converted to Integer on return.
+            sqlStr = "SELECT @@IDENTITY"
             SQLInsertCmd.CommandText = sqlStr
 
             Return SQLInsertCmd.ExecuteScalar
