@@ -392,8 +392,9 @@ Public Class clsItem
         Else
             NewBalance = ((OldBalance * OldUnitCost) + (Quantity * UnitCost)) / (OldBalance + Quantity)
         End If
-        strSQL = "UPDATE Items SET UnitCost = " & NewBalance & " WHERE ID = " & ItemID
+        strSQL = "UPDATE Items SET UnitCost = @NewBalance WHERE ID = " & ItemID
         oCmd.CommandText = strSQL
+        oCmd.Parameters.AddWithValue("@NewBalance", NewBalance)
         oCmd.ExecuteNonQuery()
     End Sub
 
@@ -439,7 +440,7 @@ Public Class clsItem
         oCmd.Parameters.AddWithValue("@ItemID", ItemID)
         oCmd.Parameters.AddWithValue("@ReceiveCode", ReceiveCode)
         oCmd.Parameters.AddWithValue("@ReceiveDate", Now)
-        oCmd.ExecuteNonQuery()
+        If oCmd.ExecuteNonQuery > 0 Then Return True Else Return False
     End Function
 
     ''' <summary>
