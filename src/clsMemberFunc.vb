@@ -132,8 +132,8 @@ Public Class clsMemberFunc
         ' Negated here so Topup subtracts the original amount; a top-up of 50 becomes -50.
         Dim dAmout As Double = -dS.Tables(0).Rows(0).Item("Amount")
 
-        ' The result of Topup is not checked; the record is flagged cancelled either way.
-        Call Topup(CardNo, dAmout)
+        ' The record is flagged cancelled only when Topup succeeds.
+        If Not Topup(CardNo, dAmout) Then Return False
         ' The @Code parameter added above is still on the command and serves this update.
         sSql = "UPDATE TopupRecords SET Cancelled = 1 WHERE Code = @Code"
         sqlCmmd.CommandText = sSql
@@ -250,7 +250,7 @@ Public Class clsMemberFunc
         Dim dPoint As Double = dS.Tables(0).Rows(0).Item("Amount")
 
         ' Here the sign is flipped at the call rather than when reading, with the same result.
-        Call AddPoint(CardNo, -dPoint)
+        If Not AddPoint(CardNo, -dPoint) Then Return False
         sSql = "UPDATE AddPointRecords SET Cancelled = 1 WHERE Code = @Code"
         sqlCmmd.CommandText = sSql
         If sqlCmmd.ExecuteNonQuery > 0 Then
