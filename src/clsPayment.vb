@@ -72,9 +72,9 @@ Public Class clsPayment
     End Function
 
     Function GetAll_DateRange(ByVal DateFrom As Date, ByVal DateTo As Date) As DataTable
-        ' With the strict comparisons below, the window runs from after 00:00:01 on DateFrom to
-        ' before 23:59:59 on DateTo. Rows stamped in those boundary seconds are left out.
-        Dim dFrom As Date = New Date(DateFrom.Year, DateFrom.Month, DateFrom.Day, 0, 0, 1)
+        ' With the comparisons below, the window runs from 00:00:00 on DateFrom inclusive to
+        ' before 23:59:59 on DateTo. Rows stamped in that last boundary second are left out.
+        Dim dFrom As Date = New Date(DateFrom.Year, DateFrom.Month, DateFrom.Day, 0, 0, 0)
         Dim dTo As Date = New Date(DateTo.Year, DateTo.Month, DateTo.Day, 23, 59, 59)
 
         Dim sSql As String
@@ -90,7 +90,7 @@ Public Class clsPayment
         sSql += " FROM         dbo.TTDetailPayment INNER JOIN"
         sSql += " dbo.TTMaster ON dbo.TTDetailPayment.BillID = dbo.TTMaster.ID INNER JOIN"
         sSql += " dbo.Customer ON dbo.TTMaster.CustomerID = dbo.Customer.ID"
-        sSql += " WHERE TTDetailPayment.TTDate > @DateFrom AND TTDetailPayment.TTDate < @DateTo ORDER BY TTDetailPayment.TTDate DESC "
+        sSql += " WHERE TTDetailPayment.TTDate >= @DateFrom AND TTDetailPayment.TTDate < @DateTo ORDER BY TTDetailPayment.TTDate DESC "
 
         Dim sqlCmd As New SqlClient.SqlCommand(sSql, gCnnPCE)
         sqlCmd.Parameters.AddWithValue("@DateFrom", dFrom)
