@@ -428,11 +428,11 @@ Public Class clsRMA_Replace
 
         ldtMaster = New DataTable
         ldtTTDetail = New DataTable
-        ldtMaster = lobjSales.GetMasterDetail(MasterCode)
-        ldtTTDetail = lobjSales.GetTTDetail(MasterCode)
+        ldtMaster = Me.GetMasterDetailByMasterCode(MasterCode)
+        ldtTTDetail = Me.GetTTDetail(MasterCode)
         lCustomerID = ldtMaster.Rows(0)("CustomerID")
         lNetAmount = ldtMaster.Rows(0)("NetAmount")
-        ' The cancel flag is already committed when these reads run. An empty table from clsSales
+        ' The cancel flag is already committed when these reads run. An empty master table
         ' makes Rows(0) throw after the bill is marked cancelled.
         lUsedCreditAmount = ldtMaster.Rows(0)("UsedCreditAmount")
         Return True
