@@ -405,8 +405,8 @@ Public Class clsRMA_Return
         Dim dblUsedCreditAmount As Double
 
 
-        tblMaster = oSls.GetMasterDetail(MasterCode)
-        tblDetail = oSls.GetTTDetail(MasterCode)
+        tblMaster = GetMasterDetailByMasterCode(MasterCode)
+        tblDetail = GetTTDetail(MasterCode)
 
 
         intCustomerID = tblMaster.Rows(0)("CustomerID")
