@@ -70,6 +70,7 @@ Public Class clsSQLDMO
             'Connect to the SQL Server
             If ConnectToSQLServer(oSQLServer, sSQLServer, enmSecurityType, sLoginID, sPassword) Then
 
+                Try
                 'Populate Collection with the list of Databases on the SQL Server
                 If Me.PopulateCollectionWithListOfDatabases(colSQLServerDatabases, oSQLServer) Then
 
@@ -78,6 +79,9 @@ Public Class clsSQLDMO
                     Return True
 
                 End If
+                Finally
+                    oSQLServer.DisConnect()
+                End Try
 
             End If
 
@@ -106,12 +110,16 @@ Public Class clsSQLDMO
             'Connect to the SQL Server
             If ConnectToSQLServer(oSQLServer, sSQLServer, enmSecurityType) Then
 
+                Try
                 'add the list of Databases on the SQL Server to the Collection
                 If Me.PopulateCollectionWithListOfDatabases(colSQLServerDatabases, oSQLServer) Then
 
                     Return True
 
                 End If
+                Finally
+                    oSQLServer.DisConnect()
+                End Try
 
             End If
 
@@ -168,11 +176,15 @@ Public Class clsSQLDMO
                     .LoginSecure = True
                     .Connect(sSQLServer)
 
+                Case Else
+
+                    Return False
+
             End Select
 
         End With
 
-        ' Connect reports failure by throwing, so this returns True whenever it returns at all.
+        ' Connect reports failure by throwing, so this returns True whenever a connection was made.
         Return True
 
     End Function

@@ -29,6 +29,11 @@ Namespace SQLDMO
             End Using
         End Sub
 
+        ' Each call opens and closes its own connection, so disconnecting only forgets the server.
+        Public Sub DisConnect()
+            mConnStr = Nothing
+        End Sub
+
         Public ReadOnly Property Databases As Databases
             Get
                 If mConnStr Is Nothing Then Throw New InvalidOperationException("[SQL-DMO]The SQLServer object must be connected.")
