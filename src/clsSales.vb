@@ -353,10 +353,10 @@ Public Class clsSales
 
     Public Function GetAllMasteDetail_CATEGORY_DateRange(ByVal Category As String, ByVal DateFrom As Date, ByVal DateTo As Date) As DataTable
         Dim strSQL As String
-        ' The range starts at 00:00:01 and is compared with >=, so a bill stamped at exactly
-        ' midnight on DateFrom is left out. The end at 23:59:59 with <= leaves out any time later
+        ' The range starts at 00:00:00 and is compared with >=, so a bill stamped at exactly
+        ' midnight on DateFrom is included. The end at 23:59:59 with <= leaves out any time later
         ' in that final second.
-        Dim DateStart As Date = New Date(DateFrom.Year, DateFrom.Month, DateFrom.Day, 0, 0, 1)
+        Dim DateStart As Date = New Date(DateFrom.Year, DateFrom.Month, DateFrom.Day, 0, 0, 0)
         Dim DateEnd As Date = New Date(DateTo.Year, DateTo.Month, DateTo.Day, 23, 59, 59)
         strSQL += " SELECT     dbo.TTMaster.ID, dbo.TTMaster.Category, dbo.TTMaster.MasterCode, dbo.TTMaster.CustomerID, dbo.TTMaster.UseCreditYeNo, dbo.TTMaster.UsedCreditAmount, dbo.TTMaster.TotalAmount,"
         strSQL += " dbo.TTMaster.DiscountAmount, dbo.TTMaster.NetAmount, dbo.TTMaster.Deposit, dbo.TTMaster.ReceivedAmount, dbo.TTMaster.ChangeAmount, dbo.TTMaster.ItemCount, dbo.TTMaster.Remarks,"
@@ -559,11 +559,11 @@ Public Class clsSales
 
     Public Function GetAllMasteDetail_Invoice_Monthly(ByVal DateFrom As Date, ByVal DateTo As Date) As DataTable
         Dim strSQL As String
-        Dim DateStart As Date = New Date(DateFrom.Year, DateFrom.Month, DateFrom.Day, 0, 0, 1)
+        Dim DateStart As Date = New Date(DateFrom.Year, DateFrom.Month, DateFrom.Day, 0, 0, 0)
         Dim DateEnd As Date = New Date(DateTo.Year, DateTo.Month, DateTo.Day, 23, 59, 59)
 
-        ' Inclusive bounds, starting at 00:00:01 on DateFrom, so a midnight invoice on the first
-        ' day is left out.
+        ' Inclusive bounds, starting at 00:00:00 on DateFrom, so a midnight invoice on the first
+        ' day is included.
         strSQL = "SELECT * FROM InvoiceListView WHERE TTDate >= @StartDate AND TTDate <= @EndDate ORDER BY TTDate DESC "
 
         Dim oCmd As New SqlCommand(strSQL, gCnnPCE)
