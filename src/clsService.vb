@@ -35,13 +35,13 @@ Public Class clsService
 
     Public Function GETALLServiceRecordsByDate(ByVal DateFrom As DateTime, ByVal DateTo As DateTime) As DataTable
         Dim CMDString As String = ""
-        ' The time of day passed in is dropped. DateFrom 5 March 14:30 becomes 5 March 00:00:01,
-        ' and DateTo 7 March 09:00 becomes 7 March 23:59:59, so whole days are covered.
-        Dim cFROMDate As New DateTime(DateFrom.Year, DateFrom.Month, DateFrom.Day, 0, 0, 1)
-        Dim cToDate As New DateTime(DateTo.Year, DateTo.Month, DateTo.Day, 23, 59, 59)
-        ' Both bounds are strict, so rows stamped exactly at those two instants are left out.
+        ' The time of day passed in is dropped. DateFrom 5 March 14:30 becomes 5 March 00:00:00,
+        ' and DateTo 7 March 09:00 becomes 8 March 00:00:00, so whole days are covered.
+        Dim cFROMDate As New DateTime(DateFrom.Year, DateFrom.Month, DateFrom.Day, 0, 0, 0)
+        Dim cToDate As DateTime = New DateTime(DateTo.Year, DateTo.Month, DateTo.Day, 0, 0, 0).AddDays(1)
+        ' The lower bound is inclusive and the upper bound exclusive, so every instant of both days is included.
         ' Unlike the other lists, this query has no Category filter and returns both categories.
-        CMDString = "SELECT * FROM ServicesRecords WHERE CreatedDate > @DateFrom AND CreatedDate < @DateTo ORDER BY CreatedDate DESC"
+        CMDString = "SELECT * FROM ServicesRecords WHERE CreatedDate >= @DateFrom AND CreatedDate < @DateTo ORDER BY CreatedDate DESC"
 
         Dim CMD As New SqlClient.SqlCommand(CMDString, gCnnPCE)
         CMD.Parameters.AddWithValue("@DateFrom", cFROMDate)
