@@ -121,17 +121,16 @@ Public Class clsStock
         Cmd.ExecuteNonQuery()
     End Sub
     ''' <summary>
-    ''' Marks the receipt cancelled and then takes its quantities back out of stock. Call this only
-    ''' once per receipt: an already cancelled row still counts as updated, so each call subtracts
-    ''' the quantities again.
+    ''' Marks the receipt cancelled and then takes its quantities back out of stock. A receipt that
+    ''' is already cancelled is not updated again, so its quantities are subtracted only once.
     ''' </summary>
     Public Function CancelTTReceive(ByVal MasterCode As String) As Boolean
-        Dim SQL As String = "UPDATE TTMasterReceive SET Cancelled = 1 WHERE ReceiveCode = @ReceiveCode"
+        Dim SQL As String = "UPDATE TTMasterReceive SET Cancelled = 1 WHERE ReceiveCode = @ReceiveCode AND Cancelled = 0"
         Dim Cmd As New SqlClient.SqlCommand(SQL, gCnnPCE)
         Cmd.Parameters.AddWithValue("@ReceiveCode", MasterCode)
         Dim Result As Integer = Cmd.ExecuteNonQuery
-        ' Stock is reversed only if a master row with this code was found. With no match, nothing
-        ' is changed and False is returned.
+        ' Stock is reversed only if a master row with this code, not yet cancelled, was found. With
+        ' no match, nothing is changed and False is returned.
         If Result > 0 Then
             '' Minus stock
             Dim cItem As New SYVARO.clsItem
@@ -190,11 +189,11 @@ Public Class clsStock
         Return Dts.Tables(0)
     End Function
     Public Function GetALLReceiveTTMaster_DateRange(ByVal DateFrom As Date, ByVal DateTo As Date) As DataTable
-        ' Both bounds are exclusive. For 1 Mar to 3 Mar, rows match when stamped after 1 Mar
-        ' 00:00:01 and before 3 Mar 23:59:59.
-        Dim StartDate As Date = New Date(DateFrom.Year, DateFrom.Month, DateFrom.Day, 0, 0, 1)
+        ' The start bound is inclusive and the end bound exclusive. For 1 Mar to 3 Mar, rows match
+        ' when stamped at or after 1 Mar 00:00:00 and before 3 Mar 23:59:59.
+        Dim StartDate As Date = New Date(DateFrom.Year, DateFrom.Month, DateFrom.Day, 0, 0, 0)
         Dim EndDate As Date = New Date(DateTo.Year, DateTo.Month, DateTo.Day, 23, 59, 59)
-        Dim SQL As String = "SELECT * FROM TTMasterReceiveView WHERE TTDate > @StartDate AND TTDate < @EndDate ORDER BY TTDate DESC"
+        Dim SQL As String = "SELECT * FROM TTMasterReceiveView WHERE TTDate >= @StartDate AND TTDate < @EndDate ORDER BY TTDate DESC"
         Dim Cmd As New SqlClient.SqlCommand(SQL, gCnnPCE)
         Cmd.Parameters.AddWithValue("@StartDate", StartDate)
         Cmd.Parameters.AddWithValue("@EndDate", EndDate)
