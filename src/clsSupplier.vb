@@ -15,7 +15,7 @@ Public Class clsSupplier
         ' sqlSOH starts as Nothing, and string concatenation treats Nothing as an empty string, so
         ' the first += yields the text alone.
         sqlSOH += " SELECT     dbo.Supplier.ID, dbo.Supplier.BranchID, dbo.Supplier.Name, dbo.Supplier.ContactPerson, dbo.Supplier.Address1, dbo.Supplier.Address2, dbo.Supplier.Address3, dbo.Supplier.Telephone,"
-        sqlSOH += " dbo.Supplier.MobileNo, dbo.Supplier.Email, dbo.Supplier.Remarks, dbo.Supplier.Status, dbo.Supplier.Fax AS BranchName, dbo.Supplier.Picture, dbo.Supplier.ContactPerson2,"
+        sqlSOH += " dbo.Supplier.MobileNo, dbo.Supplier.Email, dbo.Supplier.Remarks, dbo.Supplier.Status, dbo.Supplier.Fax, dbo.Supplier.Picture, dbo.Supplier.ContactPerson2,"
         sqlSOH += " dbo.Supplier.MobileNo2, dbo.Supplier.Telephone2, dbo.Supplier.Email2, dbo.Branch.BranchName, dbo.Supplier.GSTNo "
         sqlSOH += " FROM         dbo.Branch INNER JOIN"
         sqlSOH += " dbo.Supplier ON dbo.Branch.ID = dbo.Supplier.BranchID "
@@ -134,7 +134,8 @@ Public Class clsSupplier
 
         Dim sqlupd As String
         Dim BDTsql As SqlCommand = New SqlCommand(sqlupd, gCnnPCE)
-        sqlupd = "UPDATE Supplier SET Name= @Name, " & _
+        sqlupd = "UPDATE Supplier SET BranchID= @BranchID, " & _
+                                         "Name= @Name, " & _
                                          "ContactPerson= @ContactPerson, " & _
                                          "Address1= @Address1," & _
                                          "Address2= @Address2, " & _
