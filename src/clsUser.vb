@@ -120,8 +120,10 @@ Public Class clsUser
         Dim OutMemoryStream As IO.MemoryStream
 
         While Da.Read
-            byteArray = Da.Item("UserImage")
-            OutMemoryStream = New IO.MemoryStream(byteArray)
+            If Not IsDBNull(Da.Item("UserImage")) Then
+                byteArray = Da.Item("UserImage")
+                OutMemoryStream = New IO.MemoryStream(byteArray)
+            End If
         End While
         Da.Close()
         Return OutMemoryStream
