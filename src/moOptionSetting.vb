@@ -29,7 +29,7 @@ Module moOptionSetting
 
         Do While aReader.Read = True
             OS_DefaultPaymentDate = aReader("OS_DefaultPaymentDate").ToString
-            IIf(OS_DefaultPaymentDate = "", 0, OS_DefaultPaymentDate)
+            OS_DefaultPaymentDate = IIf(OS_DefaultPaymentDate = "", 0, OS_DefaultPaymentDate)
             ' These columns have no DBNull check, so they must not be null.
             OS_PrintAfterSave = aReader("OS_PrintAfterSave")
             OS_DirectPrintReportID = aReader("OS_DirectPrintReportID")
