@@ -115,8 +115,8 @@ Module moPublicFunction
                     End If
                     Dim lngTotalQty As Long
                     If CardCategory = "CELCOM" Or CardCategory = "MERCHANTRADE" Then
-                        Dim FromeNoStart As String = Mid(FromNoDig, FromNoDig.Length - 9, 3)
-                        Dim ToNoStart As String = Mid(ToNoDig, FromNoDig.Length - 9, 3)
+                        Dim FromeNoStart As String = Mid(FromNoDig, Math.Max(1, FromNoDig.Length - 9), 3)
+                        Dim ToNoStart As String = Mid(ToNoDig, Math.Max(1, FromNoDig.Length - 9), 3)
                         Dim intCardFrom As Long = FromNoDig
                         Dim intCardTo As Long = ToNoDig
                         Dim TempCardNo As Long
@@ -231,7 +231,7 @@ Module moPublicFunction
         Dim strYear As String
 
         For i As Integer = 0 To intRows - 1
-            strYear = dts.Tables(0).Rows(i)("DOBC_Year")
+            strYear = Nz(dts.Tables(0).Rows(i)("DOBC_Year"), "").ToString
             If IsNumeric(strYear) Then
                 intUpdateID = dts.Tables(0).Rows(i)("ID")
 
