@@ -84,10 +84,8 @@ Partial Public Class CASHBILL
                     SeqNo = dtDetail.Rows(i)("SeqNo")
                     ItemID = dtDetail.Rows(i)("ItemID")
                     ItemCode = dtDetail.Rows(i)("ItemCode").ToString
-                    ' Using SeqNo - 1 as the grid row handle holds only while SeqNo runs 1, 2, 3
-                    ' in the same order as the grid rows.
-                    ItemName = GridView1.GetRowCellValue(SeqNo - 1, GridView1.Columns("ItemName"))
-                    ItemDesc = GridView1.GetRowCellValue(SeqNo - 1, GridView1.Columns("ItemDesc"))
+                    ItemName = dtDetail.Rows(i)("ItemName").ToString
+                    ItemDesc = dtDetail.Rows(i)("ItemDesc").ToString
                     ItemCategory = dtDetail.Rows(i)("ItemCategory").ToString
                     ItemCategoryID = dtDetail.Rows(i)("ItemCategoryID")
                     ItemSN = ""
@@ -201,8 +199,8 @@ Partial Public Class CASHBILL
                     SeqNo = dtDetail.Rows(i)("SeqNo")
                     ItemID = dtDetail.Rows(i)("ItemID")
                     ItemCode = dtDetail.Rows(i)("ItemCode").ToString
-                    ItemName = GridView1.GetRowCellValue(i, GridView1.Columns("ItemName"))
-                    ItemDesc = GridView1.GetRowCellValue(i, GridView1.Columns("ItemDesc"))
+                    ItemName = dtDetail.Rows(i)("ItemName").ToString
+                    ItemDesc = dtDetail.Rows(i)("ItemDesc").ToString
                     ItemCategory = dtDetail.Rows(i)("ItemCategory").ToString
                     ItemCategoryID = dtDetail.Rows(i)("ItemCategoryID")
                     ItemSN = ""
@@ -263,11 +261,15 @@ Partial Public Class CASHBILL
             myreader = cmd.ExecuteReader
 
             ' If several rows match, the last ReportFile wins. If none match, xInputFile stays
-            ' Nothing and the MemoryStream constructor below throws.
+            ' Nothing and nothing is printed.
             Do While myreader.Read()
                 xInputFile = CType(myreader("ReportFile"), Byte())
             Loop
             myreader.Close()
+            If xInputFile Is Nothing Then
+                MsgBox("Report Not Found", MsgBoxStyle.Exclamation)
+                Exit Sub
+            End If
 
             Dim dtCompanyProfile As New DataTable
             Dim dtCustomer As New DataTable
@@ -326,7 +328,7 @@ Partial Public Class CASHBILL
         lblCredit.Text = dt.Rows(0)("Credit").ToString
         ' Setting Checked raises CheckedChanged only when the value changes, so the explicit
         ' recalculation below covers the unchanged case.
-        If CInt(lblCredit.Text) > 0 Then
+        If CDec(lblCredit.Text) > 0 Then
             chkUseCredit.Checked = True
         Else
             chkUseCredit.Checked = False

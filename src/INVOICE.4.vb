@@ -116,11 +116,8 @@ Partial Public Class INVOICE
                     Dim intSeqNo As Integer = dtDetail.Rows(i)("SeqNo")
                     Dim intItemID As Integer = dtDetail.Rows(i)("ItemID")
                     Dim strItemCode As String = dtDetail.Rows(i)("ItemCode").ToString
-                    ' The grid row is read at SeqNo - 1. This requires SeqNo to start at 1 and
-                    ' follow the grid's row order. The EDIT branch reads the grid by loop index
-                    ' instead.
-                    Dim strItemName As String = GridView1.GetRowCellValue(intSeqNo - 1, GridView1.Columns("ItemName"))
-                    strItemDesc = GridView1.GetRowCellValue(intSeqNo - 1, GridView1.Columns("ItemDesc"))
+                    Dim strItemName As String = dtDetail.Rows(i)("ItemName").ToString
+                    strItemDesc = dtDetail.Rows(i)("ItemDesc").ToString
 
                     Dim strItemCategory As String = dtDetail.Rows(i)("ItemCategory").ToString
                     Dim intItemCategoryID As Integer = dtDetail.Rows(i)("ItemCategoryID")
@@ -227,9 +224,8 @@ Partial Public Class INVOICE
                     Dim intSeqNo As Integer = dtDetail.Rows(i)("SeqNo")
                     Dim intItemID As Integer = dtDetail.Rows(i)("ItemID")
                     Dim strItemCode As String = dtDetail.Rows(i)("ItemCode").ToString
-                    ' Here the grid row is taken by loop index i, not by SeqNo.
-                    Dim strItemName As String = GridView1.GetRowCellValue(i, GridView1.Columns("ItemName"))
-                    strItemDesc = GridView1.GetRowCellValue(i, GridView1.Columns("ItemDesc"))
+                    Dim strItemName As String = dtDetail.Rows(i)("ItemName").ToString
+                    strItemDesc = dtDetail.Rows(i)("ItemDesc").ToString
                     Dim strItemCategory As String = dtDetail.Rows(i)("ItemCategory").ToString
                     Dim intItemCategoryID As Integer = dtDetail.Rows(i)("ItemCategoryID")
                     Dim strDetailDescription As String = ""
@@ -300,7 +296,7 @@ Partial Public Class INVOICE
 
         ' Credit is ticked automatically whenever the member has a balance above zero. The tick,
         ' and the net total, follow the new member.
-        If CInt(lblCredit.Text) > 0 Then
+        If CDec(lblCredit.Text) > 0 Then
             chkUseCredit.Checked = True
         Else
             chkUseCredit.Checked = False

@@ -20,8 +20,8 @@ Partial Public Class INVOICE
             txtDeposit.Text = dtMaster.Rows(0).Item("Deposit").ToString
             txtMemberUseCredit.Text = dtMaster.Rows(0).Item("UsedCreditAmount").ToString
             lblNetTotal2.Text = dtMaster.Rows(0).Item("NetAmount").ToString
-            cboPaymentMethod.Text = dtMaster.Rows(0).Item("PaymentMethod")
-            txtChequeNo.Text = dtMaster.Rows(0).Item("ChequeNo")
+            cboPaymentMethod.Text = dtMaster.Rows(0).Item("PaymentMethod").ToString
+            txtChequeNo.Text = dtMaster.Rows(0).Item("ChequeNo").ToString
             txtReceivedAmount.Text = dtMaster.Rows(0).Item("ReceivedAmount").ToString
             txtPaymentInfo.Text = dtMaster.Rows(0).Item("PaymentInfo").ToString
             chkUseCredit.EditValue = dtMaster.Rows(0).Item("UseCreditYeNo")

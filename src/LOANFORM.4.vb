@@ -42,11 +42,12 @@ Partial Public Class LOANFORM
         End If
         Dim intOldRowIndex As Integer = 0
 
-        ' The new row's index equals the old count and SeqNo is one higher, so with 3 lines the
-        ' new row is index 3 with SeqNo 4.
+        ' The new row's index equals the old count. Its SeqNo is one above the highest SeqNo
+        ' already in the table.
         Dim int As Integer = dtDetail.Rows.Count
+        Dim objMaxSeq As Object = dtDetail.Compute("MAX(SeqNo)", "")
         dtDetail.Rows.Add()
-        dtDetail.Rows(int)("SeqNo") = int + 1
+        dtDetail.Rows(int)("SeqNo") = If(IsDBNull(objMaxSeq), 0, CInt(objMaxSeq)) + 1
         dtDetail.Rows(int)("ItemID") = cboItem.EditValue
         dtDetail.Rows(int)("ItemCode") = txtCode.Text
         dtDetail.Rows(int)("ItemName") = cboItem.Text
@@ -250,11 +251,8 @@ Partial Public Class LOANFORM
                     Dim int As Integer = dtDetail.Rows(i)("SeqNo")
                     Dim intItemID As Integer = dtDetail.Rows(i)("ItemID")
                     Dim strItemCode As String = dtDetail.Rows(i)("ItemCode").ToString
-                    ' Name and serials are read from the grid row at SeqNo - 1, which is the
-                    ' line's position when the grid is sorted by SeqNo and numbers run from 1
-                    ' without gaps.
-                    Dim strItemName As String = GridView1.GetRowCellValue(int - 1, GridView1.Columns("ItemName"))
-                    Dim strItemDesc As String = GridView1.GetRowCellValue(int - 1, GridView1.Columns("ItemDesc"))
+                    Dim strItemName As String = dtDetail.Rows(i)("ItemName").ToString
+                    Dim strItemDesc As String = dtDetail.Rows(i)("ItemDesc").ToString
                     Dim strItemCategory As String = dtDetail.Rows(i)("ItemCategory").ToString
                     Dim intItemCategoryID As Integer = dtDetail.Rows(i)("ItemCategoryID")
                     Dim strUOM As String = ""
@@ -345,8 +343,8 @@ Partial Public Class LOANFORM
                     Dim int As Integer = dtDetail.Rows(i)("SeqNo")
                     Dim intItemID As Integer = dtDetail.Rows(i)("ItemID")
                     Dim strItemCode As String = dtDetail.Rows(i)("ItemCode").ToString
-                    Dim strItemName As String = GridView1.GetRowCellValue(i, GridView1.Columns("ItemName"))
-                    Dim strItemDesc As String = GridView1.GetRowCellValue(i, GridView1.Columns("ItemDesc"))
+                    Dim strItemName As String = dtDetail.Rows(i)("ItemName").ToString
+                    Dim strItemDesc As String = dtDetail.Rows(i)("ItemDesc").ToString
                     Dim strItemCategory As String = dtDetail.Rows(i)("ItemCategory").ToString
                     Dim intItemCategoryID As Integer = dtDetail.Rows(i)("ItemCategoryID")
                     Dim strUOM As String = ""
@@ -413,7 +411,7 @@ Partial Public Class LOANFORM
             lblCredit.Text = dt.Rows(0)("Credit").ToString
             ' Ticking the box also recalculates through its CheckedChanged handler; the call below
             ' covers the case where the tick did not change.
-            If CInt(lblCredit.Text) > 0 Then
+            If CDec(lblCredit.Text) > 0 Then
                 chkUseCredit.Checked = True
             Else
                 chkUseCredit.Checked = False

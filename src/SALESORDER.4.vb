@@ -56,12 +56,13 @@ Partial Public Class SALESORDER
             End If
 
             tmpRowIndex = 0
-            ' The row count before Add is the index of the new row. SeqNo is that index plus one,
-            ' so with 3 existing rows the new row is index 3 with SeqNo 4.
+            ' The row count before Add is the index of the new row. SeqNo is one above the
+            ' highest SeqNo already in the table.
             tmpNewRowIndex = dtDetail.Rows.Count
+            Dim objMaxSeq As Object = dtDetail.Compute("MAX(SeqNo)", "")
 
             dtDetail.Rows.Add()
-            dtDetail.Rows(tmpNewRowIndex)("SeqNo") = tmpNewRowIndex + 1
+            dtDetail.Rows(tmpNewRowIndex)("SeqNo") = If(IsDBNull(objMaxSeq), 0, CInt(objMaxSeq)) + 1
             dtDetail.Rows(tmpNewRowIndex)("ItemID") = cboItem.EditValue
             dtDetail.Rows(tmpNewRowIndex)("ItemCode") = txtCode.Text
             dtDetail.Rows(tmpNewRowIndex)("ItemName") = cboItem.Text
@@ -434,8 +435,8 @@ Partial Public Class SALESORDER
                     tmpDetailSeqNo = dtDetail.Rows(tmpDetailLoopCount)("SeqNo")
                     tmpDetailItemID = dtDetail.Rows(tmpDetailLoopCount)("ItemID")
                     tmpDetailCode = dtDetail.Rows(tmpDetailLoopCount)("ItemCode").ToString
-                    tmpDetailName = GridView1.GetRowCellValue(tmpDetailLoopCount, GridView1.Columns("ItemName"))
-                    tmpDetailDesc = GridView1.GetRowCellValue(tmpDetailLoopCount, GridView1.Columns("ItemDesc"))
+                    tmpDetailName = dtDetail.Rows(tmpDetailLoopCount)("ItemName").ToString
+                    tmpDetailDesc = dtDetail.Rows(tmpDetailLoopCount)("ItemDesc").ToString
                     tmpDetailCategory = dtDetail.Rows(tmpDetailLoopCount)("ItemCategory").ToString
                     tmpDetailCategoryID = dtDetail.Rows(tmpDetailLoopCount)("ItemCategoryID")
                     tmpDetailBatchNo = ""
@@ -499,9 +500,8 @@ Partial Public Class SALESORDER
             Else
                 cboCustomer.EditValue = DT.Rows(0)("ID")
                 lblCredit.Text = DT.Rows(0)("Credit").ToString
-                ' CInt rounds the credit, so a credit of 0.4 counts as 0 and leaves use credit
-                ' unticked.
-                If CInt(lblCredit.Text) > 0 Then
+                ' CDec keeps any fraction, so a credit of 0.4 ticks use credit.
+                If CDec(lblCredit.Text) > 0 Then
                     chkUseCredit.Checked = True
                 Else
                     chkUseCredit.Checked = False
