@@ -11,7 +11,11 @@ Partial Public Class INVOICE
 
 #Region "Menu Bar"
     Private Sub mnuSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
-        Me.GridControl1.MainView.SaveLayoutToXml(Filename)
+        Try
+            Me.GridControl1.MainView.SaveLayoutToXml(Filename)
+        Catch ex As Exception
+            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
+        End Try
     End Sub
     Private Sub mnuLoadDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLoadDefault.Click
         If MsgBox("Are You Sure Want to Load Default Layout!", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
@@ -89,7 +93,7 @@ Partial Public Class INVOICE
 
         ' A non-zero rate overwrites any discount amount typed by hand. A blank or zero rate keeps
         ' the typed amount.
-        If (txtDiscountRate.Text <> "") AndAlso (Not CDbl(txtDiscountRate.Text) = 0) Then
+        If IsNumeric(txtDiscountRate.Text) AndAlso (Not CDbl(txtDiscountRate.Text) = 0) Then
             ' The discount is per unit times the quantity. At a price of 12.50, a rate of 10 and a
             ' quantity of 3, the discount is 3.75 and the subtotal is 37.50 - 3.75 = 33.75.
             txtDiscount.Text = Math.Round(CDbl(txtUnitPrice.Text) * (CDbl(txtDiscountRate.Text) / 100) * CDbl(txtQty.Text), 2)

@@ -129,7 +129,7 @@ Partial Public Class POSSALE
         dtDetail.Rows(row)("Quantity") = 1
         dtDetail.Rows(row)("UOM") = "Units"
         ' The member discount and GST follow the same rules as the item search (btnSearch).
-        If txtDiscountRate.Text <> "" AndAlso CDbl(txtDiscountRate.Text) <> 0 Then
+        If IsNumeric(txtDiscountRate.Text) AndAlso CDbl(txtDiscountRate.Text) <> 0 Then
             dtDetail.Rows(row)("Discount") = Math.Round(dt.Rows(0)("UnitPrice") * (CDbl(txtDiscountRate.Text) / 100), 2)
         Else
             dtDetail.Rows(row)("Discount") = 0
@@ -330,7 +330,11 @@ Partial Public Class POSSALE
     End Sub
 
     Private Sub mnuSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
-        Me.GridControl1.MainView.SaveLayoutToXml(Filename)
+        Try
+            Me.GridControl1.MainView.SaveLayoutToXml(Filename)
+        Catch ex As Exception
+            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
+        End Try
     End Sub
 
     Private Sub mnuLoadDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLoadDefault.Click
