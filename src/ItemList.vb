@@ -145,7 +145,7 @@ Public Class ItemList
         If GridView1.RowCount = 0 Then Exit Sub
         Dim dlg As New SaveFileDialog
         dlg.Title = "Export To "
-        dlg.Filter = "Microsoft Excel|*.xls|HTML Documents|*html|Text Files|*.txt|XML Document|*.xml"
+        dlg.Filter = "Microsoft Excel|*.xls|HTML Documents|*.html|Text Files|*.txt|XML Document|*.xml"
         If dlg.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
         Try
             Select Case dlg.FilterIndex

@@ -3,7 +3,11 @@ Imports DevExpress.XtraGrid.Export
 Public Class ItemList_ReOrder
     Dim Filename As String = "C:\Program Files\Common Files\SYVARO\ItemList_ReOrder.xml"
     Private Sub mnuSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
-        GridControl1.MainView.SaveLayoutToXml(Filename)
+        Try
+            GridControl1.MainView.SaveLayoutToXml(Filename)
+        Catch ex As Exception
+            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
+        End Try
     End Sub
 
     Private Sub mnuLoadDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLoadDefault.Click
@@ -97,7 +101,7 @@ Public Class ItemList_ReOrder
         Else
             Dim SaveFileDialog1 As New SaveFileDialog
             SaveFileDialog1.Title = "Export To "
-            SaveFileDialog1.Filter = "Microsoft Excel|*.xls|HTML Documents|*html|Text Files|*.txt|XML Document|*.xml"
+            SaveFileDialog1.Filter = "Microsoft Excel|*.xls|HTML Documents|*.html|Text Files|*.txt|XML Document|*.xml"
             If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                 Try
                     ' FilterIndex is 1-based and follows the order of the Filter string, so

@@ -5,7 +5,11 @@ Public Class LoanOutRecords
     ''' </summary>
     Dim Filename As String = "C:\Program Files\Common Files\SYVARO\LoanOutRecords.xml"
     Private Sub mnuSaveLayout_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
-        Me.GridControl1.MainView.SaveLayoutToXml(Filename)
+        Try
+            Me.GridControl1.MainView.SaveLayoutToXml(Filename)
+        Catch ex As Exception
+            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
+        End Try
     End Sub
 
     Private Sub mnuLoadDefault_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuLoadDefault.Click
@@ -54,7 +58,7 @@ Public Class LoanOutRecords
 
     
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
-        For Each form As Form In Me.MdiChildren
+        For Each form As Form In Main.MdiChildren
             If TypeOf form Is LOANFORM Then
                 form.WindowState = FormWindowState.Normal
                 form.Focus()
@@ -97,7 +101,7 @@ Public Class LoanOutRecords
         If GridView1.RowCount = 0 Then Exit Sub
         Dim saveform As New SaveFileDialog
         saveform.Title = "Export To "
-        saveform.Filter = "Microsoft Excel|*.xls|HTML Documents|*html|Text Files|*.txt|XML Document|*.xml"
+        saveform.Filter = "Microsoft Excel|*.xls|HTML Documents|*.html|Text Files|*.txt|XML Document|*.xml"
 
         If saveform.ShowDialog = Windows.Forms.DialogResult.OK Then
             Try

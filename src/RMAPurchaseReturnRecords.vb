@@ -11,7 +11,11 @@ Public Class RMAPurchaseReturnRecords
     ''' </summary>
     Dim Filename As String = "C:\Program Files\Common Files\SYVARO\RMAPurchaseReturnRecords.xml"
     Private Sub mnuSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
-        GridControl1.MainView.SaveLayoutToXml(Filename)
+        Try
+            GridControl1.MainView.SaveLayoutToXml(Filename)
+        Catch ex As Exception
+            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
+        End Try
     End Sub
 
     ''' <summary>
@@ -110,7 +114,7 @@ Public Class RMAPurchaseReturnRecords
         dialog.Title = "Export To "
         ' FilterIndex is 1-based and follows the order of this filter list, so reordering entries
         ' here means reordering the Case branches below.
-        dialog.Filter = "Microsoft Excel|*.xls|HTML Documents|*html|Text Files|*.txt|XML Document|*.xml"
+        dialog.Filter = "Microsoft Excel|*.xls|HTML Documents|*.html|Text Files|*.txt|XML Document|*.xml"
         If dialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Try
                 Select Case dialog.FilterIndex

@@ -4,7 +4,11 @@ Partial Public Class RMAReturn
 
    Private Sub mnuSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
       'Save Layout
-      GridControl1.MainView.SaveLayoutToXml(Filename)
+      Try
+         GridControl1.MainView.SaveLayoutToXml(Filename)
+      Catch ex As Exception
+         MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
+      End Try
 
    End Sub
 

@@ -9,7 +9,11 @@ Public Class SerialNoItem
     ''' </summary>
     Dim Filename As String = "C:\Program Files\Common Files\SYVARO\SerialNoItem.xml"
     Private Sub mnuSaveLayout_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
-        GridControl1.MainView.SaveLayoutToXml(Filename)
+        Try
+            GridControl1.MainView.SaveLayoutToXml(Filename)
+        Catch ex As Exception
+            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
+        End Try
     End Sub
 
 
@@ -125,7 +129,7 @@ Public Class SerialNoItem
         dlg.Title = "Export To "
         ' FilterIndex is 1-based and follows the order of this filter, so the cases below must
         ' keep the same order.
-        dlg.Filter = "Microsoft Excel|*.xls|HTML Documents|*html|Text Files|*.txt|XML Document|*.xml"
+        dlg.Filter = "Microsoft Excel|*.xls|HTML Documents|*.html|Text Files|*.txt|XML Document|*.xml"
         If dlg.ShowDialog() = DialogResult.OK Then
             Try
                 Select Case dlg.FilterIndex
