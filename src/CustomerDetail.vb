@@ -110,7 +110,7 @@ Public Class CustomerDetail
                 txtMobileNo.Text, txtEmail.Text, Picture, 0, 0, txtRemarks.Text, txtFaxNo.Text, NRIC, cboCustomerCategory.Text, BelongTo, txtGSTNo.Text)
             If Saved Then
                 If CardNo = NewCardNo Then daCode.UpdateMemberCardNo()
-                Dim cmd As New SqlCommand("SELECT IDENT_CURRENT('Customer')", gCnnPCE)
+                Dim cmd As New SqlCommand("SELECT @@IDENTITY", gCnnPCE)
                 moPublicValue.LatestCustomerID = CInt(cmd.ExecuteScalar)
             End If
         ElseIf Action = "EDIT" Then
