@@ -361,11 +361,11 @@ Partial Public Class Order
     Private Sub txtICNo_EditValueChanged(ByVal sender As System.Object, _
                                      ByVal e As System.EventArgs) Handles txtICNo.EditValueChanged
         ' Only an IC number of 12 or more characters that are all digits is split. Digits 1-2, 3-4
-        ' and 5-6 become year, month and day, and the year is always prefixed with 19. For
-        ' example, "850312015678" gives 1985, 03, 12.
+        ' and 5-6 become year, month and day. The year is prefixed with 19 when 20 would put it
+        ' after the current year, else with 20. For example, "850312015678" gives 1985, 03, 12.
         If txtICNo.Text.Length > 11 And _
             IsNumeric(txtICNo.Text) = True Then
-            cboYear.Text = "19" & Mid(txtICNo.Text, 1, 2)
+            cboYear.Text = If(2000 + CInt(Mid(txtICNo.Text, 1, 2)) > Now.Year, "19", "20") & Mid(txtICNo.Text, 1, 2)
             cboMonth.Text = Mid(txtICNo.Text, 3, 2)
             cboDay.Text = Mid(txtICNo.Text, 5, 2)
         End If
