@@ -281,7 +281,7 @@ Partial Public Class FNB
             ' Creating the item needs an image in PictureEdit2, which becomes the new item's
             ' picture.
             Me.PictureEdit2.Image.Save(strMStream, Me.PictureEdit2.Image.RawFormat)
-            Dim arrImage() As Byte = strMStream.GetBuffer
+            Dim arrImage() As Byte = strMStream.ToArray
             clsItem.INSERT2Items(0, "#DISCOUNT", "#DISCOUNT", "<<DISCOUNT>>", 0D, 0D, 0, 0D, "", arrImage, 0, 0, 1, Now, CurrUserName, 0, "", True, True, OS_DefultPurchaseTax, OS_DefaultSupplyTax)
 
             ' The new item's ID is read back by its item code after the insert.
