@@ -40,6 +40,9 @@ Public Class Redemption
         If dt.Rows.Count = 0 Then
             MsgBox("No Member Found", MsgBoxStyle.Exclamation)
             txtMemberCardNo.Text = ""
+            MemberID = 0
+            txtName.Text = ""
+            txtPoint.Text = ""
             Exit Sub
         End If
         MemberID = dt.Rows(0)("ID")
