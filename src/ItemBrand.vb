@@ -71,6 +71,7 @@ Public Class ItemBrand
 
         Action = "ADD"
 
+        txtBranchName.DataBindings.Clear()
         txtBranchName.Text = ""
         txtLocation.Text = ""
         txtBranchName.Focus()
@@ -142,6 +143,8 @@ Public Class ItemBrand
             btnSave.Enabled = False
 
             RefreshGrid()
+            btnEdit.Enabled = moPublicValue.CurrUserLevel <> "FIRST LEVEL (OOS)".ToUpper
+            btnDelete.Enabled = Not (moPublicValue.CurrUserLevel = "FIRST LEVEL (OOS)".ToUpper Or moPublicValue.CurrUserLevel = "SECOND LEVEL (OOS)".ToUpper)
         End If
     End Sub
 
