@@ -225,6 +225,25 @@ Public Class FnbServiceSchoolTests
     End Function
 
     <Fact>
+    Public Sub ServiceTicketIsSavedWithTheHoursLeftBlank()
+        Harness.Start()
+        Dim sr As New ServiceRecords
+        sr.Show()
+        Harness.OnDialog(Of ServicesAddEdit)(Sub(f)
+                                                 f.cboCustomer.EditValue = 1
+                                                 f.cboServiceBy.Text = "ADMIN"
+                                                 f.txtServiceHour.Text = ""
+                                                 f.txtServiceDesc.Text = "NO HOURS YET"
+                                                 f.btnSave.PerformClick()
+                                                 f.Close()
+                                             End Sub)
+        sr.btnAdd.PerformClick()
+        Assert.Equal({"NO HOURS YET"}, GridValues(sr.GridView1, "ServiceDesc"))
+        Assert.Contains("Save Successfully", Harness.Messages)
+        sr.Close()
+    End Sub
+
+    <Fact>
     Public Sub SchoolFeeIsPaidAndShowsInTheStudentsPayments()
         Harness.Start()
         Dim student = AddStudentRegisteredWith("MS LEE|10")

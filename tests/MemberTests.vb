@@ -69,6 +69,32 @@ Public Class MemberTests
     End Sub
 
     <Fact>
+    Public Sub AnUnknownCardAfterAMemberTakesNoTopUpOrPoints()
+        Harness.Start()
+        AddMember("M003", "CARL")
+        Dim tu As New Topup
+        tu.Show()
+        For Each card In {"M003", "NOCARD"}
+            tu.txtMemberCardNo.Text = card
+            PressKey(tu.txtMemberCardNo, Keys.Enter)
+        Next
+        tu.txtAmount.Text = "50"
+        tu.btnTopUp.PerformClick()
+        tu.Close()
+        Dim ap As New AddPoint
+        ap.Show()
+        For Each card In {"M003", "NOCARD"}
+            ap.txtMemberCardNo.Text = card
+            PressKey(ap.txtMemberCardNo, Keys.Enter)
+        Next
+        ap.txtAmount.Text = "100"
+        ap.btnTopUp.PerformClick()
+        ap.Close()
+        Assert.Equal(0D, CDec(Harness.Scalar("SELECT Credit FROM Customer WHERE MemberCardNo = 'M003'")))
+        Assert.Equal(0, Points("M003"))
+    End Sub
+
+    <Fact>
     Public Sub RedemptionTakesThePointsAndIsRefusedBeyondThem()
         Harness.Start()
         AddMember("M002", "BEN")

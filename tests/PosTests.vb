@@ -93,4 +93,18 @@ Public Class PosTests
         Assert.Equal("CAROL", bill.cboCustomer.Text)
         SYVARO.My.MyProject.Forms.Main = Nothing
     End Sub
+    <Fact>
+    Public Sub DiscountRateIsTakenOffAnItemAddedThroughTheQuantityBox()
+        Harness.Start()
+        AddItemWithBarcode("A001", 10.5D, "8880001")
+        Dim pos As New POSSALE
+        pos.Action = "ADD"
+        pos.Show()
+        pos.txtDiscountRate.Text = "10"
+        pos.btnItem01.PerformClick()
+        pos.btnAddToList.PerformClick()
+        Assert.Equal(1.05, CDbl(GridValues(pos.GridView1, "Discount")(0)))
+        Assert.Equal(9.45, CDbl(pos.lblNetAmount.Text))
+        pos.Close()
+    End Sub
 End Class

@@ -147,6 +147,20 @@ Public Class PrintTests
         records.btnEdit.PerformClick()
         Assert.Equal(15D, CDec(shown))
         Assert.Equal(20D, CDec(Harness.Scalar("SELECT ReceivedAmount FROM TTMaster WHERE MasterCode = '" & bill & "'")))
+        ' Move it to a second bill as 10.00: the first bill gives its 20.00 back.
+        Dim inv2 = Invoice(bob, "1")
+        Dim bill2 = inv2.txtMasterCode.Text
+        inv2.Close()
+        records.GridView1.FocusedRowHandle = If(CStr(records.GridView1.GetRowCellValue(0, records.GridView1.Columns("BillNo"))) = bill, 0, 1)
+        Harness.OnDialog(Of AddPayment)(Sub(e)
+                                            e.cboBillNo.Text = bill2
+                                            e.txtAmount.Text = "10"
+                                            e.btnSave.PerformClick()
+                                            e.Close()
+                                        End Sub)
+        records.btnEdit.PerformClick()
+        Assert.Equal(0D, CDec(Harness.Scalar("SELECT ReceivedAmount FROM TTMaster WHERE MasterCode = '" & bill & "'")))
+        Assert.Equal(10D, CDec(Harness.Scalar("SELECT ReceivedAmount FROM TTMaster WHERE MasterCode = '" & bill2 & "'")))
         records.Close()
     End Sub
 

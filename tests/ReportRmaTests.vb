@@ -264,6 +264,21 @@ Public Class ReportRmaTests
     End Sub
 
     <Fact>
+    Public Sub SalesCommisionPrintsBeforeAnyDateIsChosen()
+        Harness.Start()
+        AddBarcodeItems("A001")
+        Sell("A001", "1")
+        Dim sc = Open(Of SalesCommision)(Sub(m) m.btnSalesCommision.PerformClick())
+        Dim shown As Boolean = False
+        Harness.OnDialog(Of CommonPrint)(Sub(p)
+                                             shown = True
+                                             p.Close()
+                                         End Sub)
+        sc.btnPrint.PerformClick()
+        Assert.True(shown)
+    End Sub
+
+    <Fact>
     Public Sub GstCodeIsAddedAndDefaultsSavedAndGstFormsAnnounceTheirRelease()
         Harness.Start()
         Harness.OnDialog(Of GSTSetting)(Sub(g)
@@ -328,6 +343,13 @@ Public Class ReportRmaTests
         stock.GridView1.FocusedRowHandle = GridValues(stock.GridView1, "RMACategory").IndexOf("REPAIR")
         stock.btnCloseCase.PerformClick()
         Assert.Equal(1, CInt(Harness.Scalar("SELECT Status FROM TTDetailRepair")))
+        For Each category In {"REPLACE", "RETURN"}
+            Harness.Messages.Clear()
+            stock.GridView1.FocusedRowHandle = GridValues(stock.GridView1, "RMACategory").IndexOf(category)
+            stock.btnDelete.PerformClick()
+            Assert.Contains("Cancel Successfully", Harness.Messages)
+        Next
+        Assert.Equal(2, CInt(Harness.Scalar("SELECT (SELECT Cancelled FROM TTMasterReplace) + (SELECT Cancelled FROM TTMasterReturn)")))
         stock.Close()
 
         SaveRma(Open(Of RMAPurchaseReturn)(Sub(m) m.btnPurchaseReturn.PerformClick()))
@@ -338,6 +360,73 @@ Public Class ReportRmaTests
         Assert.Equal(1, CInt(Harness.Scalar("SELECT Cancelled FROM TTMasterPurchaseReturn")))
         Assert.Equal({"1"}, GridValues(pr.GridView1, "Cancelled"))
         pr.Close()
+    End Sub
+
+    <Fact>
+    Public Sub RmaRepairLinesMovedUpAreSavedWithTheirOwnNames()
+        Harness.Start()
+        AddBarcodeItems("A001", "A002")
+        Dim f = Open(Of RMARepair)(Sub(m) m.btnAddRepair.PerformClick())
+        f.cboCategory.EditValue = 1
+        For Each code In {"A001", "A002"}
+            f.cboItem.EditValue = ItemID(code)
+            f.txtUnitPrice.Text = "10"
+            f.txtSerialNo.Text = "SN-" & code
+            f.btnAddToList.PerformClick()
+        Next
+        f.GridView1.FocusedRowHandle = 1
+        f.btnUp.PerformClick()
+        f.txtReceivedAmount.Text = "0"
+        f.btnSave.PerformClick()
+        Dim rows = Harness.Rows("SELECT ItemName, ItemDesc FROM TTDetailRepair WHERE ItemCode = 'A002'")
+        Assert.Equal({"ITEM A002", "SN-A002"}, {CStr(rows.Rows(0)(0)), CStr(rows.Rows(0)(1))})
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SerialScannedTwiceBeforeSavingIsReceivedOnce()
+        Harness.Start()
+        AddBarcodeItems("A001")
+        ReceiveSerials("SN1", "SN1").Close()
+        Assert.Contains("Serial No Exist Already", Harness.Messages)
+        Assert.Equal(1, CInt(Harness.Scalar("SELECT COUNT(*) FROM TTDetailReceive WHERE SerialNo = 'SN1'")))
+    End Sub
+
+    <Fact>
+    Public Sub RmaLinesMovedUpAreSavedWithTheirOwnNames()
+        Harness.Start()
+        AddBarcodeItems("A001", "A002")
+        For Each f As Form In {Open(Of RMAReturn)(Sub(m) m.btnReturn.PerformClick()), Open(Of RMAReplace)(Sub(m) m.btnReplace.PerformClick())}
+            Dim c = Function(name As String) CObj(f.Controls.Find(name, True)(0))
+            c("cboCategory").EditValue = 1
+            For Each code In {"A001", "A002"}
+                c("cboItem").EditValue = ItemID(code)
+                c("btnAddToList").PerformClick()
+            Next
+            c("GridControl1").MainView.FocusedRowHandle = 1
+            c("btnUp").PerformClick()
+            c("txtReceivedAmount").Text = "0"
+            c("btnSave").PerformClick()
+            f.Close()
+        Next
+        Dim saved = Harness.Rows("SELECT ItemCode, ItemName FROM TTDetailReturn UNION ALL SELECT ItemCode, ItemName FROM TTDetailReplace")
+        Assert.Equal(4, saved.Rows.Count)
+        For Each r As DataRow In saved.Rows
+            Assert.Equal("ITEM " & CStr(r("ItemCode")), CStr(r("ItemName")))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub RmaIsSavedWithPrintAfterSaveOnAndNoReportLayout()
+        Harness.Start()
+        AddBarcodeItems("A001")
+        Harness.Execute("UPDATE OptionSetting SET OS_PrintAfterSave = 1")
+        Try
+            SaveRma(Open(Of RMAReturn)(Sub(m) m.btnReturn.PerformClick()))
+            SaveRma(Open(Of RMAReplace)(Sub(m) m.btnReplace.PerformClick()))
+        Finally
+            moOptionSetting.OS_PrintAfterSave = False
+        End Try
     End Sub
 
     <Fact>
@@ -406,6 +495,26 @@ Public Class ReportRmaTests
         rr.btnCancel.PerformClick()
         Assert.Equal(0, CInt(Harness.Scalar("SELECT Status FROM TTMasterRegister WHERE MasterCode = '" & reg & "'")))
         rr.Close()
+    End Sub
+
+    <Fact>
+    Public Sub EditAfterAddingASubjectLeavesTheSubjectShownBeforeAlone()
+        Harness.Start()
+        Dim sl = Open(Of SubjectList)(Sub(m) m.btnSubject.PerformClick())
+        For Each name In {"MATHS", "SCIENCE"}
+            sl.btnAdd.PerformClick()
+            sl.cboCategory.Text = "TUITION"
+            sl.txtSubjectName.Text = name
+            sl.txtCourseCount.Text = "1"
+            sl.txtFeePerCourse.Text = "0"
+            sl.txtFeePerMonth.Text = "80"
+            sl.btnSave.PerformClick()
+            If name = "MATHS" Then ClickOn(sl.GridView1) ' shows MATHS; SCIENCE is added after it
+        Next
+        sl.btnEdit.PerformClick()
+        sl.btnSave.PerformClick()
+        sl.Close()
+        Assert.Equal(1, CInt(Harness.Scalar("SELECT COUNT(*) FROM Subject WHERE SubjectName = 'MATHS'")))
     End Sub
 
     <Fact>

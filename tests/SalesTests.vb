@@ -199,6 +199,9 @@ Public Class SalesTests
         Dim code = SaveLines(so, "A001x2", "A002x1")
         Assert.Equal(41.0, CDbl(so.lblNetTotal2.Text)) ' no GST on this screen
         Assert.Equal({"A001x2", "A002x1"}, Lines(code))
+        so.txtDiscountRate.Text = "X" ' a mistyped rate: the item still loads, with no discount
+        so.cboItem.EditValue = ItemID("A001")
+        Assert.Equal(10.5, CDbl(so.txtSubTotal.Text))
         so.Close()
         m.btnSalesOrderRecords.PerformClick()
         Dim edit = Reopen(Of SALESORDER)(m, Child(Of SalesOrderRecords)(m), code)
@@ -394,6 +397,54 @@ Public Class SalesTests
         edit.btnSave.PerformClick()
         Assert.Equal({"A002x1"}, Lines(code))
         Assert.Equal(0, sold())
+        m.Dispose()
+    End Sub
+    <Fact>
+    Public Sub CashBillCreditPaysOnlyWhatTheDepositLeaves()
+        Harness.Start()
+        TwoItems()
+        Harness.Execute("INSERT INTO Customer (Name, MemberCardNo, Credit) VALUES ('DAVID', 'M100', 50)")
+        Dim m = StartMain()
+        m.btnCashBill.PerformClick()
+        Dim bill = Child(Of CASHBILL)(m)
+        bill.cboCategory.EditValue = CInt(Harness.Scalar("SELECT Category FROM Items WHERE ItemCode = 'A002'"))
+        bill.cboItem.EditValue = ItemID("A002")
+        bill.btnAddToList.PerformClick()
+        AnswerInput("M100")
+        bill.btnSwapMember.PerformClick()
+        bill.txtDeposit.Text = "10"
+        ' 20.00 + 1.20 GST = 21.20, of which the deposit pays 10 and the credit 11.20
+        Assert.Equal(11.2, CDbl(bill.txtMemberUseCredit.Text))
+        Assert.Equal("0.00", bill.lblNetTotal2.Text)
+        m.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub CashBillLineAddedAfterADeleteMovesUpAndIsSavedUnderItsName()
+        Harness.Start()
+        TwoItems()
+        Dim m = StartMain()
+        m.btnCashBill.PerformClick()
+        Dim bill = Child(Of CASHBILL)(m)
+        For Each l In {"A001x1", "A002x1", "-", "A001x2"}
+            If l = "-" Then
+                bill.GridView1.FocusedRowHandle = 0
+                bill.btnDelete.PerformClick()
+                Continue For
+            End If
+            bill.cboCategory.EditValue = CInt(Harness.Scalar("SELECT Category FROM Items WHERE ItemCode = '" & l.Split("x"c)(0) & "'"))
+            bill.cboItem.EditValue = ItemID(l.Split("x"c)(0))
+            bill.txtQty.Text = l.Split("x"c)(1)
+            bill.btnAddToList.PerformClick()
+        Next
+        bill.GridView1.FocusedRowHandle = 1
+        bill.btnUp.PerformClick()
+        Assert.Equal({"T6 ITEM A001", "T6 ITEM A002"}, GridValues(bill.GridView1, "ItemName"))
+        bill.txtReceivedAmount.Text = "0"
+        bill.btnSave.PerformClick()
+        Dim code = bill.txtMasterCode.Text
+        Assert.Equal({"A001x2", "A002x1"}, Lines(code))
+        Assert.Equal({"T6 ITEM A001", "T6 ITEM A002"}, Harness.Rows("SELECT ItemName FROM TTDetail WHERE MasterCode = '" & code & "' ORDER BY SeqNo").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
         m.Dispose()
     End Sub
 End Class

@@ -69,6 +69,13 @@ Public Class SetupTests
         Assert.Equal("FIRST LEVEL STAFF", Harness.Scalar("SELECT UserLevel FROM Users WHERE UserLoginID = 'ALICE' AND UserLoginPassword = 'pw'"))
         Assert.Equal(2, list.GridView1.RowCount)
         Assert.Equal("ALICE TAN", list.GridView1.GetRowCellValue(1, list.GridView1.Columns("UserName")))
+        ' The seeded ADMIN has no photo: clicking its row leaves the box empty.
+        list.GridView1.FocusedRowHandle = 0
+        ClickOn(list.GridView1)
+        Assert.Null(list.PictureEdit1.Image)
+        list.GridView1.FocusedRowHandle = 1
+        ClickOn(list.GridView1)
+        Assert.NotNull(list.PictureEdit1.Image)
         m.Dispose()
     End Sub
 
@@ -124,8 +131,11 @@ Public Class SetupTests
                                       Sub(o)
                                           Assert.Equal("15", o.cboDay.Text)
                                           Assert.True(o.chkHideItemBalance.Checked)
+                                          o.txtItemWidth.Text = ""
+                                          o.btnSave.PerformClick()
                                           o.Close()
                                       End Sub)
+            Assert.Contains("Please Key IN Item Width", Harness.Messages)
             m.Dispose()
         Finally
             SYVARO.My.MySettings.Default.moGartaNia = gartaNia
@@ -292,6 +302,29 @@ Public Class SetupTests
     End Sub
 
     <Fact>
+    Public Sub ItemDescEditAfterAddRenamesTheSelectedRow()
+        SetupStart()
+        Dim m = SetupMain()
+        SetupModal(Of Category_ItemDesc)(Sub() m.btnCategoryItemDesc.PerformClick(),
+                                      Sub(c)
+                                          c.btnAdd.PerformClick()
+                                          c.txtCategoryName.Text = "LARGE"
+                                          c.btnSave.PerformClick()
+                                          ClickOn(c.GridView1) ' LARGE is loaded
+                                          c.btnAdd.PerformClick()
+                                          c.txtCategoryName.Text = "SMALL"
+                                          c.btnSave.PerformClick()
+                                          c.GridView1.FocusedRowHandle = 1 ' SMALL, picked with the keyboard
+                                          c.btnEdit.PerformClick()
+                                          c.txtCategoryName.Text = "MEDIUM"
+                                          c.btnSave.PerformClick()
+                                          c.Close()
+                                      End Sub)
+        Assert.Equal({"LARGE", "MEDIUM"}, Harness.Rows("SELECT CategoryName FROM Categoy_ItemDesc WHERE Status = 1 ORDER BY CategoryName").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
+        m.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub LadderPriceIsAddedForAnItem()
         SetupStart()
         SetupItem("L1")
@@ -299,9 +332,12 @@ Public Class SetupTests
         m.btnItemLadderPrice.PerformClick()
         Dim f = SetupChild(Of ItemLadderPrice)()
         f.btnNew.PerformClick()
-        f.cboItem.EditValue = SetupItemID("L1")
         f.txtQuantity.Text = "10"
         f.txtUnitPrice.Text = "8.50"
+        f.btnSave.PerformClick() ' no item chosen: refused
+        Assert.Equal({"Please Select An Item"}, Harness.Messages.ToArray())
+        Assert.Equal(0, SetupCount("SELECT COUNT(*) FROM ItemPriceLadder"))
+        f.cboItem.EditValue = SetupItemID("L1")
         f.btnSave.PerformClick()
         Assert.Contains("Save Successfully", Harness.Messages)
         Assert.Equal(8.5D, CDec(Harness.Scalar("SELECT UnitPrice FROM ItemPriceLadder WHERE Quantity = 10 AND ItemID = " & SetupItemID("L1"))))

@@ -41,4 +41,23 @@ Public Class StartTests
         Assert.False(m.RibbonPage_System.Visible)
         m.Dispose()
     End Sub
+
+    <Fact>
+    Public Sub AdminAfterSecondLevelOosUserGetsItsPagesBack()
+        Harness.Start()
+        Harness.Execute("INSERT INTO Users (UserLoginID, UserName, UserLoginPassword, UserLevel, Status) VALUES ('OOS2', 'OOS2', 'pw', 'SECOND LEVEL (OOS)', 1)")
+        Harness.OnDialog(Of Login)(Sub(l) Harness.SignInOn(l, "ADMIN", "ADMIN"))
+        Dim m As New Main
+        m.Show()
+        Harness.OnDialog(Of Login)(Sub(l) Harness.SignInOn(l, "OOS2", "pw"))
+        m.btnLogout.PerformClick()
+        Assert.False(m.RibbonPage_RMA.Visible)
+        Harness.OnDialog(Of Login)(Sub(l) Harness.SignInOn(l, "ADMIN", "ADMIN"))
+        m.btnLogout.PerformClick()
+        Assert.True(m.RibbonPage_RMA.Visible)
+        Assert.True(m.RibbonPage_Finace.Visible)
+        Assert.Equal(DevExpress.XtraBars.BarItemVisibility.Always, m.btnProfitLose.Visibility)
+        Assert.Equal(DevExpress.XtraBars.BarItemVisibility.Never, m.btnRefreshProfitLost.Visibility)
+        m.Dispose()
+    End Sub
 End Class
