@@ -1,4 +1,4 @@
-''' <summary>J1 start and J2 logout: the first start's schema, Login and Main's ribbon by user level.</summary>
+''' <summary>Start and logout: the first start's schema, Login and Main's ribbon by user level.</summary>
 <Collection("db")>
 Public Class StartTests
 
