@@ -230,7 +230,7 @@ Public Class CustomerList
         RefreshGrid()
     End Sub
 
-    Public Sub ds1()
+    Public Sub DoWork()
         Dim loDS As New DataSet
         Dim sqlcomm As SqlCommand
         Dim sqldata As SqlDataAdapter
@@ -259,10 +259,10 @@ Public Class CustomerList
             loDS.Tables(0).Rows(I)("Address2") = Me.GridView1.GetRowCellValue(I, Me.GridView1.Columns("Address2"))
             loDS.Tables(0).Rows(I)("Address3") = Me.GridView1.GetRowCellValue(I, Me.GridView1.Columns("Address3"))
             System.Threading.Thread.Sleep(50)
-            ' For an EventHandler, Control.BeginInvoke passes a single argument as sender, so ds11
+            ' For an EventHandler, Control.BeginInvoke passes a single argument as sender, so ShowProgress
             ' reads the new bar position from sender. I + 1 reaches the bar's Maximum, set to
             ' RowCount, on the last row.
-            Me.BeginInvoke(New EventHandler(AddressOf ds11), I + 1)
+            Me.BeginInvoke(New EventHandler(AddressOf ShowProgress), I + 1)
         Next
         Dim Frm As New CommonPrint
         Frm.ReportCategory = 32
@@ -270,13 +270,13 @@ Public Class CustomerList
         Me.Invoke(New MethodInvoker(Sub() Frm.ShowDialog()))
 
         ' Resets the bar once the print dialog has closed. The bar itself stays visible.
-        Me.BeginInvoke(New EventHandler(AddressOf ds111), 0)
+        Me.BeginInvoke(New EventHandler(AddressOf OnWorkDone), 0)
     End Sub
 
-    Sub ds11(ByVal sender As Object, ByVal e As System.EventArgs)
+    Sub ShowProgress(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.ProgressBarControl1.Position = CInt(sender)
     End Sub
-    Sub ds111(ByVal sender As Object, ByVal e As System.EventArgs)
+    Sub OnWorkDone(ByVal sender As Object, ByVal e As System.EventArgs)
         Me.ProgressBarControl1.Position = 0
     End Sub
 
@@ -286,11 +286,11 @@ Public Class CustomerList
             Exit Sub
         End If
         ProgressBarControl1.Visible = True
-        ' The maximum matches the number of positions ds1 posts. For example, 40 rows fill the bar
+        ' The maximum matches the number of positions DoWork posts. For example, 40 rows fill the bar
         ' at position 40.
         ProgressBarControl1.Properties.Maximum = Me.GridView1.RowCount
         Dim t As Threading.Thread
-        t = New Threading.Thread(AddressOf ds1)
+        t = New Threading.Thread(AddressOf DoWork)
         t.Start()
     End Sub
 End Class

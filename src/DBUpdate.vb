@@ -27,7 +27,7 @@ Public Class DBUpdate
 
         Dim lsTemp As String
 
-        ' The button caption holds the form state. It reads "Update" until ds111 switches it to
+        ' The button caption holds the form state. It reads "Update" until OnWorkDone switches it to
         ' "Close".
         Select Case btnUpdate.Text
 
@@ -42,12 +42,12 @@ Public Class DBUpdate
                     lnCount += 1
                 End While
 
-                ' ds1 also counts every line, GO lines included, so the bar ends at this maximum.
+                ' DoWork also counts every line, GO lines included, so the bar ends at this maximum.
                 ProgressBarControl1.Properties.Maximum = lnCount
                 sr.Close()
 
 
-                Dim trdInitialize As New Thread(New ThreadStart(AddressOf ds1))
+                Dim trdInitialize As New Thread(New ThreadStart(AddressOf DoWork))
                 trdInitialize.Start()
 
 
@@ -55,7 +55,7 @@ Public Class DBUpdate
                 Me.Close()
         End Select
 
-        ' This runs as soon as the thread starts, so it shows the pre-update version until ds111
+        ' This runs as soon as the thread starts, so it shows the pre-update version until OnWorkDone
         ' replaces it.
         lblCurrentVersion.Text = moPublicFunction.GetDBVersion_int
 
@@ -81,7 +81,7 @@ Public Class DBUpdate
     ''' This runs on a worker thread, so controls are only touched through BeginInvoke and message
     ''' boxes are shown through Invoke.
     ''' </summary>
-    Public Sub ds1()
+    Public Sub DoWork()
         Dim dbCommand As SqlCommand
         Dim lsTemp As String
         Dim lnCount As Integer
@@ -106,7 +106,7 @@ Public Class DBUpdate
             lnCount += 1
             ' The count is passed as the sender. WinForms invokes an EventHandler given one
             ' argument with EventArgs.Empty as the second.
-            Me.BeginInvoke(New EventHandler(AddressOf ds11), lnCount)
+            Me.BeginInvoke(New EventHandler(AddressOf ShowProgress), lnCount)
         End While
         sr.Close()
 
@@ -128,16 +128,16 @@ Public Class DBUpdate
 
         Me.Invoke(New MethodInvoker(Sub() MsgBox("Database Update Finish", MsgBoxStyle.Information)))
 
-        Me.BeginInvoke(New EventHandler(AddressOf ds111), 0)
+        Me.BeginInvoke(New EventHandler(AddressOf OnWorkDone), 0)
 
     End Sub
 
-    Public Sub ds11(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub ShowProgress(ByVal sender As Object, ByVal e As EventArgs)
         ProgressBarControl1.Position = CInt(sender)
 
     End Sub
 
-    Public Sub ds111(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub OnWorkDone(ByVal sender As Object, ByVal e As EventArgs)
         ProgressBarControl1.Position = 0
         btnUpdate.Enabled = True
         btnUpdate.Text = "Close"

@@ -17,7 +17,7 @@ Public Class FirstDBUpdate
     End Sub
 
     ''' <summary>
-    ''' The button caption acts as state: "Update" starts the upgrade, and ds111 later switches it
+    ''' The button caption acts as state: "Update" starts the upgrade, and OnWorkDone later switches it
     ''' to "Close".
     ''' </summary>
     Private Sub SimpleButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
@@ -33,7 +33,7 @@ Public Class FirstDBUpdate
                 oReader = System.IO.File.OpenText(Application.StartupPath + "\" + UpdateDBFileName)
                 Dim MyLine As String
                 Dim countline As Integer
-                ' The line count becomes the progress maximum because ds1 reports one step per
+                ' The line count becomes the progress maximum because DoWork reports one step per
                 ' line read.
                 Do While oReader.Peek <> -1
                     MyLine = oReader.ReadLine
@@ -45,9 +45,9 @@ Public Class FirstDBUpdate
 
                 'Create thread and pass class constructor without parameter
                 Dim thread1 As Threading.Thread = New Threading.Thread( _
-                               New Threading.ThreadStart(AddressOf ds1))
+                               New Threading.ThreadStart(AddressOf DoWork))
 
-                ' Runs off the UI thread, so ds1 reaches controls only through BeginInvoke and
+                ' Runs off the UI thread, so DoWork reaches controls only through BeginInvoke and
                 ' shows its message boxes through Invoke.
                 thread1.Start()
 
@@ -77,7 +77,7 @@ Public Class FirstDBUpdate
         fsStream.Close()
     End Sub
 #End Region
-    Public Sub ds1()
+    Public Sub DoWork()
 
         Dim i As Integer
         Dim str3 As String = ""
@@ -99,8 +99,8 @@ Public Class FirstDBUpdate
             End If
 
             i = i + 1
-            ' The line number travels as the sender argument to ds11.
-            Me.BeginInvoke(New EventHandler(AddressOf ds11), i)
+            ' The line number travels as the sender argument to ShowProgress.
+            Me.BeginInvoke(New EventHandler(AddressOf ShowProgress), i)
         Loop
 
 
@@ -116,14 +116,14 @@ Public Class FirstDBUpdate
 
         Me.Invoke(New MethodInvoker(Sub() MsgBox("Database Update Finish", MsgBoxStyle.Information)))
 
-        Me.BeginInvoke(New EventHandler(AddressOf ds111), 0)
+        Me.BeginInvoke(New EventHandler(AddressOf OnWorkDone), 0)
 
 
     End Sub
-    Public Sub ds11(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub ShowProgress(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ProgressBarControl1.Position = CInt(sender)
     End Sub
-    Public Sub ds111(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub OnWorkDone(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ProgressBarControl1.Position = 0
         btnUpdate.Enabled = True
         btnUpdate.Text = "Close"

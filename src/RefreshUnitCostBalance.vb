@@ -7,7 +7,7 @@ Public Class RefreshUnitCostBalance
     End Sub
 
     Private Sub btnRun_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRun.Click
-        ' The button caption doubles as state: "Run" starts the rebuild once, and ds111 later
+        ' The button caption doubles as state: "Run" starts the rebuild once, and OnWorkDone later
         ' switches it to "Close".
         Select Case btnRun.Text
             Case "Run"
@@ -43,14 +43,14 @@ Public Class RefreshUnitCostBalance
                 Dim thr As Threading.Thread
                 ' The worker thread must not touch controls directly, so progress and the final
                 ' button change go through BeginInvoke.
-                thr = New Threading.Thread(AddressOf ds1)
+                thr = New Threading.Thread(AddressOf DoWork)
                 thr.Start()
             Case "Close"
                 Me.Close()
         End Select
     End Sub
 
-    Sub ds1()
+    Sub DoWork()
         Dim nxCount As Integer = dsReceive.Tables(0).Rows.Count - 1
         For nCount As Integer = 0 To dsReceive.Tables(0).Rows.Count - 1
             Dim nItemID As Integer = dsReceive.Tables(0).Rows(nCount)("ItemID")
@@ -59,25 +59,25 @@ Public Class RefreshUnitCostBalance
 
             daItem.UpdateItemUnitCost_Balance(nItemID, dbQTy, dbCost)
             daItem.UpdateItemStockBalance(nItemID, dbQTy)
-            BeginInvoke(New EventHandler(AddressOf ds11), nCount)
+            BeginInvoke(New EventHandler(AddressOf ShowProgress), nCount)
         Next
         For nCount As Integer = 0 To dsSales.Tables(0).Rows.Count - 1
             Dim nItemID As Integer = dsSales.Tables(0).Rows(nCount)("ItemID")
             Dim dbQTy As Double = dsSales.Tables(0).Rows(nCount)("Quantity")
             ' Sales pass a negated quantity to the stock balance only.
             daItem.UpdateItemStockBalance(nItemID, -dbQTy)
-            BeginInvoke(New EventHandler(AddressOf ds11), nxCount + nCount)
+            BeginInvoke(New EventHandler(AddressOf ShowProgress), nxCount + nCount)
         Next
-        BeginInvoke(New EventHandler(AddressOf ds111), 0)
+        BeginInvoke(New EventHandler(AddressOf OnWorkDone), 0)
 
 
     End Sub
 
 
-    Sub ds11(ByVal sender As Object, ByVal e As System.EventArgs)
+    Sub ShowProgress(ByVal sender As Object, ByVal e As System.EventArgs)
         ProgressBarControl1.Position = sender
     End Sub
-    Sub ds111(ByVal sender As Object, ByVal e As System.EventArgs)
+    Sub OnWorkDone(ByVal sender As Object, ByVal e As System.EventArgs)
         ProgressBarControl1.Position = 0
         btnRun.Enabled = True
         btnRun.Text = "Close"

@@ -17,11 +17,11 @@ Public Class RefreshprofitLose
         Dim Cmd As SqlCommand
         Dim dap As SqlDataAdapter
         Dim T1 As Thread
-        ' The button caption holds the state, and ds111 switches it from "Run" to "Close", so both
+        ' The button caption holds the state, and OnWorkDone switches it from "Run" to "Close", so both
         ' strings must match.
         Select Case btnRun.Text
             Case "Run"
-                ' This stays disabled until ds111 runs, so a second click cannot start another
+                ' This stays disabled until OnWorkDone runs, so a second click cannot start another
                 ' pass.
                 btnRun.Enabled = False
                 Cmd = New SqlCommand(stSQL, moNetwork.gCnnPCE)
@@ -33,9 +33,9 @@ Public Class RefreshprofitLose
 
                 ProgressBarControl1.Properties.Maximum = dsSales.Tables(0).Rows.Count
 
-                ' Rows are updated off the UI thread, and ds1 reaches controls only through
+                ' Rows are updated off the UI thread, and DoWork reaches controls only through
                 ' BeginInvoke.
-                T1 = New Thread(AddressOf ds1)
+                T1 = New Thread(AddressOf DoWork)
                 T1.Start()
             Case "Close"
                 Me.Close()
@@ -43,7 +43,7 @@ Public Class RefreshprofitLose
     End Sub
 
 
-    Public Sub ds1()
+    Public Sub DoWork()
 
         Dim ProgressCount As Integer
         Dim rCnt As Integer
@@ -87,22 +87,22 @@ Public Class RefreshprofitLose
             Cmd.Parameters.AddWithValue("@ID", SORecID)
             Cmd.ExecuteNonQuery()
 
-            ' The first array element reaches ds11 as sender.
-            Me.BeginInvoke(New EventHandler(AddressOf ds11), New Object() {ProgressCount + i})
+            ' The first array element reaches ShowProgress as sender.
+            Me.BeginInvoke(New EventHandler(AddressOf ShowProgress), New Object() {ProgressCount + i})
 
         Next
 
-        Me.BeginInvoke(New EventHandler(AddressOf ds111), New Object() {0})
+        Me.BeginInvoke(New EventHandler(AddressOf OnWorkDone), New Object() {0})
 
     End Sub
 
 
-    Public Sub ds11(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub ShowProgress(ByVal sender As Object, ByVal e As System.EventArgs)
         ProgressBarControl1.Position = CInt(sender)
     End Sub
 
 
-    Public Sub ds111(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub OnWorkDone(ByVal sender As Object, ByVal e As System.EventArgs)
         ProgressBarControl1.Position = 0
         btnRun.Enabled = True
         btnRun.Text = "Close"

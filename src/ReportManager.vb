@@ -203,21 +203,21 @@ Public Class ReportManager
         Return True
 
     End Function
-    Sub ds1()
+    Sub DoWork()
         If (SaveReport(cboFileName.Text, cboReportCategory.EditValue, txtReportName.Text)) Then
             Me.Invoke(New MethodInvoker(Sub() MsgBox("Saved", MsgBoxStyle.Information)))
-            ' ds1 runs on the worker thread started in btnSave_Click, so its message boxes are shown
+            ' DoWork runs on the worker thread started in btnSave_Click, so its message boxes are shown
             ' on the form's thread through Invoke, and the grid refresh and the field reset are
             ' posted back to it. Reloading the names there makes the name just saved count as a
             ' duplicate.
-            Me.BeginInvoke(New EventHandler(AddressOf ds111), 0)
+            Me.BeginInvoke(New EventHandler(AddressOf OnWorkDone), 0)
 
         Else
             Me.Invoke(New MethodInvoker(Sub() MsgBox("保存失败", MsgBoxStyle.Information)))
 
         End If
     End Sub
-    Sub ds111()
+    Sub OnWorkDone()
         RefreshGrid(0)
         LoadReportName()
         txtReportName.Text = ""
@@ -229,8 +229,8 @@ Public Class ReportManager
             Exit Sub
         End If
         ' The file read and the insert run off the form's thread. The result message and the
-        ' refresh come from ds1.
-        Dim td As New System.Threading.Thread(AddressOf ds1)
+        ' refresh come from DoWork.
+        Dim td As New System.Threading.Thread(AddressOf DoWork)
         td.Start()
 
     End Sub

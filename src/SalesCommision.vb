@@ -54,7 +54,7 @@ Public Class SalesCommision
         dtDetail.Clear()
         dtDetail = daSales.GetAllMasteDetail_WithoutCancelled(cboDate.DateTime, cboDateTo.DateTime)
         GridControl1.DataSource = dtDetail
-        ' The maximum matches the count that ds1 reports, so the bar ends full.
+        ' The maximum matches the count that DoWork reports, so the bar ends full.
         ProgressBarControl1.Properties.Maximum = dtDetail.Rows.Count
     End Sub
 
@@ -68,7 +68,7 @@ Public Class SalesCommision
             MsgBox("Calculation Is Still Running", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
-        ' RowCount counts only rows left after the grid's filters, but ds1 processes every row in
+        ' RowCount counts only rows left after the grid's filters, but DoWork processes every row in
         ' dtDetail.
         If GridView1.RowCount = 0 Then
             MsgBox("No Records Found", MsgBoxStyle.Exclamation)
@@ -82,7 +82,7 @@ Public Class SalesCommision
         ' salesperson's TempCommision is written before any record is calculated.
         UpdateAllSalesPersonTempCommisionRate()
 
-        mythrd = New System.Threading.Thread(AddressOf ds1)
+        mythrd = New System.Threading.Thread(AddressOf DoWork)
         calcThread = mythrd
         mythrd.Start()
     End Sub
@@ -144,7 +144,7 @@ Public Class SalesCommision
     ''' boxes through Invoke. The loop stops at the first failing row, and rows already updated
     ''' stay updated.
     ''' </summary>
-    Sub ds1()
+    Sub DoWork()
         intDsCount = dtDetail.Rows.Count
         For i As Integer = 0 To intDsCount - 1
             Try
@@ -157,26 +157,26 @@ Public Class SalesCommision
                 ' This adds at least 50 ms per row, so 1,000 rows take at least 50 seconds.
                 System.Threading.Thread.Sleep(50)
                 ' The 1-based count of finished rows is passed as the sender argument.
-                Me.BeginInvoke(New EventHandler(AddressOf ds11), i + 1)
+                Me.BeginInvoke(New EventHandler(AddressOf ShowProgress), i + 1)
             Catch ex As Exception
                 Me.Invoke(New MethodInvoker(Sub() MsgBox(i + 1 & " Rows Data Was Invalid. Please Check- " & ex.Message, MsgBoxStyle.Exclamation)))
                 Exit Sub
             End Try
         Next
         Me.Invoke(New MethodInvoker(Sub() MsgBox(intDsCount & " Records Data Calculate Successfully", MsgBoxStyle.Information)))
-        ' The parameterless ds111 is accepted as an EventHandler through Visual Basic relaxed
+        ' The parameterless OnWorkDone is accepted as an EventHandler through Visual Basic relaxed
         ' delegate conversion.
-        Me.BeginInvoke(New EventHandler(AddressOf ds111), 0)
+        Me.BeginInvoke(New EventHandler(AddressOf OnWorkDone), 0)
     End Sub
     ''' <summary>
     ''' This runs on the UI thread, and sender holds the number of rows finished.
     ''' </summary>
-    Sub ds11(ByVal sender As Object, ByVal e As EventArgs)
+    Sub ShowProgress(ByVal sender As Object, ByVal e As EventArgs)
         ProgressBarControl1.Position = sender
         lblProcessStatus.Text = sender & "/" & intDsCount & " Records Calculated"
     End Sub
 
-    Sub ds111()
+    Sub OnWorkDone()
         dtDetail.Clear()
         dtDetail = daSales.GetAllMasteDetail_WithoutCancelled(cboDate.DateTime, cboDateTo.DateTime)
         GridControl1.DataSource = dtDetail

@@ -256,7 +256,7 @@ Public Class ReportRmaTests
         Assert.Equal(1, sc.GridView1.RowCount)
         sc.btnCalculate.PerformClick()
         Harness.WaitFor(Function() Harness.Messages.Contains("1 Records Data Calculate Successfully"))
-        ' ds1 ends by posting the grid's refresh: waited for, so that the worker is done when the test ends.
+        ' DoWork ends by posting the grid's refresh: waited for, so that the worker is done when the test ends.
         Harness.WaitFor(Function() Equals(sc.GridView1.GetRowCellValue(0, sc.GridView1.Columns("Commision")), 5D))
         Dim row = Harness.Rows("SELECT Commision, PushMoney FROM TTMaster").Rows(0)
         Assert.Equal(5D, CDec(row("Commision")))
