@@ -1,7 +1,7 @@
 Public Class Branch
     Public Action As String
     Dim TempStateName As String
-    Private Sub StateLocation_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Branch_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadIcon(Me)
         RefreshGrid()
     End Sub

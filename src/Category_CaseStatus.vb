@@ -5,7 +5,7 @@ Public Class Category_CaseStatus
     Public Action As String
     Private TempCategoryName As String
 
-    Private Sub StateLocation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Category_CaseStatus_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         LoadIcon(Me)
         RefreshGrid()
 

@@ -6,7 +6,7 @@ Public Class Category_Customer
 
 #Region "Load"
 
-    Private Sub StateLocation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Category_Customer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadIcon(Me)
 
         ' Run on every load so no row has a NULL Discount. The discount box binds to this column

@@ -7,7 +7,7 @@ Public Class Category_Item
     Public Action As String
     Private TempCategoryName As String
 
-    Private Sub StateLocation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Category_Item_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         moPublicFunction.LoadIcon(Me)
         ' RefreshGrid re-enables Add, Edit and Delete, so the permission block below must run
         ' after it or the restrictions would be undone.

@@ -7,7 +7,7 @@ Public Class Category_ItemDesc
     ''' RefreshGrid re-enables Add, Edit and Delete, so it has to run before the level checks below,
     ''' or they would be undone. ADMIN and both staff levels keep all three buttons.
     ''' </summary>
-    Private Sub StateLocation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Category_ItemDesc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadIcon(Me)
         RefreshGrid()
 

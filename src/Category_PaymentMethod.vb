@@ -3,7 +3,7 @@ Public Class Category_PaymentMethod
     Public Action As String
     Dim TempCategoryName As String
 
-    Private Sub StateLocation_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Category_PaymentMethod_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call LoadIcon(Me)
         Call RefreshGrid()
     End Sub

@@ -5,7 +5,7 @@ Public Class Category_Service
     Public Action As String
     Dim TempCategoryName As String
 
-    Private Sub StateLocation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Category_Service_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
         moPublicFunction.LoadIcon(Me)
 

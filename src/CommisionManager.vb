@@ -6,7 +6,7 @@ Public Class CommisionManager
     Dim ds As New DataSet
     Dim dsCOpy As New DataSet
 
-    Private Sub lstSalesPerson_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub CommisionManager_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         moPublicFunction.LoadIcon(Me)
         LoadSalesPerson()
     End Sub

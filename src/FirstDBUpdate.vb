@@ -4,7 +4,7 @@
 ''' </summary>
 Public Class FirstDBUpdate
     Public RevoUpdate As Boolean = False
-    Private Sub DBUpdate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FirstDBUpdate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
             lblLatestVersion.Text = "1001"

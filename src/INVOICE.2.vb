@@ -147,7 +147,7 @@ Partial Public Class INVOICE
 
 #End Region
 
-    Private Sub CASHBILL_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub INVOICE_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim strUserLevel As String
         Dim iRowcount, ilastestRow As Integer
 

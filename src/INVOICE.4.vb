@@ -511,7 +511,7 @@ Partial Public Class INVOICE
         End If
     End Sub
 
-    Private Sub FormMty_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
+    Private Sub INVOICE_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         If e.Button = MouseButtons.Right Then
             Me.ContextMenu = ContextMenu2
         End If

@@ -38,7 +38,7 @@ Public Class InvoiceRecords
         End If
     End Sub
 
-    Private Sub CashBillRecords_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub InvoiceRecords_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         moPublicFunction.loadLayout(GridControl1, Filename)
 
         ' The current year is set here so a month can be clicked without picking a year first. The

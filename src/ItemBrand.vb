@@ -9,7 +9,7 @@ Public Class ItemBrand
     ''' Level checks run after RefreshGrid because RefreshGrid enables Add, Edit and Delete, and
     ''' would undo them if run later.
     ''' </summary>
-    Private Sub StateLocation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ItemBrand_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'SET THE APPLICATION ICON
         LoadIcon(Me)
 

@@ -34,7 +34,7 @@ Public Class ItemList_ReOrder
         Else
         End If
     End Sub
-    Private Sub ItemList_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ItemList_ReOrder_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         moPublicFunction.LoadIcon(Me)
         ' The layout is applied before data is bound. This is the same file that Save Layout
         ' writes and Load Default Layout deletes.

@@ -43,7 +43,7 @@ Partial Public Class LOANFORM
         End If
     End Sub
 
-    Private Sub SALESORDER_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub LOANFORM_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' The pending transfer document and item data are cleared on every close, including the
         ' close after loading the default layout, so they don't carry into the next transaction.
@@ -52,7 +52,7 @@ Partial Public Class LOANFORM
 
     End Sub
 
-    Private Sub FormMty_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
+    Private Sub LOANFORM_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         If e.Button = MouseButtons.Right Then
             Me.ContextMenu = ContextMenu2
         Else : Exit Sub
@@ -133,7 +133,7 @@ Partial Public Class LOANFORM
     ''' <summary>
     ''' On a form, KeyDown fires while a child control has focus only if KeyPreview is set.
     ''' </summary>
-    Private Sub CASHBILL_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub LOANFORM_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' The shortcut keys run the same handlers as their buttons.
         Select Case e.KeyCode
             Case Keys.F3

@@ -1,7 +1,7 @@
 Partial Public Class LOANFORM
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Sub CASHBILL_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub LOANFORM_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         loadLayout(GridControl1, Filename)
         cboDate.DateTime = Now
         GridView1.IndicatorWidth = 30

@@ -59,7 +59,7 @@ Public Class ProfitLoseReport
         RefreshGrid()
     End Sub
 
-    Private Sub DailyReport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ProfitLoseReport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         loadLayout(GridControl1, Filename) 'load the last layout.
         cboDate.DateTime = Now
         cboDateTo.DateTime = Now

@@ -1,7 +1,7 @@
 Partial Public Class QUOTATION
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Sub CASHBILL_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub QUOTATION_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim lnSalesPerson As Integer
 

@@ -37,7 +37,7 @@ Public Class QuotationRecords
             Me.ContextMenu = ContextMenu1
         End If
     End Sub
-    Private Sub CashBillRecords_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub QuotationRecords_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         loadLayout(GridControl1, Filename)
         RefreshGrid()
 

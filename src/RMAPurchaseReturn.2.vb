@@ -95,7 +95,7 @@ Partial Public Class RMAPurchaseReturn
     ''' <summary>
     ''' F3 to F6 call the same handlers as their buttons, passing on the key event's arguments.
     ''' </summary>
-    Private Sub CASHBILL_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub RMAPurchaseReturn_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.F3
                 btnF3_Click(sender, e)

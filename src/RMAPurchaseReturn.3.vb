@@ -10,7 +10,7 @@ Partial Public Class RMAPurchaseReturn
     ''' Sets up the form in one of three modes held in Action: ADD starts an empty return, EDIT
     ''' reloads a saved one by MasterCode, and PASS builds the lines from dtOrder.
     ''' </summary>
-    Private Sub CASHBILL_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub RMAPurchaseReturn_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call loadLayout(GridControl1, Filename)
 
         cboDate.DateTime = Now

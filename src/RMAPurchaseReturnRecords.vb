@@ -42,7 +42,7 @@ Public Class RMAPurchaseReturnRecords
         End If
     End Sub
 
-    Private Sub CashBillRecords_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub RMAPurchaseReturnRecords_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         moPublicFunction.loadLayout(Me.GridControl1, Filename)
         ' This lets a month click work without choosing a year. The current year may not be among
         ' the drop-down items.

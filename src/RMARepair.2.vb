@@ -122,7 +122,7 @@ MsgBoxResult.Ok Then
         Me.Close()
     End Sub
 
-    Private Sub CASHBILL_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub RMARepair_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' KeyCode carries no modifier bits, so Shift, Ctrl or Alt with these keys triggers the
         ' same buttons.
         Select Case CType(CInt(e.KeyCode), Keys)

@@ -7,7 +7,7 @@ Partial Public Class RMARepair
     ''' text. Action selects a new job ("ADD"), an existing one ("EDIT") or one built from a
     ''' member's order ("PASS").
     ''' </summary>
-    Private Sub CASHBILL_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub RMARepair_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         loadLayout(GridControl1, Filename)
 
         cboDate.DateTime = Now

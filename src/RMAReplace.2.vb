@@ -95,7 +95,7 @@ Partial Public Class RMAReplace
     ''' <summary>
     ''' Keys pressed while a child control has focus reach here only if the form's KeyPreview is on.
     ''' </summary>
-    Private Sub CASHBILL_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub RMAReplace_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.F4
                 btnF4_Click(sender, e)

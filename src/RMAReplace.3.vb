@@ -5,7 +5,7 @@ Partial Public Class RMAReplace
     ''' Each Action value sets up dtDetail differently. Any value other than ADD, EDIT or PASS
     ''' leaves dtDetail unset, and adding to the list needs it.
     ''' </summary>
-    Private Sub CASHBILL_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub RMAReplace_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         moPublicFunction.loadLayout(GridControl1, Filename)
         cboDate.DateTime = Now
         GridView1.IndicatorWidth = 30

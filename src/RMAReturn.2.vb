@@ -103,7 +103,7 @@ Partial Public Class RMAReturn
    ''' <summary>
    ''' Keys other than F3 to F6 pass through with no action.
    ''' </summary>
-   Private Sub CASHBILL_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+   Private Sub RMAReturn_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
       Select Case e.KeyCode
          Case Keys.F3

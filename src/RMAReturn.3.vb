@@ -4,7 +4,7 @@ Imports System.IO
 Partial Public Class RMAReturn
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Sub CASHBILL_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub RMAReturn_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         moPublicFunction.loadLayout(GridControl1, Filename)
         cboDate.DateTime = Now
         ' This width leaves room for the row numbers drawn in CustomDrawRowIndicator.

@@ -49,7 +49,7 @@ Public Class RMAStock
     ''' The saved layout is applied before data is bound. The year defaults to the current one so a
     ''' month click works at once, but the first load shows all records.
     ''' </summary>
-    Private Sub CashBillRecords_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub RMAStock_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         loadLayout(GridControl1, Filename)
         cboYear.Text = Now.Year

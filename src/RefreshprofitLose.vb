@@ -8,7 +8,7 @@ Public Class RefreshprofitLose
     Private dsSales As New DataSet
 
 
-    Private Sub RefreshUnitCostBalance_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub RefreshprofitLose_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         LoadIcon(Me)
     End Sub
 

@@ -43,7 +43,7 @@ Partial Public Class SALESORDER
         moSALES.PV_dsTransfer_Items.Clear()
     End Sub
 
-    Private Sub FormMty_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
+    Private Sub SALESORDER_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
             Me.ContextMenu = ContextMenu2
         Else
@@ -108,7 +108,7 @@ Partial Public Class SALESORDER
         Me.Close()
     End Sub
 
-    Private Sub CASHBILL_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub SALESORDER_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             ' Function keys run the same handlers as their buttons.
             Case Keys.F3

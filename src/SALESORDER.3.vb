@@ -5,7 +5,7 @@ Partial Public Class SALESORDER
     ''' Loads the lookups and defaults first, then sets up the order for ADD, EDIT or PASS according
     ''' to Action.
     ''' </summary>
-    Private Sub CASHBILL_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub SALESORDER_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         loadLayout(GridControl1, Filename)
         cboDate.DateTime = Now
         ' The wider indicator leaves room for the row numbers drawn in CustomDrawRowIndicator.

@@ -39,7 +39,7 @@ Public Class SalesOrderRecords
         Else : End If
     End Sub
 
-    Private Sub CashBillRecords_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub SalesOrderRecords_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' The saved layout is applied before the first data binding.
         loadLayout(GridControl1, Filename)
 

@@ -41,7 +41,7 @@ Public Class SearchItem
         End If
     End Sub
 
-    Private Sub ItemList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub SearchItem_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         moPublicFunction.LoadIcon(Me)
         ' The saved layout is applied before any data is bound.
         moPublicFunction.loadLayout(Me.GridControl1, Me.Filename)

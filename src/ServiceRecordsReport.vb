@@ -4,7 +4,7 @@ Imports QRCode.QRCodeGenerator
 Imports System.Drawing.Imaging
 Public Class ServiceRecordsReport
 
-    Private Sub LoanOutReport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub ServiceRecordsReport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         LoadIcon(Me)
         ' Both default to today, giving a one-day range.
         cboDate.DateTime = Now

@@ -91,7 +91,7 @@ Public Class SubjectList
         Me.GridControl1.DataSource = dt
     End Sub
 
-    Private Sub TeacherList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub SubjectList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call LoadIcon(Me)
         ' Only categories of subjects with Status = 1 are offered.
         Call LoadDatoToComboBox("SELECT DISTINCT Category From Subject WHERE Status = 1 ORDER BY Category ", "Category", Me.cboCategory)
