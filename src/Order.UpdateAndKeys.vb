@@ -270,8 +270,7 @@ Partial Public Class Order
         strSQL = "SELECT UnitCost FROM Items WHERE ID = " & ItemID
         sqlCommand = New SqlCommand(strSQL, gCnnPCE)
         Dim UnitCost As Double = sqlCommand.ExecuteScalar
-        Dim Profit As Double = (SellingPrice * Qty) - (UnitCost * Qty) - Discount - Commision
-        Return Profit
+        Return (SellingPrice * Qty) - (UnitCost * Qty) - Discount - Commision
     End Function
     Private Function GetPointFromItem(ByVal ItemID As Integer, ByVal Qty As Integer, ByVal SubTotal As Decimal) As Integer
 

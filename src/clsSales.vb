@@ -887,8 +887,7 @@ Public Class clsSales
             oCmd.CommandText = strSql
             oCmd.Parameters.Clear()
             oCmd.Parameters.AddWithValue("@Amount", SalesAmount)
-            Dim SalesCommision As Double = oCmd.ExecuteScalar
-            Return SalesCommision
+            Return oCmd.ExecuteScalar
         Else
             Return 0
         End If

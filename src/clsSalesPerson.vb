@@ -45,8 +45,7 @@ Public Class clsSalesPerson
             cmd.CommandText = SQL
             cmd.Parameters.Clear()
             cmd.Parameters.AddWithValue("@Amount", Amount)
-            Dim x As Double = cmd.ExecuteScalar
-            Return x
+            Return cmd.ExecuteScalar
         Else
             Return 0.0
         End If
@@ -60,8 +59,7 @@ Public Class clsSalesPerson
             cmd.CommandText = SQL
             cmd.Parameters.Clear()
             cmd.Parameters.AddWithValue("@Amount", Amount)
-            Dim x As Double = cmd.ExecuteScalar
-            Return x
+            Return cmd.ExecuteScalar
         Else
             Return 0.0
         End If

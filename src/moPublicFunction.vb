@@ -250,8 +250,7 @@ Module moPublicFunction
     Public Function GetFileSize(ByVal MyFilePath As String) As Long
         Dim fiMyFile As New System.IO.FileInfo(MyFilePath)
         ' Length throws if the file does not exist.
-        Dim szFileSize As Long = fiMyFile.Length
-        Return szFileSize
+        Return fiMyFile.Length
     End Function
 
     Public Sub AttchDataBase()
