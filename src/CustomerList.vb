@@ -170,7 +170,7 @@ Public Class CustomerList
 
     Private Sub btnImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImport.Click
 
-        Dim lomodule As New clsCustomer
+        Dim loCustomer As New clsCustomer
         Using cnnBELVAVEX As New SqlConnection
         cnnBELVAVEX.ConnectionString = "workstation id= .\sqlexpress ;packet size=4096;integrated security=SSPI;data source= .\sqlexpress ;persist security info=False;initial catalog=BELVAVEX"
         cnnBELVAVEX.Open()
@@ -191,12 +191,12 @@ Public Class CustomerList
 
         Dim byteArray As Byte() = memoryStream.ToArray()
 
-        For MODRN As Integer = 0 To myDataSet.Tables("People").Rows.Count - 1
+        For RowIndex As Integer = 0 To myDataSet.Tables("People").Rows.Count - 1
             ' Category 2 is the value the grid's Category combo shows as "Company", so every
             ' imported customer appears as a company.
             Dim Category As Integer = 2
-            Dim CustomerCode As String = myDataSet.Tables("People").Rows(MODRN)("custcode").ToString.Trim()
-            Dim CustomerName As String = myDataSet.Tables("People").Rows(MODRN)("name").ToString.Trim()
+            Dim CustomerCode As String = myDataSet.Tables("People").Rows(RowIndex)("custcode").ToString.Trim()
+            Dim CustomerName As String = myDataSet.Tables("People").Rows(RowIndex)("name").ToString.Trim()
             Dim CardNo As String = ""
             Dim BrandID As Integer = moPublicValue.CurrBrandID
             Dim CarBrand As String = ""
@@ -206,19 +206,19 @@ Public Class CustomerList
             Dim BirthDate As New Date(2100, 12, 12)
             Dim CardStatus As String = 1
             Dim CardRemark As String = ""
-            Dim PhoneNo As String = myDataSet.Tables("People").Rows(MODRN)("phone1").ToString.Trim()
-            Dim Email As String = myDataSet.Tables("People").Rows(MODRN)("email").ToString.Trim
+            Dim PhoneNo As String = myDataSet.Tables("People").Rows(RowIndex)("phone1").ToString.Trim()
+            Dim Email As String = myDataSet.Tables("People").Rows(RowIndex)("email").ToString.Trim
             Dim Pic1 As Byte() = byteArray
             Dim Point As Integer = 0
             Dim Credit As Integer = 0
             ' The three remarks are always joined with line breaks, so empty remarks still leave
             ' blank lines.
-            Dim Remark As String = myDataSet.Tables("People").Rows(MODRN)("mremark1").ToString.Trim & vbCrLf & myDataSet.Tables("People").Rows(MODRN)("mremark2").ToString.Trim & vbCrLf & myDataSet.Tables("People").Rows(MODRN)("mremark3").ToString.Trim
+            Dim Remark As String = myDataSet.Tables("People").Rows(RowIndex)("mremark1").ToString.Trim & vbCrLf & myDataSet.Tables("People").Rows(RowIndex)("mremark2").ToString.Trim & vbCrLf & myDataSet.Tables("People").Rows(RowIndex)("mremark3").ToString.Trim
             Dim EncryptData As String = ""
             ' Only dashes are removed. For example, "A-12-3" becomes "A123".
-            Dim NRIC As String = myDataSet.Tables("People").Rows(MODRN)("attn").ToString.Replace("-", "")
+            Dim NRIC As String = myDataSet.Tables("People").Rows(RowIndex)("attn").ToString.Replace("-", "")
 
-            lomodule.INSERT2Customer(Category, CustomerCode, CustomerName, CardNo, BrandID, CarBrand, CarModel, CarPlateNo, CarRemarks, BirthDate, CardStatus, CardRemark, PhoneNo, Email, Pic1, Point, Credit, Remark, EncryptData, NRIC, "", 0, "")
+            loCustomer.INSERT2Customer(Category, CustomerCode, CustomerName, CardNo, BrandID, CarBrand, CarModel, CarPlateNo, CarRemarks, BirthDate, CardStatus, CardRemark, PhoneNo, Email, Pic1, Point, Credit, Remark, EncryptData, NRIC, "", 0, "")
         Next
         End Using
 

@@ -93,8 +93,8 @@ Partial Public Class Main
         Dim frmL As New Login
         frmL.ShowDialog()
         btnUserName.Caption = moPublicValue.CurrUserName
-        Dim poCpfStup As New clsCompanyProfile
-        moPublicValue.CurrBrandID = poCpfStup.GetBranchID()
+        Dim oCompanyProfile As New clsCompanyProfile
+        moPublicValue.CurrBrandID = oCompanyProfile.GetBranchID()
 
         UserInterfaceAuthorize()
         VersionControl()

@@ -20,7 +20,7 @@ Public Class SQLServer
 
     'Test For SQLDMO
 
-    Dim m_clsSLQDMO As clsSQLDMO
+    Dim m_clsSQLDMO As clsSQLDMO
 
     ' Get a list of SQL Servers on the network. Needs a Reference to the
     '"Microsoft SQLDMO Objects Library".
@@ -35,11 +35,11 @@ Public Class SQLServer
         cboServerName.Properties.Items.Clear()
         Try
             'Early Binding
-            m_clsSLQDMO = New clsSQLDMO
+            m_clsSQLDMO = New clsSQLDMO
             Select Case enmMethodOfGettingSQLServerList
                 Case MethodOfGettingSQLServerListEnum.NetAPI32
                 Case MethodOfGettingSQLServerListEnum.SQLDMO
-                    ReturnValue = m_clsSLQDMO.GetListOfSQLServers(ServerList)
+                    ReturnValue = m_clsSQLDMO.GetListOfSQLServers(ServerList)
             End Select
 
         Catch ex As Exception
