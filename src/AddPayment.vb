@@ -147,7 +147,7 @@ Public Class AddPayment
         ds.Tables.Add(dtComp)
 
         frm.Text = "PAYMENT RECEIVE"
-        frm.ReportCategory = 35
+        frm.ReportCategory = ReportCategory.PaymentReceive
         frm.ds = ds
 
         frm.ShowDialog()

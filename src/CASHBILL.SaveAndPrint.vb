@@ -386,7 +386,7 @@ Partial Public Class CASHBILL
         myDataSet.Tables.Add(myCompanyDataTable)
         myDataSet.Tables.Add(myCustomerDataTable)
         frm.Text = "CASH BILL"
-        frm.ReportCategory = 1
+        frm.ReportCategory = ReportCategory.CashBill
         frm.ds = myDataSet
         frm.ShowDialog()
 

@@ -265,7 +265,7 @@ Public Class CustomerList
             Me.BeginInvoke(New EventHandler(AddressOf ShowProgress), I + 1)
         Next
         Dim Frm As New CommonPrint
-        Frm.ReportCategory = 32
+        Frm.ReportCategory = ReportCategory.CustomerLabel
         Frm.ds = loDS
         Me.Invoke(New MethodInvoker(Sub() Frm.ShowDialog()))
 

@@ -346,7 +346,7 @@ Partial Public Class INVOICE
         ds.Tables.Add(dtCustomer)
 
         obj.Text = "INVOICE"
-        obj.ReportCategory = 3
+        obj.ReportCategory = ReportCategory.Invoice
 
         obj.ds = ds
         obj.ShowDialog()
@@ -496,7 +496,7 @@ Partial Public Class INVOICE
         ds.Tables.Add(dtCustomer)
 
         obj.Text = "Delivery Address Label"
-        obj.ReportCategory = 33
+        obj.ReportCategory = ReportCategory.DeliveryAddressLabel
 
         obj.ds = ds
         obj.ShowDialog()

@@ -469,7 +469,7 @@ Partial Public Class Order
 
 
         p.Text = "SALES ORDER"
-        p.ReportCategory = 5
+        p.ReportCategory = ReportCategory.SalesOrder
         p.ds = ds
         ' ShowDialog blocks until the print window closes.
         p.ShowDialog()

@@ -349,7 +349,7 @@ Partial Public Class RMAPurchaseReturn
         dsSGroups.Tables.Add(dtCustomer1)
 
         frmCommonPrint.Text = "PURCHASE RETURN FORM"
-        frmCommonPrint.ReportCategory = 30
+        frmCommonPrint.ReportCategory = ReportCategory.PurchaseReturn
         frmCommonPrint.ds = dsSGroups
         frmCommonPrint.ShowDialog()
     End Sub

@@ -235,7 +235,7 @@ Public Class SalesCommision
 
 
         i.Text = "SALES COMMISION REPORT"
-        i.ReportCategory = 40
+        i.ReportCategory = ReportCategory.SalesCommision
         i.ds = ds
         i.ShowDialog()
     End Sub

@@ -237,7 +237,7 @@ Public Class ServicesAddEdit
         rds.Tables.Add(rs2)
 
         formDataPrinting.Text = "SERVICE FORM"
-        formDataPrinting.ReportCategory = 25
+        formDataPrinting.ReportCategory = ReportCategory.ServiceReportO3
         formDataPrinting.ds = rds
         formDataPrinting.ShowDialog()
 

@@ -545,7 +545,7 @@ Public Class StaffSalary
         ds.Tables.Add(dtU)
 
         Dim oCP As New CommonPrint
-        oCP.ReportCategory = 24
+        oCP.ReportCategory = ReportCategory.Payroll
         oCP.ds = ds
         oCP.ShowDialog()
 
