@@ -150,7 +150,7 @@ Public Class SalesCommision
             Try
                 TotalSale = dtDetail.Rows(i)("TotalAmount")
                 SalesPersonID = dtDetail.Rows(i)("SalesPerson")
-                _Commision = daSales.CalculateSalesCommision2(TotalSale, SalesPersonID, RefCommisionRate)
+                _Commision = daSales.CalculateSalesCommisionByTempRate(TotalSale, SalesPersonID, RefCommisionRate)
                 _PushMoney = daSales.CalculateSalesPushMoney(TotalSale, SalesPersonID)
                 ID = dtDetail.Rows(i)("ID")
                 daSales.UPDATE2TTMaster_Commision(ID, _Commision, _PushMoney, RefCommisionRate)

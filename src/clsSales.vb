@@ -859,7 +859,7 @@ Public Class clsSales
     ''' even when Amount is 0 or negative, so the caller always receives the rate. For example,
     ''' Amount 1000 at rate 2 gives 20.
     ''' </summary>
-    Public Function CalculateSalesCommision2(ByVal Amount As Double, ByVal SalesPersonID As Integer, ByRef CommisionRate As Double) As Double
+    Public Function CalculateSalesCommisionByTempRate(ByVal Amount As Double, ByVal SalesPersonID As Integer, ByRef CommisionRate As Double) As Double
         Dim oSalesPerson As New clsSalesPerson
         Dim CommisionRate2 As Double = 0
         CommisionRate2 = oSalesPerson.GetSalesPersonTempCommision(SalesPersonID)
