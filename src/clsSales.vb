@@ -861,11 +861,9 @@ Public Class clsSales
     ''' </summary>
     Public Function CalculateSalesCommisionByTempRate(ByVal Amount As Double, ByVal SalesPersonID As Integer, ByRef CommisionRate As Double) As Double
         Dim oSalesPerson As New clsSalesPerson
-        Dim CommisionRate2 As Double = 0
-        CommisionRate2 = oSalesPerson.GetSalesPersonTempCommision(SalesPersonID)
-        CommisionRate = CommisionRate2
+        CommisionRate = oSalesPerson.GetSalesPersonTempCommision(SalesPersonID)
         If Amount <= 0 Then Return 0
-        Return Amount * (CommisionRate2 / 100)
+        Return Amount * (CommisionRate / 100)
     End Function
 
     ''' <summary>
