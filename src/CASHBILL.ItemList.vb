@@ -47,11 +47,10 @@ Partial Public Class CASHBILL
         ' intRow is the count taken before Add, so it indexes the new row. The new row gets a
         ' SeqNo one above the highest SeqNo already in the table.
         intRow = dtDetail.Rows.Count
-        Dim objMaxSeq As Object = dtDetail.Compute("MAX(SeqNo)", "")
 
         dtDetail.Rows.Add()
 
-        dtDetail.Rows(intRow).Item("SeqNo") = If(IsDBNull(objMaxSeq), 0, CInt(objMaxSeq)) + 1
+        dtDetail.Rows(intRow).Item("SeqNo") = NextSeqNo(dtDetail)
         dtDetail.Rows(intRow).Item("ItemID") = cboItem.EditValue
         dtDetail.Rows(intRow).Item("ItemCode") = txtCode.Text
         dtDetail.Rows(intRow).Item("ItemCategory") = cboCategory.Text

@@ -215,14 +215,7 @@ Partial Public Class CASHBILL
         ' The previous category's links are removed by name before new ones are added, so
         ' switching category does not stack labels. Only eight names exist, so brands after the
         ' eighth row are never shown.
-        If Me.Controls.ContainsKey("lnkBrand01") Then Me.Controls("lnkBrand01").Dispose()
-        If Me.Controls.ContainsKey("lnkBrand02") Then Me.Controls("lnkBrand02").Dispose()
-        If Me.Controls.ContainsKey("lnkBrand03") Then Me.Controls("lnkBrand03").Dispose()
-        If Me.Controls.ContainsKey("lnkBrand04") Then Me.Controls("lnkBrand04").Dispose()
-        If Me.Controls.ContainsKey("lnkBrand05") Then Me.Controls("lnkBrand05").Dispose()
-        If Me.Controls.ContainsKey("lnkBrand06") Then Me.Controls("lnkBrand06").Dispose()
-        If Me.Controls.ContainsKey("lnkBrand07") Then Me.Controls("lnkBrand07").Dispose()
-        If Me.Controls.ContainsKey("lnkBrand08") Then Me.Controls("lnkBrand08").Dispose()
+        RemoveBrandLinks(Me)
 
         ' A category with no brands returns here, after the previous category's links are gone.
         If dtBrand.Rows.Count = 0 Then Exit Sub

@@ -37,14 +37,7 @@ Partial Public Class INVOICE
 
         ' Up to eight links from the previous category are removed by name, so these names must
         ' match those assigned below.
-        RemoveBrandLink("lnkBrand01")
-        RemoveBrandLink("lnkBrand02")
-        RemoveBrandLink("lnkBrand03")
-        RemoveBrandLink("lnkBrand04")
-        RemoveBrandLink("lnkBrand05")
-        RemoveBrandLink("lnkBrand06")
-        RemoveBrandLink("lnkBrand07")
-        RemoveBrandLink("lnkBrand08")
+        RemoveBrandLinks(Me)
 
         If dtBrand.Rows.Count = 0 Then Exit Sub
 
@@ -134,12 +127,6 @@ Partial Public Class INVOICE
             x = x + lnk08.Width + Gap
         End If
 
-    End Sub
-
-    Private Sub RemoveBrandLink(ByVal key As String)
-        Dim lnk As Control = Me.Controls(key)
-        Me.Controls.RemoveByKey(key)
-        If lnk IsNot Nothing Then lnk.Dispose()
     End Sub
 
     Private Sub Link_Click(ByVal sender As Object, ByVal e As EventArgs)
@@ -277,9 +264,8 @@ Partial Public Class INVOICE
         ' The row count before Rows.Add is the new row's index. SeqNo follows the highest
         ' existing SeqNo.
         Dim RowTotal As Integer = dtDetail.Rows.Count
-        Dim MaxSeq As Object = dtDetail.Compute("MAX(SeqNo)", "")
         dtDetail.Rows.Add()
-        dtDetail.Rows(RowTotal)("SeqNo") = If(IsDBNull(MaxSeq), 0, CInt(MaxSeq)) + 1
+        dtDetail.Rows(RowTotal)("SeqNo") = NextSeqNo(dtDetail)
         dtDetail.Rows(RowTotal)("ItemID") = cboItem.EditValue
         dtDetail.Rows(RowTotal)("ItemCode") = txtCode.Text
         dtDetail.Rows(RowTotal)("ItemName") = cboItem.Text

@@ -11,11 +11,7 @@ Partial Public Class INVOICE
 
 #Region "Menu Bar"
     Private Sub mnuSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
-        Try
-            Me.GridControl1.MainView.SaveLayoutToXml(Filename)
-        Catch ex As Exception
-            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
-        End Try
+        saveLayout(GridControl1, Filename)
     End Sub
     Private Sub mnuLoadDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLoadDefault.Click
         If MsgBox("Are You Sure Want to Load Default Layout!", MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then

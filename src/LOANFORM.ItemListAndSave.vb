@@ -45,9 +45,8 @@ Partial Public Class LOANFORM
         ' The new row's index equals the old count. Its SeqNo is one above the highest SeqNo
         ' already in the table.
         Dim int As Integer = dtDetail.Rows.Count
-        Dim objMaxSeq As Object = dtDetail.Compute("MAX(SeqNo)", "")
         dtDetail.Rows.Add()
-        dtDetail.Rows(int)("SeqNo") = If(IsDBNull(objMaxSeq), 0, CInt(objMaxSeq)) + 1
+        dtDetail.Rows(int)("SeqNo") = NextSeqNo(dtDetail)
         dtDetail.Rows(int)("ItemID") = cboItem.EditValue
         dtDetail.Rows(int)("ItemCode") = txtCode.Text
         dtDetail.Rows(int)("ItemName") = cboItem.Text

@@ -14,11 +14,7 @@ Partial Public Class LOANFORM
 
     Private Sub mnuSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
         ' This overwrites any layout already saved at Filename.
-        Try
-            GridControl1.MainView.SaveLayoutToXml(Filename)
-        Catch ex As Exception
-            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
-        End Try
+        saveLayout(GridControl1, Filename)
     End Sub
 
     Private Sub mnuLoadDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLoadDefault.Click

@@ -194,14 +194,7 @@ Partial Public Class LOANFORM
         ' Links from the previous category are removed by name before new ones are added, so the
         ' names do not repeat. At most eight brands are shown, and any rows after the eighth are
         ' ignored.
-        RemoveBrandLink("lnkBrand01")
-        RemoveBrandLink("lnkBrand02")
-        RemoveBrandLink("lnkBrand03")
-        RemoveBrandLink("lnkBrand04")
-        RemoveBrandLink("lnkBrand05")
-        RemoveBrandLink("lnkBrand06")
-        RemoveBrandLink("lnkBrand07")
-        RemoveBrandLink("lnkBrand08")
+        RemoveBrandLinks(Me)
         ' When the category has no brands, the item list loaded above still applies.
         If dt.Rows.Count = 0 Then
             Exit Sub
@@ -299,12 +292,6 @@ Partial Public Class LOANFORM
             AddHandler lnkBrand08.Click, AddressOf Link_Click
             TotalLinkWidth += lnkBrand08.Width + Gap
         End If
-    End Sub
-
-    Private Sub RemoveBrandLink(ByVal LinkName As String)
-        Dim ctl As System.Windows.Forms.Control = Me.Controls(LinkName)
-        Me.Controls.RemoveByKey(LinkName)
-        If ctl IsNot Nothing Then ctl.Dispose()
     End Sub
 
     Private Sub Link_Click(ByVal sender As Object, ByVal e As System.EventArgs)

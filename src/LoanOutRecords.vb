@@ -5,11 +5,7 @@ Public Class LoanOutRecords
     ''' </summary>
     Dim Filename As String = "C:\Program Files\Common Files\SYVARO\LoanOutRecords.xml"
     Private Sub mnuSaveLayout_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
-        Try
-            Me.GridControl1.MainView.SaveLayoutToXml(Filename)
-        Catch ex As Exception
-            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
-        End Try
+        saveLayout(GridControl1, Filename)
     End Sub
 
     Private Sub mnuLoadDefault_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuLoadDefault.Click

@@ -13,11 +13,7 @@ Partial Public Class QUOTATION
 
 #Region "Layout"
     Private Sub mnuSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
-        Try
-            GridControl1.MainView.SaveLayoutToXml(Filename)
-        Catch ex As Exception
-            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
-        End Try
+        saveLayout(GridControl1, Filename)
     End Sub
 
     Private Sub mnuLoadDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLoadDefault.Click

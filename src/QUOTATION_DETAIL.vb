@@ -309,12 +309,11 @@ Partial Public Class QUOTATION
         Dim lnCounter As Integer = 0
 
         lnRowCount = dtDetail.Rows.Count
-        Dim lnMaxSeq As Object = dtDetail.Compute("MAX(SeqNo)", "")
 
         dtDetail.Rows.Add()
         ' lnRowCount is read before Add, so it is the new row's index. SeqNo is one above the
         ' highest SeqNo already in the table.
-        dtDetail.Rows(lnRowCount)("SeqNo") = If(IsDBNull(lnMaxSeq), 0, CInt(lnMaxSeq)) + 1
+        dtDetail.Rows(lnRowCount)("SeqNo") = NextSeqNo(dtDetail)
         dtDetail.Rows(lnRowCount)("ItemID") = cboItem.EditValue
         dtDetail.Rows(lnRowCount)("ItemCode") = txtCode.Text
         dtDetail.Rows(lnRowCount)("ItemName") = cboItem.Text

@@ -14,11 +14,7 @@ Public Class QuotationRecords
     ''' </summary>
     Dim Filename As String = "C:\Program Files\Common Files\SYVARO\QuotationRecords.xml"
     Private Sub mnuSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
-        Try
-            GridControl1.MainView.SaveLayoutToXml(Filename)
-        Catch ex As Exception
-            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
-        End Try
+        saveLayout(GridControl1, Filename)
     End Sub
     Private Sub mnuLoadDefault_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuLoadDefault.Click
         If MsgBox("Are You Sure Want to Load Default Layout!", MsgBoxStyle.OkCancel) = Microsoft.VisualBasic.MsgBoxResult.Ok Then

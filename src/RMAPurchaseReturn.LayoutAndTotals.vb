@@ -7,11 +7,7 @@ Partial Public Class RMAPurchaseReturn
     ''' earlier saved layout.
     ''' </summary>
     Private Sub mnuSaveLayout_Click(sender As Object, e As System.EventArgs) Handles mnuSaveLayout.Click
-        Try
-            GridControl1.MainView.SaveLayoutToXml(Filename)
-        Catch ex As Exception
-            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
-        End Try
+        saveLayout(GridControl1, Filename)
     End Sub
 
     ''' <summary>

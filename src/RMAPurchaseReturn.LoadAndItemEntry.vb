@@ -172,14 +172,7 @@ Partial Public Class RMAPurchaseReturn
         dtItem = oldItem.GetItemBrand(cboCategory.EditValue)
 
         ' At most eight brand links exist; any brand beyond the eighth row is not shown.
-        Call RemoveBrandLink("lnkBrand01")
-        Call RemoveBrandLink("lnkBrand02")
-        Call RemoveBrandLink("lnkBrand03")
-        Call RemoveBrandLink("lnkBrand04")
-        Call RemoveBrandLink("lnkBrand05")
-        Call RemoveBrandLink("lnkBrand06")
-        Call RemoveBrandLink("lnkBrand07")
-        Call RemoveBrandLink("lnkBrand08")
+        RemoveBrandLinks(Me)
 
         ' With no brands, no links are shown.
         If dtItem.Rows.Count = 0 Then Exit Sub
@@ -296,14 +289,6 @@ Partial Public Class RMAPurchaseReturn
 
     End Sub
 
-    Private Sub RemoveBrandLink(ByVal key As String)
-        Dim ctl As Control = Me.Controls(key)
-        If ctl IsNot Nothing Then
-            Me.Controls.Remove(ctl)
-            ctl.Dispose()
-        End If
-    End Sub
-
     ''' <summary>
     ''' Shared click handler for every brand link; the link text is the brand that filters the item
     ''' list.
@@ -374,11 +359,10 @@ Partial Public Class RMAPurchaseReturn
         ' The count taken before Rows.Add is the index of the new row, and SeqNo puts the row
         ' last.
         Dim i As Integer = dtDetail.Rows.Count
-        Dim objMaxSeq As Object = dtDetail.Compute("MAX(SeqNo)", "")
 
         dtDetail.Rows.Add()
 
-        dtDetail.Rows(i)("SeqNo") = If(IsDBNull(objMaxSeq), 0, CInt(objMaxSeq)) + 1
+        dtDetail.Rows(i)("SeqNo") = NextSeqNo(dtDetail)
 
         dtDetail.Rows(i)("ItemID") = cboItem.EditValue
         dtDetail.Rows(i)("ItemCode") = txtCode.Text

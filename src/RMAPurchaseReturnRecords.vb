@@ -11,11 +11,7 @@ Public Class RMAPurchaseReturnRecords
     ''' </summary>
     Dim Filename As String = "C:\Program Files\Common Files\SYVARO\RMAPurchaseReturnRecords.xml"
     Private Sub mnuSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
-        Try
-            GridControl1.MainView.SaveLayoutToXml(Filename)
-        Catch ex As Exception
-            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
-        End Try
+        saveLayout(GridControl1, Filename)
     End Sub
 
     ''' <summary>

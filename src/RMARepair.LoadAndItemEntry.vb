@@ -157,14 +157,7 @@ Partial Public Class RMARepair
             dtBrand = daItem.GetItemBrand(cboCategory.EditValue)
 
             'CLEAR OLD LINK
-            RemoveBrandLink("lnkBrand01")
-            RemoveBrandLink("lnkBrand02")
-            RemoveBrandLink("lnkBrand03")
-            RemoveBrandLink("lnkBrand04")
-            RemoveBrandLink("lnkBrand05")
-            RemoveBrandLink("lnkBrand06")
-            RemoveBrandLink("lnkBrand07")
-            RemoveBrandLink("lnkBrand08")
+            RemoveBrandLinks(Me)
 
             If dtBrand.Rows.Count = 0 Then
                 Exit Sub
@@ -259,14 +252,6 @@ Partial Public Class RMARepair
         End If
 
     End Sub
-    Private Sub RemoveBrandLink(ByVal key As String)
-        Dim ctl As Control = Me.Controls(key)
-        If ctl IsNot Nothing Then
-            Me.Controls.Remove(ctl)
-            RemoveHandler ctl.Click, AddressOf Link_Click
-            ctl.Dispose()
-        End If
-    End Sub
     Private Sub Link_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim lnkBrand As LinkLabel
         lnkBrand = sender
@@ -330,9 +315,8 @@ Partial Public Class RMARepair
         ' iIndex is the count before Add, so it is the new row's index. Its SeqNo is one above
         ' the highest SeqNo already in the table.
         iIndex = dtDetail.Rows.Count
-        Dim objMaxSeq As Object = dtDetail.Compute("MAX(SeqNo)", "")
         dtDetail.Rows.Add()
-        dtDetail.Rows(iIndex).Item("SeqNo") = If(IsDBNull(objMaxSeq), 0, CInt(objMaxSeq)) + 1            'New row = Current Row
+        dtDetail.Rows(iIndex).Item("SeqNo") = NextSeqNo(dtDetail)            'New row = Current Row
         dtDetail.Rows(iIndex).Item("ItemID") = cboItem.EditValue
         dtDetail.Rows(iIndex).Item("ItemCode") = txtCode.Text
         dtDetail.Rows(iIndex).Item("ItemName") = cboItem.Text

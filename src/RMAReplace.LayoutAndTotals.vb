@@ -11,11 +11,7 @@ Partial Public Class RMAReplace
     '#Region "Save Grid Layout"
     Private Sub mnuSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
         ' Overwrites any earlier saved layout in the same file.
-        Try
-            GridControl1.MainView.SaveLayoutToXml(Filename)
-        Catch ex As Exception
-            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
-        End Try
+        saveLayout(GridControl1, Filename)
     End Sub
     ''' <summary>
     ''' Deleting the saved layout file is what restores the default. The open grid still shows the

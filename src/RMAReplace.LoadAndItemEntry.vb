@@ -160,14 +160,7 @@ Partial Public Class RMAReplace
         dt = item.GetItemBrand(cboCategory.EditValue)
         ' Old brand links are removed by name before new ones are added, so each name exists at
         ' most once.
-        If Me.Controls.ContainsKey("lnkBrand01") Then Me.Controls("lnkBrand01").Dispose()
-        If Me.Controls.ContainsKey("lnkBrand02") Then Me.Controls("lnkBrand02").Dispose()
-        If Me.Controls.ContainsKey("lnkBrand03") Then Me.Controls("lnkBrand03").Dispose()
-        If Me.Controls.ContainsKey("lnkBrand04") Then Me.Controls("lnkBrand04").Dispose()
-        If Me.Controls.ContainsKey("lnkBrand05") Then Me.Controls("lnkBrand05").Dispose()
-        If Me.Controls.ContainsKey("lnkBrand06") Then Me.Controls("lnkBrand06").Dispose()
-        If Me.Controls.ContainsKey("lnkBrand07") Then Me.Controls("lnkBrand07").Dispose()
-        If Me.Controls.ContainsKey("lnkBrand08") Then Me.Controls("lnkBrand08").Dispose()
+        RemoveBrandLinks(Me)
         ' When the category has no brands, the method returns here with no links on the form.
         If dt.Rows.Count = 0 Then
             Exit Sub
@@ -327,9 +320,8 @@ Partial Public Class RMAReplace
         ' The row count before Add is the index of the new row. SeqNo is one above the highest
         ' SeqNo already in the table.
         rownum = dtDetail.Rows.Count
-        Dim objMaxSeq As Object = dtDetail.Compute("MAX(SeqNo)", "")
         dtDetail.Rows.Add()
-        dtDetail.Rows(rownum)("SeqNo") = If(IsDBNull(objMaxSeq), 0, CInt(objMaxSeq)) + 1
+        dtDetail.Rows(rownum)("SeqNo") = NextSeqNo(dtDetail)
         dtDetail.Rows(rownum)("ItemID") = cboItem.EditValue
         dtDetail.Rows(rownum)("ItemCode") = txtCode.Text
         dtDetail.Rows(rownum)("ItemName") = cboItem.Text

@@ -4,11 +4,7 @@ Partial Public Class RMAReturn
 
    Private Sub mnuSaveLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveLayout.Click
       'Save Layout
-      Try
-         GridControl1.MainView.SaveLayoutToXml(Filename)
-      Catch ex As Exception
-         MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
-      End Try
+      saveLayout(GridControl1, Filename)
 
    End Sub
 

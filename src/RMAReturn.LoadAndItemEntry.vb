@@ -151,14 +151,7 @@ Partial Public Class RMAReturn
 
         ' The previous category's links are removed by name before new ones are added. Without
         ' this, links with the same names would pile up on the form.
-        If Me.Controls.ContainsKey("lnkBrand01") Then Me.Controls("lnkBrand01").Dispose()
-        If Me.Controls.ContainsKey("lnkBrand02") Then Me.Controls("lnkBrand02").Dispose()
-        If Me.Controls.ContainsKey("lnkBrand03") Then Me.Controls("lnkBrand03").Dispose()
-        If Me.Controls.ContainsKey("lnkBrand04") Then Me.Controls("lnkBrand04").Dispose()
-        If Me.Controls.ContainsKey("lnkBrand05") Then Me.Controls("lnkBrand05").Dispose()
-        If Me.Controls.ContainsKey("lnkBrand06") Then Me.Controls("lnkBrand06").Dispose()
-        If Me.Controls.ContainsKey("lnkBrand07") Then Me.Controls("lnkBrand07").Dispose()
-        If Me.Controls.ContainsKey("lnkBrand08") Then Me.Controls("lnkBrand08").Dispose()
+        RemoveBrandLinks(Me)
 
         If dtBrand.Rows.Count = 0 Then Exit Sub
 
@@ -349,10 +342,9 @@ Partial Public Class RMAReturn
         ' The row count is taken before the add, so it is the index of the new row. Its SeqNo is
         ' one above the highest SeqNo already in the table.
         NewSeqNo = dtDetail.Rows.Count
-        Dim objMaxSeq As Object = dtDetail.Compute("MAX(SeqNo)", "")
 
         dtDetail.Rows.Add()
-        dtDetail.Rows(NewSeqNo).Item("SeqNo") = If(IsDBNull(objMaxSeq), 0, CInt(objMaxSeq)) + 1
+        dtDetail.Rows(NewSeqNo).Item("SeqNo") = NextSeqNo(dtDetail)
         dtDetail.Rows(NewSeqNo).Item("ItemID") = cboItem.EditValue
         dtDetail.Rows(NewSeqNo).Item("ItemCode") = txtCode.Text
         dtDetail.Rows(NewSeqNo).Item("ItemName") = cboItem.Text

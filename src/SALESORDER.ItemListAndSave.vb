@@ -59,10 +59,9 @@ Partial Public Class SALESORDER
             ' The row count before Add is the index of the new row. SeqNo is one above the
             ' highest SeqNo already in the table.
             tmpNewRowIndex = dtDetail.Rows.Count
-            Dim objMaxSeq As Object = dtDetail.Compute("MAX(SeqNo)", "")
 
             dtDetail.Rows.Add()
-            dtDetail.Rows(tmpNewRowIndex)("SeqNo") = If(IsDBNull(objMaxSeq), 0, CInt(objMaxSeq)) + 1
+            dtDetail.Rows(tmpNewRowIndex)("SeqNo") = NextSeqNo(dtDetail)
             dtDetail.Rows(tmpNewRowIndex)("ItemID") = cboItem.EditValue
             dtDetail.Rows(tmpNewRowIndex)("ItemCode") = txtCode.Text
             dtDetail.Rows(tmpNewRowIndex)("ItemName") = cboItem.Text

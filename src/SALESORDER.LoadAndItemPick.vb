@@ -223,14 +223,7 @@ Partial Public Class SALESORDER
 
         ' Old brand links are removed by name before new ones are added, so repeated category
         ' changes don't stack links. At most eight brands are ever shown.
-        RemoveBrandLink("lnkBrand01")
-        RemoveBrandLink("lnkBrand02")
-        RemoveBrandLink("lnkBrand03")
-        RemoveBrandLink("lnkBrand04")
-        RemoveBrandLink("lnkBrand05")
-        RemoveBrandLink("lnkBrand06")
-        RemoveBrandLink("lnkBrand07")
-        RemoveBrandLink("lnkBrand08")
+        RemoveBrandLinks(Me)
 
         If dt.Rows.Count = 0 Then Exit Sub
 
@@ -323,14 +316,6 @@ Partial Public Class SALESORDER
             Me.Controls.Add(newlink)
             AddHandler newlink.Click, AddressOf Link_Click
             LeftLoc += newlink.Width + Gap
-        End If
-    End Sub
-
-    Private Sub RemoveBrandLink(ByVal key As String)
-        Dim ctl As Control = Me.Controls(key)
-        If ctl IsNot Nothing Then
-            Me.Controls.Remove(ctl)
-            ctl.Dispose()
         End If
     End Sub
 

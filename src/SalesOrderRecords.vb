@@ -11,11 +11,7 @@ Public Class SalesOrderRecords
     Dim Filename As String = "C:\Program Files\Common Files\SYVARO\SalesOrderRecords.xml"
 
     Private Sub mnuSaveLayout_Click(sender As System.Object, e As System.EventArgs) Handles mnuSaveLayout.Click
-        Try
-            GridControl1.MainView.SaveLayoutToXml(Filename)
-        Catch ex As Exception
-            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
-        End Try
+        saveLayout(GridControl1, Filename)
     End Sub
 
     Private Sub mnuLoadDefault_Click(sender As System.Object, e As System.EventArgs) Handles mnuLoadDefault.Click

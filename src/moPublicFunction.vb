@@ -301,10 +301,35 @@ Module moPublicFunction
         End Using
 
     End Function
-    ''' <summary>Restores a grid's layout saved by SaveLayoutToXml; with no file the designer layout stays.</summary>
+    ''' <summary>Restores a grid's layout saved by saveLayout; with no file the designer layout stays.</summary>
     Public Sub loadLayout(ByVal grid As DevExpress.XtraGrid.GridControl, ByVal Filename As String)
         If System.IO.File.Exists(Filename) Then grid.MainView.RestoreLayoutFromXml(Filename)
     End Sub
+    ''' <summary>Saves a grid's layout for loadLayout. A write that fails, such as one the program folder
+    ''' refuses to a user without rights, is shown as a message.</summary>
+    Public Sub saveLayout(ByVal grid As DevExpress.XtraGrid.GridControl, ByVal Filename As String)
+        Try
+            grid.MainView.SaveLayoutToXml(Filename)
+        Catch ex As Exception
+            MsgBox("Fail To Save Layout : " & ex.Message, MsgBoxStyle.Exclamation)
+        End Try
+    End Sub
+    ''' <summary>Takes a form's brand links, lnkBrand01 to lnkBrand08, off it and disposes them.</summary>
+    Public Sub RemoveBrandLinks(ByVal frm As Form)
+        For i As Integer = 1 To 8
+            Dim lnk As Control = frm.Controls("lnkBrand" & i.ToString("00"))
+            If lnk IsNot Nothing Then
+                frm.Controls.Remove(lnk)
+                lnk.Dispose()
+            End If
+        Next
+    End Sub
+    ''' <summary>The SeqNo for a new detail line: one above the highest SeqNo in the table, so a line
+    ''' added after a delete does not repeat one. The new row's own empty SeqNo is not counted.</summary>
+    Public Function NextSeqNo(ByVal dt As DataTable) As Integer
+        Dim objMaxSeq As Object = dt.Compute("MAX(SeqNo)", "")
+        Return If(IsDBNull(objMaxSeq), 0, CInt(objMaxSeq)) + 1
+    End Function
     Public Function ArrayToString(ByVal arr As Integer()) As String
 
         Dim strResult As String
