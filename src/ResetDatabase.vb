@@ -8,9 +8,9 @@ Public Class ResetDatabase
     End Sub
 
     Private Sub btnReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReset.Click
-        ' ToUpper makes the password check case-insensitive, so any casing of the expected word
-        ' passes.
-        If txtPassword.Text.ToUpper <> "RESET123" Then
+        ' The password is the ResetPassword setting in the program's config file. ToUpper makes
+        ' the check case-insensitive, so any casing of the expected word passes.
+        If txtPassword.Text.ToUpper <> My.Settings.ResetPassword.ToUpper Then
             MsgBox("Wrong Password", MsgBoxStyle.Exclamation)
             txtPassword.Focus()
             Exit Sub

@@ -583,7 +583,7 @@ Module moPublicFunction
         Dim SmtpServer As System.Net.Mail.SmtpClient = New System.Net.Mail.SmtpClient("smtp.gmail.com")
         Dim MailMessageObj As System.Net.Mail.MailMessage = New System.Net.Mail.MailMessage
 
-        SmtpServer.Credentials = New System.Net.NetworkCredential("report.sender@example.com", "YOUR_SMTP_PASSWORD")
+        SmtpServer.Credentials = New System.Net.NetworkCredential("report.sender@example.com", My.Settings.ReportSenderPassword)
         SmtpServer.EnableSsl = True
         SmtpServer.Port = 587
 

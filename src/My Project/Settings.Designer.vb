@@ -242,6 +242,24 @@ Namespace My
                 Me("moTalreBex") = value
             End Set
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("RESET123")> _
+        Public ReadOnly Property ResetPassword() As String
+            Get
+                Return CType(Me("ResetPassword"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("YOUR_SMTP_PASSWORD")> _
+        Public ReadOnly Property ReportSenderPassword() As String
+            Get
+                Return CType(Me("ReportSenderPassword"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 
