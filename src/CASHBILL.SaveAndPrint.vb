@@ -155,10 +155,10 @@ Partial Public Class CASHBILL
                 ' same bill code.
                 daSales.DELETE2TTDetail(MasterCode)
 
-                daMember.UpdateMemberPoint(CustomerID, -(dtTempMaster.Rows(0)("NetAmount") + dtTempMaster.Rows(0)("UsedCreditAmount")))
+                daMember.UpdateMemberPoint(dtTempMaster.Rows(0)("CustomerID"), -(dtTempMaster.Rows(0)("NetAmount") + dtTempMaster.Rows(0)("UsedCreditAmount")))
                 ' This returns the credit the bill used when it was loaded, before the edited
                 ' amount is taken off below.
-                daMember.UpdateMemberCredit(CustomerID, dtTempMaster.Rows(0)("UsedCreditAmount"))
+                daMember.UpdateMemberCredit(dtTempMaster.Rows(0)("CustomerID"), dtTempMaster.Rows(0)("UsedCreditAmount"))
 
                 ' The new credit and points are applied only after the old effect has been
                 ' reversed above.

@@ -190,10 +190,10 @@ Partial Public Class INVOICE
                 ' loaded.
                 daSales.DELETE2TTDetail(strNewCode)
                 'Rollback Customer's Credit
-                daMember.UpdateMemberPoint(intCustomerID, -(dtTempMaster.Rows(0)("NetAmount") + dtTempMaster.Rows(0)("UsedCreditAmount")))
+                daMember.UpdateMemberPoint(dtTempMaster.Rows(0)("CustomerID"), -(dtTempMaster.Rows(0)("NetAmount") + dtTempMaster.Rows(0)("UsedCreditAmount")))
                 ' Gives back the credit used by the saved invoice before the new amount is
                 ' deducted.
-                daMember.UpdateMemberCredit(intCustomerID, dtTempMaster.Rows(0)("UsedCreditAmount"))
+                daMember.UpdateMemberCredit(dtTempMaster.Rows(0)("CustomerID"), dtTempMaster.Rows(0)("UsedCreditAmount"))
 
                 'Update Customer Point
                 daMember.UpdateMemberPoint(intCustomerID, Convert.ToInt32(decNetTotal + decUsedCredit))

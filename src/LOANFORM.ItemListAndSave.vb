@@ -313,9 +313,9 @@ Partial Public Class LOANFORM
 
                 'Rollback Original TT and Customer
                 daSales.DELETE2TTDetail(strMasterCode)
-                daMember.UpdateMemberPoint(intCustomerID, -(dtTempMaster.Rows(0)("NetAmount") + dtTempMaster.Rows(0)("UsedCreditAmount")))
+                daMember.UpdateMemberPoint(dtTempMaster.Rows(0)("CustomerID"), -(dtTempMaster.Rows(0)("NetAmount") + dtTempMaster.Rows(0)("UsedCreditAmount")))
                 ' Credit used by the original document is returned before the new amount is taken.
-                daMember.UpdateMemberCredit(intCustomerID, dtTempMaster.Rows(0)("UsedCreditAmount"))
+                daMember.UpdateMemberCredit(dtTempMaster.Rows(0)("CustomerID"), dtTempMaster.Rows(0)("UsedCreditAmount"))
                 'Update New Customer
                 daMember.UpdateMemberPoint(intCustomerID, decNetAmount + decCredit)
                 daMember.UpdateMemberCredit(intCustomerID, -decCredit)

@@ -406,11 +406,12 @@ Partial Public Class SALESORDER
                 daSales.DELETE2TTDetail(tmpMasterCode)
 
                 'Update Override Credit
-                daMember.UpdateMemberPoint(tmpCustomerID, -(dtTempMaster.Rows(0)("NetAmount") + dtTempMaster.Rows(0)("UsedCreditAmount")))
+                daMember.UpdateMemberPoint(dtTempMaster.Rows(0)("CustomerID"), -(dtTempMaster.Rows(0)("NetAmount") + dtTempMaster.Rows(0)("UsedCreditAmount")))
                 ' The credit used by the order as it was loaded before editing is refunded first,
-                ' and then the new amount is charged. The balance only moves by the difference.
+                ' to the customer it was saved under, and then the new amount is charged. For the
+                ' same customer the balance only moves by the difference.
                 ' For example, old 10 and new 15 gives +10 then -15, a net of -5.
-                daMember.UpdateMemberCredit(tmpCustomerID, dtTempMaster.Rows(0)("UsedCreditAmount"))
+                daMember.UpdateMemberCredit(dtTempMaster.Rows(0)("CustomerID"), dtTempMaster.Rows(0)("UsedCreditAmount"))
 
                 daMember.UpdateMemberPoint(tmpCustomerID, tmpNetTotal + tmpCreditAmount)
                 daMember.UpdateMemberCredit(tmpCustomerID, -tmpCreditAmount)

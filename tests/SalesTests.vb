@@ -239,6 +239,31 @@ Public Class SalesTests
     End Sub
 
     <Fact>
+    Public Sub LoanEditedToAnotherMemberGivesTheFirstOneBackPointsAndCredit()
+        Harness.Start()
+        TwoItems()
+        Harness.Execute("INSERT INTO Customer (Name, MemberCardNo, Credit) VALUES ('DAVID', 'M100', 10)")
+        Harness.Execute("INSERT INTO Customer (Name, MemberCardNo, Credit) VALUES ('ERIN', 'M200', 0)")
+        Dim m = StartMain()
+        m.btnLoanOut.PerformClick()
+        Dim records = Child(Of LoanOutRecords)(m)
+        records.btnAdd.PerformClick()
+        AnswerInput("M100")
+        Child(Of LOANFORM)(m).btnSwapMember.PerformClick()
+        Dim code = SaveLines(Child(Of LOANFORM)(m), "A001x2") ' net 11 + credit 10
+        Child(Of LOANFORM)(m).Close()
+        records.btnRefresh.PerformClick()
+        Dim edit = Reopen(Of LOANFORM)(m, records, code)
+        AnswerInput("M200")
+        edit.btnSwapMember.PerformClick()
+        SaveLines(edit)
+        Dim member = Function(name As String) Harness.Rows("SELECT Point, Credit FROM Customer WHERE Name = '" & name & "'").Rows(0).ItemArray.Select(Function(v) CInt(v))
+        Assert.Equal({0, 10}, member("DAVID"))
+        Assert.Equal({21, 0}, member("ERIN"))
+        m.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub CancelledCashBillGivesBackStockCreditAndPointsOnce()
         Harness.Start()
         TwoItems()
