@@ -82,6 +82,8 @@ Partial Public Class FNB
         CalculateSubTotal()
         txtCustomer.Text = dt.Rows(0)("MemberCardNo").ToString
         GetMemberDetail()
+        ' Park writes the order note into PaymentInfo.
+        txtNote.Text = dt.Rows(0)("PaymentInfo").ToString
 
     End Sub
     Private Function GetEmptyDataSet() As DataTable

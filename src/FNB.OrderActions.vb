@@ -348,7 +348,7 @@ Partial Public Class FNB
         Dim UserName As String = CurrUserName
         Dim PONo As String = ""
         Dim CreditNoteNo As String = ""
-        Dim Remark As String = ""
+        Dim Remark As String = Me.txtNote.Text
         Dim CreditTerm As String
         Dim DueDate As Date = Now
         Dim LastModify As String = CurrUserName
@@ -406,7 +406,7 @@ Partial Public Class FNB
             Dim BatchNo As String = ""
             Dim CategoryName As String = dtDetail.Rows(i).Item("ItemCategory").ToString
             Dim Category As Integer = dtDetail.Rows(i).Item("ItemCategoryID")
-            Dim ItemDesc As String = ""
+            Dim ItemDesc As String = dtDetail.Rows(i).Item("ItemDesc").ToString
             Dim UnitPrice As Decimal = dtDetail.Rows(i).Item("UnitPrice")
             Dim Quantity As Double = dtDetail.Rows(i).Item("Quantity")
             Dim UOM As String = dtDetail.Rows(i).Item("UOM").ToString
@@ -424,7 +424,7 @@ Partial Public Class FNB
             Dim SalesPaymentID As Integer = 0
             Dim Reftablelink As String = ""
 
-            daSales.INSERT2TTDetail(RowNum, SalesCode, ItemID, ItemCode, ItemName, BatchNo, CategoryName, Category, ItemDesc, UnitPrice, Quantity, UOM, DiscountPercent, SubTotalDT, PV, Com, CalProfit, SalesPaymentID, Reftablelink, CostPrice, 0.0, "", 0.0)
+            daSales.INSERT2TTDetail(RowNum, SalesCode, ItemID, ItemCode, ItemName, ItemDesc, CategoryName, Category, BatchNo, UnitPrice, Quantity, UOM, DiscountPercent, SubTotalDT, PV, Com, CalProfit, SalesPaymentID, Reftablelink, CostPrice, 0.0, "", 0.0)
         Next
     End Sub
 

@@ -151,6 +151,48 @@ Public Class FnbServiceSchoolTests
     End Sub
 
     <Fact>
+    Public Sub FnbItemAndOrderNotesAreParkedAndReopen()
+        Harness.Start()
+        PosTests.AddItemWithBarcode("A001", 10.5D, "8880001")
+        Dim tm As New TableManager
+        tm.Show()
+        tm.btnNew.PerformClick()
+        tm.txtTableNo.Text = "T1"
+        tm.txtMaxPax.Text = "4"
+        tm.txtSeqNo.Text = "1"
+        tm.btnSave.PerformClick()
+        tm.Close()
+        Harness.OnDialog(Of FNB)(Sub(f)
+                                     f.txtBarcode.Text = "8880001"
+                                     PressKey(f.txtBarcode, Keys.Enter)
+                                     Harness.OnDialog(Of FNB_ItemNote)(Sub(n)
+                                                                           n.txtNote.Text = "NO ICE"
+                                                                           n.btnOK.PerformClick()
+                                                                       End Sub)
+                                     f.btnDesc.PerformClick()
+                                     Harness.OnDialog(Of FNB_Note)(Sub(n)
+                                                                       n.txtNote.Text = "BIRTHDAY"
+                                                                       n.btnOK.PerformClick()
+                                                                   End Sub)
+                                     f.btnAddNOte.PerformClick()
+                                     f.btnPark.PerformClick()
+                                 End Sub)
+        Dim map As New FnB_Table
+        map.Category = "ORDER"
+        map.Show()
+        map.btnItem01.PerformClick()
+        Dim shown As String = Nothing
+        Harness.OnDialog(Of FNB)(Sub(f)
+                                     shown = GridValues(f.GridView1, "ItemDesc")(0) & "/" & f.txtNote.Text
+                                     f.Close()
+                                 End Sub)
+        map.btnItem01.PerformClick()
+        map.Close()
+        Assert.Equal("NO ICE/BIRTHDAY", shown)
+        Assert.Equal("NO ICE", Harness.Scalar("SELECT ItemDesc FROM TTDetail"))
+    End Sub
+
+    <Fact>
     Public Sub ServiceAndMaintenanceTicketsShowInTheirRecordsAndReopen()
         Harness.Start()
         Dim sr As New ServiceRecords ' Main: Service Records
