@@ -224,9 +224,7 @@ Partial Public Class Order
                     daItem.UpdateItemStockBalance(yItemID, -yQuantity)
                 End If
 
-                ' The order row is matched on txtCode. cboItem_EditValueChanged also writes an
-                ' item code into that box, so after an item pick this update matches on that item
-                ' code.
+                ' The order row is matched on txtCode.
                 _Sql = "UPDATE Orders " & _
                                "SET Transfered = 1, TransferDate = @TransferDate " & _
                                "WHERE SONo = @SONo"
@@ -524,9 +522,9 @@ Partial Public Class Order
         dtDetail.Rows.Add()
         dtDetail.Rows(i)("SeqNo") = i + 1
         dtDetail.Rows(i)("ItemID") = cboItem.EditValue
-        ' ItemCode is taken from txtCode, which cboItem_EditValueChanged fills with the picked
+        ' ItemCode is taken from cboItem.Tag, which cboItem_EditValueChanged fills with the picked
         ' item's code.
-        dtDetail.Rows(i)("ItemCode") = txtCode.Text
+        dtDetail.Rows(i)("ItemCode") = cboItem.Tag
         dtDetail.Rows(i)("ItemName") = cboItem.Text
         dtDetail.Rows(i)("ItemCategory") = cboCategory.Text
         dtDetail.Rows(i)("ItemCategoryID") = cboCategory.EditValue
@@ -562,7 +560,7 @@ Partial Public Class Order
         txtQty.Text = 1
         txtUnitCost.Text = dtResult.Rows(0)("UnitCost").ToString
         txtBalance.Text = dtResult.Rows(0)("BalanceQty").ToString
-        txtCode.Text = dtResult.Rows(0)("ItemCode").ToString
+        cboItem.Tag = dtResult.Rows(0)("ItemCode").ToString
         ' A null NoStockControl counts as 0, so the stock check in btnAddToList_Click applies.
         chkNoNeedStockControl.EditValue = IIf(IsDBNull(dtResult.Rows(0)("NoStockControl")) = True, 0, dtResult.Rows(0)("NoStockControl"))
 

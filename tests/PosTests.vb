@@ -93,6 +93,32 @@ Public Class PosTests
         Assert.Equal("CAROL", bill.cboCustomer.Text)
         SYVARO.My.MyProject.Forms.Main = Nothing
     End Sub
+
+    <Fact>
+    Public Sub SalesOrderKeepsItsCodeWhenAnItemIsPicked()
+        Harness.Start()
+        AddItemWithBarcode("A001", 10.5D, "8880001")
+        Harness.OnDialog(Of Login)(Sub(l) Harness.SignInOn(l, "ADMIN", "ADMIN"))
+        SYVARO.My.MyProject.Forms.Main = Nothing
+        Dim m = SYVARO.My.MyProject.Forms.Main
+        m.Show()
+        Dim code As String = Nothing
+        Harness.OnDialog(Of Order)(Sub(o)
+                                       code = o.txtCode.Text
+                                       o.cboItem.EditValue = ItemID("A001")
+                                       o.txtName.Text = "CAROL"
+                                       o.txtICNo.Text = "800101015555"
+                                       o.txtAddress1.Text = "1 JALAN"
+                                       o.txtPriceFrame.Text = "100"
+                                       o.btnSave2.PerformClick()
+                                       o.btnTransferToCashSales.PerformClick()
+                                       o.Close()
+                                   End Sub)
+        m.btnSalesOrder.PerformClick()
+        Assert.Equal(1, CInt(Harness.Scalar("SELECT Transfered FROM Orders WHERE SONo = '" & code & "'")))
+        Assert.Equal(code, CStr(Harness.Scalar("SELECT OrderNo FROM TTMaster WHERE Category = 'CASH BILL'")))
+        SYVARO.My.MyProject.Forms.Main = Nothing
+    End Sub
     <Fact>
     Public Sub DiscountRateIsTakenOffAnItemAddedThroughTheQuantityBox()
         Harness.Start()
