@@ -228,6 +228,24 @@ Public Class StaffSalary
 
         If IsNumeric(txtBasicSalary.Text) = False Then
             MsgBox("Please Fill In Numeric", MsgBoxStyle.Exclamation)
+        If IsNumeric(txtAmtWeekdayOT.Text) = False Then
+            MsgBox("Please Fill In Numeric", MsgBoxStyle.Exclamation)
+            txtAmtWeekdayOT.Focus()
+            Return False
+        End If
+
+        If IsNumeric(txtAmtWeekendOT.Text) = False Then
+            MsgBox("Please Fill In Numeric", MsgBoxStyle.Exclamation)
+            txtAmtWeekendOT.Focus()
+            Return False
+        End If
+
+        If IsNumeric(txtAmtPHOT.Text) = False Then
+            MsgBox("Please Fill In Numeric", MsgBoxStyle.Exclamation)
+            txtAmtPHOT.Focus()
+            Return False
+        End If
+
             txtBasicSalary.Focus()
             Return False
         End If

@@ -544,6 +544,20 @@ Public Class ReportRmaTests
     End Sub
 
     <Fact>
+    Public Sub PayrollSaveWithABlankOTAmountAsksForANumber()
+        Harness.Start()
+        Dim ss = Open(Of StaffSalary)(Sub(m) m.btnPayroll.PerformClick())
+        ss.GridView1.FocusedRowHandle = GridValues(ss.GridView1, "UserName").IndexOf("ADMIN")
+        ClickOn(ss.GridView1)
+        ss.lstMonth.SelectedValue = 3
+        ClickOn(ss.lstMonth)
+        ss.txtAmtWeekendOT.Text = ""
+        ss.btnSave.PerformClick()
+        Assert.Contains("Please Fill In Numeric", Harness.Messages)
+        ss.Close()
+    End Sub
+
+    <Fact>
     Public Sub ThirdPartySettingsAreSavedAndShownAgain()
         Harness.Start()
         Harness.OnDialog(Of Evernote)(Sub(f)
