@@ -49,8 +49,8 @@ Public Class StaffSalary
 
         LoadStaff()
 
-        ' The year is set after the staff list loads. Until a grid row is clicked, no rows exist
-        ' for that year.
+        ' The year is set after the staff list loads. Until a grid row or a month is clicked, no
+        ' rows exist for that year.
         cboYear.Text = Now.Year
     End Sub
     Private Sub LoadStaff()
@@ -131,8 +131,8 @@ Public Class StaffSalary
     End Sub
 
     ''' <summary>
-    ''' A month click needs both an employee row and a year, and it loads that month's saved figures
-    ''' into the boxes.
+    ''' A month click needs both an employee row and a year. It seeds that year as a grid click does
+    ''' (the year may have changed since) and loads that month's saved figures into the boxes.
     ''' </summary>
     Private Sub lstMonth_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstMonth.Click
         If GridView1.RowCount = 0 Then Exit Sub
@@ -141,7 +141,9 @@ Public Class StaffSalary
         Dim iRowHandle As Integer = ArrayToString(GridView1.GetSelectedRows)
 
         Dim EmployeeID As Integer = GridView1.GetRowCellValue(iRowHandle, GridView1.Columns.Item("ID"))
+        Dim EmployeeName As String = GridView1.GetRowCellValue(iRowHandle, GridView1.Columns.Item("UserName"))
 
+        CheckStaffRecordsExist(EmployeeID, EmployeeName, cboYear.Text)
         LoadStaffSalaryRecords(EmployeeID, cboYear.Text, lstMonth.SelectedValue)
 
     End Sub
@@ -168,8 +170,8 @@ Public Class StaffSalary
         soda.Fill(sds, "RECORDS")
 
         ' Rows(0) needs a matching row to exist. The row only exists once CheckStaffRecordsExist
-        ' has seeded that user and year. A NULL column turns into an empty string here, which the
-        ' calculations skip and DataValidate rejects at save.
+        ' has seeded that user and year (a grid or month click does). A NULL column turns into an
+        ' empty string here, which the calculations skip and DataValidate rejects at save.
         txtEmployee.Text = sds.Tables(0).Rows(0).Item("UserName").ToString
         cboWorkingDay.Text = sds.Tables(0).Rows(0).Item("WorkingDay").ToString
         txtWorkingHour.Text = sds.Tables(0).Rows(0).Item("WorkingHour").ToString
@@ -226,8 +228,6 @@ Public Class StaffSalary
             Return False
         End If
 
-        If IsNumeric(txtBasicSalary.Text) = False Then
-            MsgBox("Please Fill In Numeric", MsgBoxStyle.Exclamation)
         If IsNumeric(txtAmtWeekdayOT.Text) = False Then
             MsgBox("Please Fill In Numeric", MsgBoxStyle.Exclamation)
             txtAmtWeekdayOT.Focus()
@@ -246,6 +246,8 @@ Public Class StaffSalary
             Return False
         End If
 
+        If IsNumeric(txtBasicSalary.Text) = False Then
+            MsgBox("Please Fill In Numeric", MsgBoxStyle.Exclamation)
             txtBasicSalary.Focus()
             Return False
         End If
@@ -375,7 +377,8 @@ Public Class StaffSalary
         _OTPublicHolidayAmount = txtAmtPHOT.Text
 
         ' The month saved is whatever lstMonth selects at the moment of saving, not necessarily
-        ' the month that was loaded.
+        ' the month that was loaded. Its year is seeded first, as it may have changed since.
+        CheckStaffRecordsExist(_UserID, _UserName, _Year)
         Call UPDATE2StaffSalary(_Year, _Month, _UserID, _UserName, _WorkingDay, _WorkingHour, _OTHour, _OTPaidByHour, _OTAmount, _BasicSalary, _StaffEPF, _IncomeTax, _SOCSO, _Allowance, _AllowanceOther, _Bonus, _Commision, _Claim, _OnLeaveDeduce, _CashAdvanced, _OtherDeduce, _GrossIncome, _TotalDeduction, _NetIncome, _OTWeekDayAmount, _OTWeekendAmount, _OTPublicHolidayAmount)
         MsgBox("Save Successfully", MsgBoxStyle.Information)
     End Sub
@@ -474,9 +477,8 @@ Public Class StaffSalary
         End With
 
 
-        ' The UPDATE only changes an existing row keyed by user, year and month. If the year was
-        ' never seeded through a grid click, it matches no row, and the message below still
-        ' reports success.
+        ' The UPDATE only changes an existing row keyed by user, year and month, so btnSave_Click
+        ' seeds the year before calling this.
         cmd.ExecuteNonQuery()
     End Sub
 

@@ -544,6 +544,23 @@ Public Class ReportRmaTests
     End Sub
 
     <Fact>
+    Public Sub PayrollYearChangedWithoutAGridClickIsLoadedAndSaved()
+        Harness.Start()
+        Dim ss = Open(Of StaffSalary)(Sub(m) m.btnPayroll.PerformClick())
+        ss.GridView1.FocusedRowHandle = GridValues(ss.GridView1, "UserName").IndexOf("ADMIN")
+        ClickOn(ss.GridView1)
+        ss.cboYear.Text = Now.Year + 1
+        ss.lstMonth.SelectedValue = 3
+        ClickOn(ss.lstMonth)
+        Assert.Equal("ADMIN", ss.txtEmployee.Text)
+        ss.txtBasicSalary.Text = "100"
+        ss.cboYear.Text = Now.Year + 2
+        ss.btnSave.PerformClick()
+        Assert.Equal(100D, CDec(Harness.Scalar("SELECT NetIncome FROM StaffSalary WHERE Month = 3 AND Year = " & Now.Year + 2)))
+        ss.Close()
+    End Sub
+
+    <Fact>
     Public Sub PayrollSaveWithABlankOTAmountAsksForANumber()
         Harness.Start()
         Dim ss = Open(Of StaffSalary)(Sub(m) m.btnPayroll.PerformClick())
