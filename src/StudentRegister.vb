@@ -17,8 +17,8 @@ Public Class StudentRegister
         LoadDataToLookUpEdit("SELECT ID, TName FROM Teacher WHERE Status = 1 ORDER BY TName", "ID", "TName", "Name", cboTeacher)
         cboDate.DateTime = Now
         ' btnAddToList writes ID, SubjectID, Category, SubjectName, Grade, TeacherID, TeacherName,
-        ' FeePerMonth, TTDate, DateFrom and PaymentDay into this table, so it must carry those
-        ' columns.
+        ' FeePerMonth, TTDate, DateFrom, DateTo, MonthCount and PaymentDay into this table, so it
+        ' must carry those columns.
         dtSubject = daSubject.GetRegisterTTByID(-1)
 
         ' The year lists cover only 2014 to 2100.
@@ -174,6 +174,11 @@ Public Class StudentRegister
         ' On save, the header date from cboDate is passed for every line, not this stored value.
         dtSubject.Rows(i)("TTDate") = cboDate.DateTime
         dtSubject.Rows(i)("DateFrom") = New Date(CInt(cboDateFromYear.Text), CInt(cboDateFromMonth.Text), CInt(cboDateFromDay.Text))
+        ' To stays empty (NULL) when no To date was picked.
+        If cboDateToYear.Text <> "" And cboDateToMonth.Text <> "" And cboDateToDay.Text <> "" Then
+            dtSubject.Rows(i)("DateTo") = New Date(CInt(cboDateToYear.Text), CInt(cboDateToMonth.Text), CInt(cboDateToDay.Text))
+        End If
+        dtSubject.Rows(i)("MonthCount") = Val(txtMonthCount.Text)
         dtSubject.Rows(i)("PaymentDay") = cboPaymentDay.Text
 
         GridControl1.DataSource = dtSubject
@@ -304,6 +309,8 @@ Public Class StudentRegister
                     FeePerMonth = dtSubject.Rows(i)("FeePerMonth").ToString
 
                     DateFrom = dtSubject.Rows(i)("DateFrom")
+                    DateTo = If(IsDBNull(dtSubject.Rows(i)("DateTo")), Nothing, dtSubject.Rows(i)("DateTo"))
+                    MonthCount = Val(dtSubject.Rows(i)("MonthCount").ToString)
                     PaymentDay = dtSubject.Rows(i)("PaymentDay")
                     CommissionSchool = daPaymentRecordas.CalculateTeacherCommision(TeacherID, CDbl(FeePerMonth))
 
@@ -339,6 +346,8 @@ Public Class StudentRegister
                     TeacherName = dtSubject.Rows(i)("TeacherName").ToString
                     FeePerMonth = dtSubject.Rows(i)("FeePerMonth").ToString
                     DateFrom = dtSubject.Rows(i)("DateFrom")
+                    DateTo = If(IsDBNull(dtSubject.Rows(i)("DateTo")), Nothing, dtSubject.Rows(i)("DateTo"))
+                    MonthCount = Val(dtSubject.Rows(i)("MonthCount").ToString)
                     PaymentDay = dtSubject.Rows(i)("PaymentDay")
 
                     daSubject.INSERT2TTDetailRegister(RegNo, StudentID, SubjectID, TeacherID, Category, SubjectName, Grade, TeacherName, FeePerMonth, TTDate, DateFrom, DateTo, MonthCount, PaymentDay)

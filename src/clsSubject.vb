@@ -182,6 +182,8 @@ Public Class clsSubject
             "FeePerMonth," & _
             "TTDate, " & _
             "DateFrom, " & _
+            "DateTo, " & _
+            "MonthCount, " & _
             "PaymentDay) " & _
             "VALUES ( " & _
                  "@RegCode, " & _
@@ -195,6 +197,8 @@ Public Class clsSubject
             "@FeePerMonth," & _
             "@TTDate, " & _
             "@DateFrom, " & _
+            "@DateTo, " & _
+            "@MonthCount, " & _
             "@PaymentDay) "
         BDTsql.CommandText = sqlupd
         BDTsql.Parameters.AddWithValue("@RegCode", RegCode)
@@ -208,6 +212,9 @@ Public Class clsSubject
         BDTsql.Parameters.AddWithValue("@FeePerMonth", FeePerMonth)
         BDTsql.Parameters.AddWithValue("@TTDate", TTDate)
         BDTsql.Parameters.AddWithValue("@DateFrom", DateFrom)
+        ' A line with no To date passes Nothing (the minimum date) and stores NULL.
+        BDTsql.Parameters.AddWithValue("@DateTo", IIf(DateTo = Nothing, DBNull.Value, DateTo))
+        BDTsql.Parameters.AddWithValue("@MonthCount", MonthCount)
         BDTsql.Parameters.AddWithValue("@PaymentDay", PaymentDay)
 
         If BDTsql.ExecuteNonQuery > 0 Then

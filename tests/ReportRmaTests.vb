@@ -498,6 +498,37 @@ Public Class ReportRmaTests
     End Sub
 
     <Fact>
+    Public Sub StudentRegisterKeepsTheToDateAndMonthCountThroughAnEdit()
+        Harness.Start()
+        Harness.Execute("INSERT INTO Teacher (TCategory, TName, Commision) VALUES ('TUITION', 'MS LEE', 10)")
+        Harness.Execute("INSERT INTO Subject (Category, SubjectName, Grade, FeePerMonth) VALUES ('TUITION', 'MATHS', 'F1', 80)")
+        Harness.Execute("INSERT INTO Customer (Category, Name, MobileNo, Address1, Address2, Address3, Address4) VALUES (4, 'DAVID', '0199', '', '', '', '')")
+        Dim sr = Open(Of StudentRegister)(Sub(m) m.btnStudentRegister.PerformClick())
+        sr.cboStudentName.EditValue = CInt(Harness.Scalar("SELECT ID FROM Customer WHERE Name = 'DAVID'"))
+        sr.cboCategory.Text = "TUITION"
+        sr.cboSubjectName.Text = "MATHS"
+        sr.cboGrade.Text = "F1"
+        sr.cboTeacher.EditValue = CInt(Harness.Scalar("SELECT ID FROM Teacher WHERE TName = 'MS LEE'"))
+        sr.cboDateFromYear.Text = "2025" : sr.cboDateFromMonth.Text = "1" : sr.cboDateFromDay.Text = "15"
+        sr.cboDateToYear.Text = "2025" : sr.cboDateToMonth.Text = "7" : sr.cboDateToDay.Text = "15"
+        Assert.Equal("6", sr.txtMonthCount.Text)
+        sr.btnAddToList.PerformClick()
+        sr.txtRegFee.Text = "0" : sr.txtDeposit.Text = "0" : sr.txtOtherFee.Text = "0"
+        sr.btnSave.PerformClick()
+        Dim reg = sr.txtRegNo.Text
+        sr.Close()
+        Dim saved = "SELECT DateTo, MonthCount FROM TTDetailRegister WHERE RegCode = '" & reg & "'"
+        Dim rr = Open(Of StudentRegisterRecords)(Sub(m) m.btnRegisterRecords.PerformClick())
+        rr.GridView1.FocusedRowHandle = GridValues(rr.GridView1, "MasterCode").IndexOf(reg)
+        rr.btnEdit.PerformClick()
+        SYVARO.My.MyProject.Forms.Main.MdiChildren.OfType(Of StudentRegister)().Last().btnSave.PerformClick()
+        rr.Close()
+        Dim row = Harness.Rows(saved).Rows(0)
+        Assert.Equal(New Date(2025, 7, 15), CDate(row("DateTo")))
+        Assert.Equal(6.0, CDbl(row("MonthCount")))
+    End Sub
+
+    <Fact>
     Public Sub EditAfterAddingASubjectLeavesTheSubjectShownBeforeAlone()
         Harness.Start()
         Dim sl = Open(Of SubjectList)(Sub(m) m.btnSubject.PerformClick())
