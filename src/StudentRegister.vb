@@ -147,8 +147,15 @@ Public Class StudentRegister
         End If
 
 
-        If cboDateFromYear.Text = "" Or cboDateFromMonth.Text = "" Or cboDateFromDay.Text = "" Then
+        ' The day lists offer 1 to 31 for every month, so a day past the month's end (31 with
+        ' month 4) is refused here rather than thrown by New Date below.
+        If cboDateFromYear.Text = "" Or cboDateFromMonth.Text = "" Or cboDateFromDay.Text = "" Or Not IsDate(cboDateFromYear.Text & "-" & cboDateFromMonth.Text & "-" & cboDateFromDay.Text) Then
             MsgBox("Please Select Date From", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+
+        If cboDateToYear.Text <> "" And cboDateToMonth.Text <> "" And cboDateToDay.Text <> "" And Not IsDate(cboDateToYear.Text & "-" & cboDateToMonth.Text & "-" & cboDateToDay.Text) Then
+            MsgBox("Please Select Date To", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
 
@@ -448,7 +455,8 @@ Public Class StudentRegister
         End If
 
         ' The day lists offer 1 to 31 for every month, so a day past the month's end, such as 31
-        ' with month 2, makes New Date throw ArgumentOutOfRangeException.
+        ' with month 2, is no date: Total Month is then left as it is.
+        If Not IsDate(cboDateFromYear.Text & "-" & cboDateFromMonth.Text & "-" & cboDateFromDay.Text) Or Not IsDate(cboDateToYear.Text & "-" & cboDateToMonth.Text & "-" & cboDateToDay.Text) Then Exit Sub
         txtMonthCount.Text = CalculateMonth(New Date(CInt(cboDateFromYear.Text), CInt(cboDateFromMonth.Text), CInt(cboDateFromDay.Text)), New Date(CInt(cboDateToYear.Text), CInt(cboDateToMonth.Text), CInt(cboDateToDay.Text)))
 
     End Sub

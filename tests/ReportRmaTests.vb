@@ -509,6 +509,9 @@ Public Class ReportRmaTests
         sr.cboSubjectName.Text = "MATHS"
         sr.cboGrade.Text = "F1"
         sr.cboTeacher.EditValue = CInt(Harness.Scalar("SELECT ID FROM Teacher WHERE TName = 'MS LEE'"))
+        sr.cboDateToYear.Text = "2025" : sr.cboDateToMonth.Text = "4" : sr.cboDateToDay.Text = "31"
+        sr.btnAddToList.PerformClick()
+        Assert.Contains("Please Select Date To", Harness.Messages)
         sr.cboDateFromYear.Text = "2025" : sr.cboDateFromMonth.Text = "1" : sr.cboDateFromDay.Text = "15"
         sr.cboDateToYear.Text = "2025" : sr.cboDateToMonth.Text = "7" : sr.cboDateToDay.Text = "15"
         Assert.Equal("6", sr.txtMonthCount.Text)
