@@ -203,8 +203,8 @@ Public Class ReportManager
         Return True
 
     End Function
-    Sub DoWork()
-        If (SaveReport(cboFileName.Text, cboReportCategory.EditValue, txtReportName.Text)) Then
+    Sub DoWork(ByVal FileName As String, ByVal Category As Object, ByVal ReportName As String)
+        If (SaveReport(FileName, Category, ReportName)) Then
             Me.Invoke(New MethodInvoker(Sub() MsgBox("Saved", MsgBoxStyle.Information)))
             ' DoWork runs on the worker thread started in btnSave_Click, so its message boxes are shown
             ' on the form's thread through Invoke, and the grid refresh and the field reset are
@@ -229,8 +229,10 @@ Public Class ReportManager
             Exit Sub
         End If
         ' The file read and the insert run off the form's thread. The result message and the
-        ' refresh come from DoWork.
-        Dim td As New System.Threading.Thread(AddressOf DoWork)
+        ' refresh come from DoWork. The fields are read here, on the form's thread, so the values
+        ' saved are the ones just validated.
+        Dim FileName As String = cboFileName.Text, Category As Object = cboReportCategory.EditValue, ReportName As String = txtReportName.Text
+        Dim td As New System.Threading.Thread(Sub() DoWork(FileName, Category, ReportName))
         td.Start()
 
     End Sub

@@ -184,6 +184,22 @@ Public Class ReportRmaTests
     End Sub
 
     <Fact>
+    Public Sub ReportLayoutIsSavedUnderTheNameCheckedWhenSaveWasPressed()
+        Harness.Start()
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".repx")
+        IO.File.WriteAllText(file, "<XtraReport Name=""BILL"" />")
+        Dim rm = Open(Of ReportManager)(Sub(m) m.btnReportManager.PerformClick())
+        rm.cboReportCategory.EditValue = 1
+        rm.txtReportName.Text = "MY BILL"
+        rm.cboFileName.Text = file
+        rm.btnSave.PerformClick()
+        rm.txtReportName.Text = "NEXT BILL" ' the next name, typed while the first one saves
+        Harness.WaitFor(Function() rm.GridView1.RowCount = 1)
+        Assert.Equal({"MY BILL"}, GridValues(rm.GridView1, "ReportName"))
+        rm.Close()
+    End Sub
+
+    <Fact>
     Public Sub ReportsShowTheDaysSale()
         Harness.Start()
         AddBarcodeItems("A001")
