@@ -238,22 +238,27 @@ Public Class CustomerList
         sqldata.Fill(loDS, "RECORDS")
 
         ' RowCount counts only rows left after the find panel and auto filter, so only those rows
-        ' are printed, in grid order.
-        For I As Integer = 0 To Me.GridView1.RowCount - 1
-            loDS.Tables(0).Rows.Add()
-            loDS.Tables(0).Rows(I)("Category") = Me.GridView1.GetRowCellValue(I, Me.GridView1.Columns("Category"))
-            loDS.Tables(0).Rows(I)("CustomerCategory") = Me.GridView1.GetRowCellValue(I, Me.GridView1.Columns("CustomerCategory"))
-            loDS.Tables(0).Rows(I)("MemberCardNo") = Me.GridView1.GetRowCellValue(I, Me.GridView1.Columns("MemberCardNo"))
-            loDS.Tables(0).Rows(I)("Name") = Me.GridView1.GetRowCellValue(I, Me.GridView1.Columns("Name"))
-            loDS.Tables(0).Rows(I)("ContactPerson") = Me.GridView1.GetRowCellValue(I, Me.GridView1.Columns("ContactPerson"))
-            loDS.Tables(0).Rows(I)("BranchName") = Me.GridView1.GetRowCellValue(I, Me.GridView1.Columns("BranchName"))
-            loDS.Tables(0).Rows(I)("Telephone") = Me.GridView1.GetRowCellValue(I, Me.GridView1.Columns("Telephone"))
-            loDS.Tables(0).Rows(I)("MobileNo") = Me.GridView1.GetRowCellValue(I, Me.GridView1.Columns("MobileNo"))
+        ' are printed, in grid order. The grid belongs to the form's thread, so its count and each
+        ' row are read there, through Invoke.
+        Dim RowCount, I As Integer
+        Me.Invoke(New MethodInvoker(Sub() RowCount = Me.GridView1.RowCount))
+        For I = 0 To RowCount - 1
+            Me.Invoke(New MethodInvoker(Sub()
+                loDS.Tables(0).Rows.Add()
+                loDS.Tables(0).Rows(I)("Category") = Me.GridView1.GetRowCellValue(I, Me.GridView1.Columns("Category"))
+                loDS.Tables(0).Rows(I)("CustomerCategory") = Me.GridView1.GetRowCellValue(I, Me.GridView1.Columns("CustomerCategory"))
+                loDS.Tables(0).Rows(I)("MemberCardNo") = Me.GridView1.GetRowCellValue(I, Me.GridView1.Columns("MemberCardNo"))
+                loDS.Tables(0).Rows(I)("Name") = Me.GridView1.GetRowCellValue(I, Me.GridView1.Columns("Name"))
+                loDS.Tables(0).Rows(I)("ContactPerson") = Me.GridView1.GetRowCellValue(I, Me.GridView1.Columns("ContactPerson"))
+                loDS.Tables(0).Rows(I)("BranchName") = Me.GridView1.GetRowCellValue(I, Me.GridView1.Columns("BranchName"))
+                loDS.Tables(0).Rows(I)("Telephone") = Me.GridView1.GetRowCellValue(I, Me.GridView1.Columns("Telephone"))
+                loDS.Tables(0).Rows(I)("MobileNo") = Me.GridView1.GetRowCellValue(I, Me.GridView1.Columns("MobileNo"))
 
-            loDS.Tables(0).Rows(I)("Email") = Me.GridView1.GetRowCellValue(I, Me.GridView1.Columns("Email"))
-            loDS.Tables(0).Rows(I)("Address1") = Me.GridView1.GetRowCellValue(I, Me.GridView1.Columns("Address1"))
-            loDS.Tables(0).Rows(I)("Address2") = Me.GridView1.GetRowCellValue(I, Me.GridView1.Columns("Address2"))
-            loDS.Tables(0).Rows(I)("Address3") = Me.GridView1.GetRowCellValue(I, Me.GridView1.Columns("Address3"))
+                loDS.Tables(0).Rows(I)("Email") = Me.GridView1.GetRowCellValue(I, Me.GridView1.Columns("Email"))
+                loDS.Tables(0).Rows(I)("Address1") = Me.GridView1.GetRowCellValue(I, Me.GridView1.Columns("Address1"))
+                loDS.Tables(0).Rows(I)("Address2") = Me.GridView1.GetRowCellValue(I, Me.GridView1.Columns("Address2"))
+                loDS.Tables(0).Rows(I)("Address3") = Me.GridView1.GetRowCellValue(I, Me.GridView1.Columns("Address3"))
+            End Sub))
             System.Threading.Thread.Sleep(50)
             ' For an EventHandler, Control.BeginInvoke passes a single argument as sender, so ShowProgress
             ' reads the new bar position from sender. I + 1 reaches the bar's Maximum, set to

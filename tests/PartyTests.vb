@@ -128,6 +128,30 @@ Public Class PartyTests
     End Sub
 
     <Fact>
+    Public Sub PrintAddressLabelsAChangedRowWhole()
+        Harness.Start()
+        Harness.Execute("INSERT INTO Customer (Name, Address1) VALUES ('ANN', '1 ANN ROAD')")
+        SYVARO.My.MySettings.Default.moZenbetor = True ' Print Address shown
+        Dim list As New CustomerList
+        list.Show()
+        SYVARO.My.MySettings.Default.moZenbetor = False
+        Dim printed As New List(Of String)
+        Harness.OnDialog(Of CommonPrint)(Sub(p)
+                                             printed.AddRange(p.ds.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) r("Name").ToString() & "/" & r("Address1").ToString()))
+                                             p.Close()
+                                         End Sub)
+        Dim ann = CType(list.GridControl1.DataSource, DataTable).Select("Name = 'ANN'")(0)
+        list.btnPrintAddress.PerformClick()
+        ' While the labels are made, the form's thread moves ANN: her name, then (a second later) her address.
+        ann("Name") = "ANNA"
+        Threading.Thread.Sleep(1000)
+        ann("Address1") = "2 ANNA ROAD"
+        Harness.WaitFor(Function() printed.Count > 0)
+        Assert.DoesNotContain("ANNA/1 ANN ROAD", printed) ' half moved
+        list.Close()
+    End Sub
+
+    <Fact>
     Public Sub SupplierIsAddedAndListed()
         Harness.Start()
         moPublicValue.CurrBrandID = New clsCompanyProfile().GetBranchID() ' as Main's start does after Login
