@@ -72,7 +72,7 @@ Public Class FirstDBUpdate
         ReDim bytData((Convert.ToInt32(oStream.Length) - 1))
         oStream.Read(bytData, 0, bytData.Length)
         oStream.Close()
-        fsStream = New System.IO.FileStream(UpdateDBFileName, IO.FileMode.Create, System.IO.FileAccess.Write)
+        fsStream = New System.IO.FileStream(Application.StartupPath + "\" + UpdateDBFileName, IO.FileMode.Create, System.IO.FileAccess.Write)
         fsStream.Write(bytData, 0, bytData.Length)
         fsStream.Close()
     End Sub

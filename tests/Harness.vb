@@ -171,7 +171,7 @@ Public Module Harness
     ''' <summary>Runs the program's first-start path on the new, empty database: the schema
     ''' (HotFix.xml) through FirstDBUpdate, as Main's start opens it.</summary>
     Private Sub CreateSchema()
-        ' FirstDBUpdate writes the script into the working folder and reads it from StartupPath.
+        ' The program starts in its own folder; FirstDBUpdate writes and reads the script there (StartupPath).
         Directory.SetCurrentDirectory(Application.StartupPath)
         Dim f As New FirstDBUpdate
         f.Show()

@@ -20,6 +20,25 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub FirstStartFromAnotherFolderMakesTheSchema()
+        Harness.Start()
+        IO.File.Delete(IO.Path.Combine(Application.StartupPath, moUpdate.UpdateDBFileName))
+        IO.Directory.SetCurrentDirectory(IO.Path.GetTempPath())
+        Try
+            moNetwork.gCnnPCE = New SqlClient.SqlConnection(Harness.ConnectionString.Replace("IXTAVEL", "FRESH"))
+            moNetwork.gCnnPCE.Open()
+            Dim f As New FirstDBUpdate
+            f.Show()
+            f.btnUpdate.PerformClick()
+            Harness.WaitFor(Function() f.btnUpdate.Text = "Close", 60)
+            f.Close()
+            Assert.Equal(CStr(moUpdateScript.CurrentDBVersion_int), CStr(moPublicFunction.GetDBVersion_int()))
+        Finally
+            IO.Directory.SetCurrentDirectory(Application.StartupPath)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub WrongPasswordIsRefused()
         Harness.Start()
         moPublicValue.CurrUserName = ""
