@@ -102,6 +102,7 @@ Public Class FirstDBUpdate
             ' The line number travels as the sender argument to ShowProgress.
             Me.BeginInvoke(New EventHandler(AddressOf ShowProgress), i)
         Loop
+        oReader.Close()
 
 
         ' There is no WHERE clause, so every row of Version is set.
