@@ -6,6 +6,7 @@ Imports System.Threading
 
 Public Class DBUpdate
     Public RevoUpdate As Boolean = False
+    Private UpdateFailed As Boolean = False
 
     Private Sub DBUpdate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
@@ -95,6 +96,7 @@ Public Class DBUpdate
             ' sent to the server.
             If lsTemp = "GO" Then
                 MyExecuteSql(lsSQL)
+                If UpdateFailed Then Exit While
                 Thread.Sleep(10)
                 lsSQL = ""
             Else
@@ -109,6 +111,7 @@ Public Class DBUpdate
             Me.BeginInvoke(New EventHandler(AddressOf ShowProgress), lnCount)
         End While
         sr.Close()
+        If UpdateFailed Then Exit Sub
 
         Dim sUPDATE_str As String
         ' There is no WHERE clause, so every row of Version is updated.
@@ -150,8 +153,11 @@ Public Class DBUpdate
         Try
             dbCommand.ExecuteNonQuery()
         Catch ex As Exception
+            ' Shows the failing SQL with the error, then closes the form on its own thread; DoWork
+            ' stops there.
             Me.Invoke(New MethodInvoker(Sub() MsgBox(Sql & " - " & ex.Message, MsgBoxStyle.Exclamation)))
-            Me.Close()
+            Me.Invoke(New MethodInvoker(AddressOf Close))
+            UpdateFailed = True
         Finally
         End Try
     End Sub

@@ -4,6 +4,7 @@
 ''' </summary>
 Public Class FirstDBUpdate
     Public RevoUpdate As Boolean = False
+    Private UpdateFailed As Boolean = False
     Private Sub FirstDBUpdate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Try
@@ -91,6 +92,7 @@ Public Class FirstDBUpdate
             ' executed.
             If MyLine = "GO" Then
                 MyExecuteSql(str3)
+                If UpdateFailed Then Exit Do
                 System.Threading.Thread.Sleep(10)
                 str3 = ""
             Else
@@ -103,6 +105,7 @@ Public Class FirstDBUpdate
             Me.BeginInvoke(New EventHandler(AddressOf ShowProgress), i)
         Loop
         oReader.Close()
+        If UpdateFailed Then Exit Sub
 
 
         ' There is no WHERE clause, so every row of Version is set.
@@ -138,9 +141,11 @@ Public Class FirstDBUpdate
         Try
             cmd.ExecuteNonQuery()
         Catch ex As Exception
-            ' Shows the failing SQL with the error, then closes the form.
+            ' Shows the failing SQL with the error, then closes the form on its own thread; DoWork
+            ' stops there.
             Me.Invoke(New MethodInvoker(Sub() MsgBox(Sql & " - " & ex.Message, MsgBoxStyle.Exclamation)))
-            Me.Close()
+            Me.Invoke(New MethodInvoker(AddressOf Close))
+            UpdateFailed = True
         Finally
         End Try
 

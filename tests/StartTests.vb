@@ -39,6 +39,18 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub UpdateStopsAndClosesOnAFailedBatch()
+        Harness.Start()
+        Dim f As New DBUpdate
+        f.Show()
+        f.btnUpdate.PerformClick()
+        Harness.WaitFor(Function() f.IsDisposed, 60)
+        Threading.Thread.Sleep(500)
+        Application.DoEvents()
+        Assert.Contains("CREATE TABLE [dbo].[Version]", Assert.Single(Harness.Messages, Function(m) m.Contains("CREATE TABLE")))
+    End Sub
+
+    <Fact>
     Public Sub WrongPasswordIsRefused()
         Harness.Start()
         moPublicValue.CurrUserName = ""
