@@ -100,9 +100,8 @@ Public Class DBUpdate
                 Thread.Sleep(10)
                 lsSQL = ""
             Else
-                ' Lines are joined with a space rather than a line break, so each batch runs as a
-                ' single line.
-                lsSQL = lsSQL & " " & lsTemp
+                ' Lines are joined with a line break, so a -- comment ends with its line.
+                lsSQL = lsSQL & vbCrLf & lsTemp
             End If
 
             lnCount += 1

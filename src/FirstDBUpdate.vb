@@ -96,8 +96,8 @@ Public Class FirstDBUpdate
                 System.Threading.Thread.Sleep(10)
                 str3 = ""
             Else
-                ' Lines are joined with a space, not a newline.
-                str3 = str3 + " " + MyLine
+                ' Lines are joined with a line break, so a -- comment ends with its line.
+                str3 = str3 + vbCrLf + MyLine
             End If
 
             i = i + 1
