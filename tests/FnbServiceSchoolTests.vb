@@ -72,7 +72,8 @@ Public Class FnbServiceSchoolTests
         Assert.Equal({due, due}, {toPay, received})
         Assert.Equal(30.5D, CDec(Harness.Scalar("SELECT NetAmount FROM TTMaster WHERE Category = 'SALES ORDER'")))
 
-        ' A table order parked with no member opens again from the bills with its lines.
+        ' A table order parked with no member, an item note and an order note opens again from
+        ' the bills with its lines and notes.
         Dim tm As New TableManager
         tm.Show()
         tm.btnNew.PerformClick()
@@ -84,6 +85,16 @@ Public Class FnbServiceSchoolTests
         Harness.OnDialog(Of FNB)(Sub(f)
                                      f.txtBarcode.Text = "8880002"
                                      PressKey(f.txtBarcode, Keys.Enter)
+                                     Harness.OnDialog(Of FNB_ItemNote)(Sub(n)
+                                                                           n.txtNote.Text = "NO ICE"
+                                                                           n.btnOK.PerformClick()
+                                                                       End Sub)
+                                     f.btnDesc.PerformClick()
+                                     Harness.OnDialog(Of FNB_Note)(Sub(n)
+                                                                       n.txtNote.Text = "BIRTHDAY"
+                                                                       n.btnOK.PerformClick()
+                                                                   End Sub)
+                                     f.btnAddNOte.PerformClick()
                                      f.btnPark.PerformClick()
                                  End Sub)
         Dim map As New FnB_Table ' FnBMenu: Dining In
@@ -92,9 +103,10 @@ Public Class FnbServiceSchoolTests
         map.btnItem01.PerformClick()
         ' The busy table's order reopens with its totals, takes two lines, one at Qty 2 and one
         ' deleted again, and is parked again.
-        Dim reopened As String = Nothing, subTotal As String = Nothing
+        Dim reopened As String = Nothing, subTotal As String = Nothing, notes As String = Nothing
         Harness.OnDialog(Of FNB)(Sub(f)
                                      reopened = f.lblTOPay.Text
+                                     notes = GridValues(f.GridView1, "ItemDesc")(0) & "/" & f.txtNote.Text
                                      For Each code In {"8880001", "8880002"}
                                          f.txtBarcode.Text = code
                                          PressKey(f.txtBarcode, Keys.Enter)
@@ -114,6 +126,7 @@ Public Class FnbServiceSchoolTests
         map.btnItem01.PerformClick()
         map.Close()
         Assert.Contains("20.00", reopened)
+        Assert.Equal("NO ICE/BIRTHDAY", notes)
         Assert.Equal("21.00 61.00", subTotal)
         Assert.Equal("BUSY", Harness.Scalar("SELECT TableStatus FROM TableList"))
         Dim lines As List(Of String) = Nothing
@@ -129,6 +142,7 @@ Public Class FnbServiceSchoolTests
         bills.btnOpen.PerformClick()
         Assert.Equal({"ITEM A002", "ITEM A001"}, lines)
         Assert.Contains("41.00", reopened)
+        Assert.Equal({"NO ICE", "BIRTHDAY"}, Harness.Rows("SELECT d.ItemDesc, m.PaymentInfo FROM TTDetail d JOIN TTMaster m ON m.MasterCode = d.MasterCode WHERE m.TableNo = 'T1' AND d.ItemCode = 'A002'").Rows(0).ItemArray.Select(Function(v) v.ToString()))
         bills.Close()
         menu.Close()
 
@@ -148,48 +162,6 @@ Public Class FnbServiceSchoolTests
         map.Show()
         Assert.Equal("", map.btnItem02.Text)
         map.Close()
-    End Sub
-
-    <Fact>
-    Public Sub FnbItemAndOrderNotesAreParkedAndReopen()
-        Harness.Start()
-        PosTests.AddItemWithBarcode("A001", 10.5D, "8880001")
-        Dim tm As New TableManager
-        tm.Show()
-        tm.btnNew.PerformClick()
-        tm.txtTableNo.Text = "T1"
-        tm.txtMaxPax.Text = "4"
-        tm.txtSeqNo.Text = "1"
-        tm.btnSave.PerformClick()
-        tm.Close()
-        Harness.OnDialog(Of FNB)(Sub(f)
-                                     f.txtBarcode.Text = "8880001"
-                                     PressKey(f.txtBarcode, Keys.Enter)
-                                     Harness.OnDialog(Of FNB_ItemNote)(Sub(n)
-                                                                           n.txtNote.Text = "NO ICE"
-                                                                           n.btnOK.PerformClick()
-                                                                       End Sub)
-                                     f.btnDesc.PerformClick()
-                                     Harness.OnDialog(Of FNB_Note)(Sub(n)
-                                                                       n.txtNote.Text = "BIRTHDAY"
-                                                                       n.btnOK.PerformClick()
-                                                                   End Sub)
-                                     f.btnAddNOte.PerformClick()
-                                     f.btnPark.PerformClick()
-                                 End Sub)
-        Dim map As New FnB_Table
-        map.Category = "ORDER"
-        map.Show()
-        map.btnItem01.PerformClick()
-        Dim shown As String = Nothing
-        Harness.OnDialog(Of FNB)(Sub(f)
-                                     shown = GridValues(f.GridView1, "ItemDesc")(0) & "/" & f.txtNote.Text
-                                     f.Close()
-                                 End Sub)
-        map.btnItem01.PerformClick()
-        map.Close()
-        Assert.Equal("NO ICE/BIRTHDAY", shown)
-        Assert.Equal("NO ICE", Harness.Scalar("SELECT ItemDesc FROM TTDetail"))
     End Sub
 
     <Fact>
