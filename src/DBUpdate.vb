@@ -48,6 +48,10 @@ Public Class DBUpdate
                 sr.Close()
 
 
+                ' The pre-update version is read before the worker starts, as both use gCnnPCE; it
+                ' shows until OnWorkDone replaces it.
+                lblCurrentVersion.Text = moPublicFunction.GetDBVersion_int
+
                 Dim trdInitialize As New Thread(New ThreadStart(AddressOf DoWork))
                 trdInitialize.Start()
 
@@ -55,10 +59,6 @@ Public Class DBUpdate
             Case "Close"
                 Me.Close()
         End Select
-
-        ' This runs as soon as the thread starts, so it shows the pre-update version until OnWorkDone
-        ' replaces it.
-        lblCurrentVersion.Text = moPublicFunction.GetDBVersion_int
 
     End Sub
 
