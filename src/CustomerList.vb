@@ -265,7 +265,8 @@ Public Class CustomerList
             ' RowCount, on the last row.
             Me.BeginInvoke(New EventHandler(AddressOf ShowProgress), I + 1)
         Next
-        Dim Frm As New CommonPrint
+        ' The print form is made on the form's thread too, as WinForms controls must be.
+        Dim Frm As CommonPrint = Me.Invoke(New Func(Of CommonPrint)(Function() New CommonPrint))
         Frm.ReportCategory = ReportCategory.CustomerLabel
         Frm.ds = loDS
         Me.Invoke(New MethodInvoker(Sub() Frm.ShowDialog()))
