@@ -703,7 +703,7 @@ Public Class StaffSalary
         Call CalCulateToTalEarning()
     End Sub
 
-    Private Sub txtOTAmount_EditValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtOTAmount.EditValueChanged
+    Private Sub txtOTAmount_EditValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtOTAmount.EditValueChanged, txtAmtWeekdayOT.EditValueChanged, txtAmtWeekendOT.EditValueChanged, txtAmtPHOT.EditValueChanged
         Call CalCulateToTalEarning()
     End Sub
 

@@ -580,16 +580,17 @@ Public Class ReportRmaTests
         ss.txtOTHour.Text = "10"
         ss.txtOTPaidRate.Text = "12.5"
         ss.txtKWSP.Text = "220"
+        ss.txtAmtWeekdayOT.Text = "50"
         Assert.Equal("125", ss.txtOTAmount.Text)
         ss.btnSave.PerformClick()
         Dim row = Harness.Rows("SELECT GrossIncome, NetIncome FROM StaffSalary WHERE Month = 3").Rows(0)
-        Assert.Equal(2125D, CDec(row("GrossIncome")))
-        Assert.Equal(1905D, CDec(row("NetIncome")))
+        Assert.Equal(2175D, CDec(row("GrossIncome")))
+        Assert.Equal(1955D, CDec(row("NetIncome")))
         ss.lstMonth.SelectedValue = 4
         ClickOn(ss.lstMonth)
         ss.btnCopyFromLastMonth.PerformClick()
         ss.btnSave.PerformClick()
-        Assert.Equal(1905D, CDec(Harness.Scalar("SELECT NetIncome FROM StaffSalary WHERE Month = 4")))
+        Assert.Equal(1955D, CDec(Harness.Scalar("SELECT NetIncome FROM StaffSalary WHERE Month = 4")))
         ss.Close()
     End Sub
 
