@@ -210,6 +210,12 @@ Public Class StaffSalary
     ''' </summary>
     Private Function DataValidate() As Boolean
 
+        If lstMonth.SelectedIndex = -1 Then
+            MsgBox("Please Select Month", MsgBoxStyle.Exclamation)
+            lstMonth.Focus()
+            Return False
+        End If
+
         If IsNumeric(txtOTHour.Text) = False Then
             MsgBox("Please Fill In Numeric", MsgBoxStyle.Exclamation)
             txtOTHour.Focus()

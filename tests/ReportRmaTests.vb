@@ -591,6 +591,9 @@ Public Class ReportRmaTests
         ss.btnCopyFromLastMonth.PerformClick()
         ss.btnSave.PerformClick()
         Assert.Equal(1955D, CDec(Harness.Scalar("SELECT NetIncome FROM StaffSalary WHERE Month = 4")))
+        ss.lstMonth.SelectedIndex = -1
+        ss.btnSave.PerformClick()
+        Assert.Contains("Please Select Month", Harness.Messages)
         ss.Close()
     End Sub
 
