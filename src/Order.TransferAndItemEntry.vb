@@ -16,6 +16,10 @@ Partial Public Class Order
         If Transferred = 1 Then
             MsgBox("This Sales Order Already Transfer To Cash Sales", MsgBoxStyle.Exclamation)
         Else
+            If DataValidate() = False Then
+                Exit Sub
+            End If
+
             If MsgBox("Are You Sure Want to Transfer ?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
                 Exit Sub
             End If
@@ -100,8 +104,7 @@ Partial Public Class Order
                     dtFrame = daItem.GetItemByBarcode(txtFrame.Text)
 
                     yItemType = 1
-                    ' The barcode must match at least one item. An empty result throws here, after
-                    ' the header, points and any earlier detail lines are already written.
+                    ' DataValidate has already checked that the barcode matches an item.
                     yItemID = dtFrame.Rows(0)("ID")
                     yItemCode = dtFrame.Rows(0)("ItemCode")
                     yItemName = dtFrame.Rows(0)("ItemName")
@@ -257,6 +260,19 @@ Partial Public Class Order
         End If
 
     End Sub
+
+    Private Function DataValidate() As Boolean
+        ' Each filled item box must hold the barcode of an active item, checked before the bill
+        ' header is written.
+        For Each txtItem As DevExpress.XtraEditors.TextEdit In New DevExpress.XtraEditors.TextEdit() {txtFrame, txtLense, txtContactLenses, txtOtherItem}
+            If txtItem.Text <> "" AndAlso daItem.GetItemByBarcode(txtItem.Text).Rows.Count = 0 Then
+                MsgBox("No Item Found For Barcode " & txtItem.Text, MsgBoxStyle.Exclamation)
+                Return False
+            End If
+        Next
+
+        Return True
+    End Function
 
     Private Sub txtPriceContactLense_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPriceContactLense.EditValueChanged
         CalculateBalance()

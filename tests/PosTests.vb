@@ -111,12 +111,18 @@ Public Class PosTests
                                        o.txtAddress1.Text = "1 JALAN"
                                        o.txtPriceFrame.Text = "100"
                                        o.btnSave2.PerformClick()
+                                       o.txtFrame.Text = "NOPE" ' a typed frame barcode that matches no item
+                                       o.btnTransferToCashSales.PerformClick()
+                                       o.txtFrame.Text = "8880001"
                                        o.btnTransferToCashSales.PerformClick()
                                        o.Close()
                                    End Sub)
         m.btnSalesOrder.PerformClick()
+        Assert.Empty(Harness.DialogErrors)
+        Assert.Contains("No Item Found For Barcode NOPE", Harness.Messages)
         Assert.Equal(1, CInt(Harness.Scalar("SELECT Transfered FROM Orders WHERE SONo = '" & code & "'")))
         Assert.Equal(code, CStr(Harness.Scalar("SELECT OrderNo FROM TTMaster WHERE Category = 'CASH BILL'")))
+        Assert.Equal(1, CInt(Harness.Scalar("SELECT COUNT(*) FROM TTDetail WHERE ItemCode = 'A001'")))
         SYVARO.My.MyProject.Forms.Main = Nothing
     End Sub
     <Fact>
