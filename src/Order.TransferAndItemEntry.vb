@@ -446,12 +446,14 @@ Partial Public Class Order
             txtEmail.Text = dtResult.Rows(0)("Email").ToString
             txtRemark.Text = dtResult.Rows(0)("Remarks").ToString
             ' Same year-2999 rule as in btnLoadCustomer_Click. Unlike that method, this path does
-            ' not set CustomerID or load a prescription.
+            ' not load a prescription.
             If CDate(dtResult.Rows(0)("DOB")).Year <> 2999 Then
                 cboYear.Text = CDate(dtResult.Rows(0)("DOB")).Year
                 cboMonth.Text = CDate(dtResult.Rows(0)("DOB")).Month
                 cboDay.Text = CDate(dtResult.Rows(0)("DOB")).Day
             End If
+
+            Me.CustomerID = dtResult.Rows(0)("ID")
 
         End If
 

@@ -98,6 +98,8 @@ Public Class PosTests
     Public Sub SalesOrderKeepsItsCodeWhenAnItemIsPicked()
         Harness.Start()
         AddItemWithBarcode("A001", 10.5D, "8880001")
+        AddMember("C001", "CAROL")
+        Dim carol = CInt(Harness.Scalar("SELECT ID FROM Customer WHERE MemberCardNo = 'C001'"))
         Harness.OnDialog(Of Login)(Sub(l) Harness.SignInOn(l, "ADMIN", "ADMIN"))
         SYVARO.My.MyProject.Forms.Main = Nothing
         Dim m = SYVARO.My.MyProject.Forms.Main
@@ -106,7 +108,8 @@ Public Class PosTests
         Harness.OnDialog(Of Order)(Sub(o)
                                        code = o.txtCode.Text
                                        o.cboItem.EditValue = ItemID("A001")
-                                       o.txtName.Text = "CAROL"
+                                       o.txtMemberCardNo.Text = "C001" ' the customer by member card
+                                       PressKey(o.txtMemberCardNo, Keys.Enter)
                                        o.txtICNo.Text = "800101015555"
                                        o.txtAddress1.Text = "1 JALAN"
                                        o.txtPriceFrame.Text = "100"
@@ -122,6 +125,7 @@ Public Class PosTests
         Assert.Contains("No Item Found For Barcode NOPE", Harness.Messages)
         Assert.Equal(1, CInt(Harness.Scalar("SELECT Transfered FROM Orders WHERE SONo = '" & code & "'")))
         Assert.Equal(code, CStr(Harness.Scalar("SELECT OrderNo FROM TTMaster WHERE Category = 'CASH BILL'")))
+        Assert.Equal(carol, CInt(Harness.Scalar("SELECT CustomerID FROM TTMaster WHERE Category = 'CASH BILL'")))
         Assert.Equal(1, CInt(Harness.Scalar("SELECT COUNT(*) FROM TTDetail WHERE ItemCode = 'A001'")))
         SYVARO.My.MyProject.Forms.Main = Nothing
     End Sub
