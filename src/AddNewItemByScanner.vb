@@ -51,8 +51,11 @@ Public Class AddNewItemByScanner
             lblRemarks.Text = dt.Rows(0)("Remarks").ToString
             lblUnitPrice.Text = dt.Rows(0)("UnitPrice").ToString
             lblStockBalance.Text = dt.Rows(0)("BalanceQty").ToString
-            ' Subtotal starts at the unit price, which matches the designer defaults of quantity 1
-            ' and zero discount.
+            ' Quantity and discount go back to the designer defaults of 1 and zero, so the
+            ' subtotal starts at the unit price.
+            txtQuantity.Text = "1"
+            txtDiscountAmount.Text = "0"
+            txtDiscountRate.Text = "0"
             txtSubTotal.Text = dt.Rows(0)("UnitPrice").ToString
 
             Try

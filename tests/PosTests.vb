@@ -143,4 +143,20 @@ Public Class PosTests
         Assert.Equal(9.45, CDbl(pos.lblNetAmount.Text))
         pos.Close()
     End Sub
+    <Fact>
+    Public Sub NextScannedItemStartsAtQuantityOneWithNoDiscount()
+        Harness.Start()
+        AddItemWithBarcode("A001", 10.5D, "8880001")
+        AddItemWithBarcode("A002", 20D, "8880002")
+        Dim f As New AddNewItemByScanner
+        f.Show()
+        f.txtBarcode.Text = "8880001"
+        PressKey(f.txtBarcode, Keys.Enter)
+        f.txtQuantity.Text = "3"
+        f.txtDiscountAmount.Text = "2"
+        f.txtBarcode.Text = "8880002"
+        PressKey(f.txtBarcode, Keys.Enter)
+        Assert.Equal({"1", "0", "20"}, {f.txtQuantity.Text, f.txtDiscountAmount.Text, CDec(f.txtSubTotal.Text).ToString("0.##")})
+        f.Close()
+    End Sub
 End Class
