@@ -490,6 +490,10 @@ Public Class StaffSalary
 
     Private Sub btnCopyFromLastMonth_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopyFromLastMonth.Click
         If GridView1.RowCount = 0 Then Exit Sub
+        If lstMonth.SelectedIndex = -1 Then
+            MsgBox("Please Select Month", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
 
         Dim iRowHandle As Integer = ArrayToString(GridView1.GetSelectedRows)
 
@@ -497,8 +501,7 @@ Public Class StaffSalary
         Dim EmployeeName As String = GridView1.GetRowCellValue(iRowHandle, GridView1.Columns.Item("UserName"))
 
         ' Month arithmetic goes through DateTime so January rolls back to December of the year
-        ' before, e.g. 2014-01-01 AddMonths(-1) gives Year 2013, Month 12. A month must be
-        ' selected, because month 0 is outside the DateTime range.
+        ' before, e.g. 2014-01-01 AddMonths(-1) gives Year 2013, Month 12.
         Dim firstOfMonth As New DateTime(CInt(cboYear.Text), CInt(lstMonth.SelectedValue), 1)
         Dim mdate As DateTime
         mdate = firstOfMonth.AddMonths(-1)

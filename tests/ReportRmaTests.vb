@@ -592,8 +592,9 @@ Public Class ReportRmaTests
         ss.btnSave.PerformClick()
         Assert.Equal(1955D, CDec(Harness.Scalar("SELECT NetIncome FROM StaffSalary WHERE Month = 4")))
         ss.lstMonth.SelectedIndex = -1
+        ss.btnCopyFromLastMonth.PerformClick()
         ss.btnSave.PerformClick()
-        Assert.Contains("Please Select Month", Harness.Messages)
+        Assert.Equal(2, Harness.Messages.FindAll(Function(m) m = "Please Select Month").Count)
         ss.Close()
     End Sub
 
