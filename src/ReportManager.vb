@@ -331,6 +331,7 @@ Public Class ReportManager
                 If RepFileArr Is Nothing Then
                     MsgBox("Fail to Extract", MsgBoxStyle.Information)
                 Else
+                    If File.Exists(NewFileName) Then File.Delete(NewFileName)
                     FileOpen(1, NewFileName, OpenMode.Binary)
                     FilePut(1, RepFileArr)
                     FileClose(1)

@@ -174,6 +174,7 @@ Public Class ReportRmaTests
         rm.btnSaveEdit.PerformClick()
         Assert.Equal({"BILL 2"}, GridValues(rm.GridView1, "ReportName"))
         Dim out = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".repx")
+        IO.File.WriteAllText(out, New String("x"c, 500)) ' an older, larger file at the export path
         AcceptFileDialog(out)
         rm.btnExport.PerformClick()
         Assert.Equal(IO.File.ReadAllBytes(file), IO.File.ReadAllBytes(out))
