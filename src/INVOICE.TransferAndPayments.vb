@@ -71,9 +71,10 @@ Partial Public Class INVOICE
         LoadDetailByMasterCode(PrevMasterCode)
     End Sub
     Private Sub btnAddToListPayment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddToListPayment.Click
+        If DataValidate() = False Then Exit Sub
         Dim daPayment As New clsPayment
         ' The payment code is advanced only after a successful insert, so a failed insert does not
-        ' use up a code. CDec throws on empty or non-numeric text.
+        ' use up a code.
         If daPayment.INSERT2TTDetailPayment(daCode.GetNewPaymentCode, txtMasterCode.Text, ID, cboPaymentMethod.Text, CDec(txtReceivedAmount.Text), txtChequeNo.Text, txtPaymentInfo.Text, cboPaymentReceivedDate.DateTime, CInt(cboCustomer.EditValue)) = True Then
             daCode.UpdatePaymentCode()
             ' The grid must be refreshed before reading the summary; otherwise the status and

@@ -332,6 +332,9 @@ Public Class SalesTests
         Assert.Equal("Pending", inv.lblPaymentStatus.Text)
         inv.XtraTabControl2.SelectedTabPage = inv.XtraTabPage4 ' the payments page
         Dim received = Function() CDec(Harness.Scalar("SELECT ReceivedAmount FROM TTMaster WHERE MasterCode = '" & code & "'"))
+        inv.txtReceivedAmount.Text = "" ' refused with a message
+        inv.btnAddToListPayment.PerformClick()
+        Assert.Contains("Please Fill In Amount in Numeric Format", Harness.Messages)
         inv.txtReceivedAmount.Text = "20"
         inv.btnAddToListPayment.PerformClick()
         Assert.Equal("Partial", inv.lblPaymentStatus.Text)
